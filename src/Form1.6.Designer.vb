@@ -1,0 +1,59 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CheckBox18 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox7 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox30 As System.Windows.Forms.GroupBox
+    Friend WithEvents F1_CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents Free_TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents F1_NumericUpDown2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents GroupBox32 As System.Windows.Forms.GroupBox
+    Friend WithEvents F1_TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents F1_TextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox33 As System.Windows.Forms.GroupBox
+    Friend WithEvents F2_TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents F2_TextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox38 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button33 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox25 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox24 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox162 As System.Windows.Forms.TextBox
+    Friend WithEvents Button43 As System.Windows.Forms.Button
+    Friend WithEvents Button42 As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox9 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox31 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox169 As System.Windows.Forms.TextBox
+    Friend WithEvents Qsl_CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Rem_CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Qth_CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Rig_CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Obi2_NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Obi1_NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Obi1_CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox40 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox41 As System.Windows.Forms.PictureBox
+    Friend WithEvents Obi2_CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox42 As System.Windows.Forms.PictureBox
+
+End Class

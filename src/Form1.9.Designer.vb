@@ -1,0 +1,55 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents TextBox35 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox119 As System.Windows.Forms.TextBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents TextBox125 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox130 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage25 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxRig5 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage27 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxRig6 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage28 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxRig7 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage29 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxRig8 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage30 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxRig9 As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage31 As System.Windows.Forms.TabPage
+    Friend WithEvents TextBoxRig10 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRig10A As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRig9A As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRig8A As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRig7A As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRig6A As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxRig5A As System.Windows.Forms.TextBox
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents My_CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents My_NumericUpDown3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents My_NumericUpDown4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Ur_CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Ur_NumericUpDown3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Ur_NumericUpDown4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Button34 As System.Windows.Forms.Button
+    Friend WithEvents Conf_CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Conf_NumericUpDown3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Conf_NumericUpDown4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Button52 As System.Windows.Forms.Button
+    Friend WithEvents ALL_CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ALL_NumericUpDown3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ALL_NumericUpDown4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Button65 As System.Windows.Forms.Button
+    Friend WithEvents F1_CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents F1_NumericUpDown3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents F1_NumericUpDown4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Button67 As System.Windows.Forms.Button
+    Friend WithEvents Button70 As System.Windows.Forms.Button
+    Friend WithEvents Qth_CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Qth_NumericUpDown3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Qth_NumericUpDown4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Button69 As System.Windows.Forms.Button
+End Class
