@@ -510,6 +510,608 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Reads the "key=value" lines of the layout file at QSLpLoadAD, as written by QSLp_SAVE_ini,
+    ''' back into the controls and fields they came from. Errors only show a message; values read
+    ''' before the failing line stay applied.
+    ''' </summary>
+    Private Sub QSLp_LOAD_ini()
+        Dim r As System.IO.StreamReader = Nothing
+        Dim aryString(256) As String
+        Dim Sp As String = "="
+        Dim lline As String
+        Try
+            r = New System.IO.StreamReader(QSLpLoadAD)
+
+            While r.Peek() > -1
+                lline = r.ReadLine()
+                ' Block headers and "[EOF]" lines are skipped.
+                If Mid(lline, 1, 1) <> "[" Then
+                    aryString = lline.Split(Sp)
+
+                    Select Case aryString(0)
+                        Case "VersionQSLp"
+                            Label67.Text = aryString(1)
+
+                        Case "Pic10X"
+                            Pic10X = aryString(1)
+                        Case "Pic10Y"
+                            Pic10Y = aryString(1)
+                        Case "Pic12X"
+                            Pic12X = aryString(1)
+                        Case "Pic12Y"
+                            Pic12Y = aryString(1)
+                        Case "Pic14X"
+                            Pic14X = aryString(1)
+                        Case "Pic14Y"
+                            Pic14Y = aryString(1)
+                        Case "Pic16X"
+                            Pic16X = aryString(1)
+                        Case "Pic16Y"
+                            Pic16Y = aryString(1)
+                        Case "Pic20X"
+                            Pic20X = aryString(1)
+                        Case "Pic20Y"
+                            Pic20Y = aryString(1)
+                        Case "Pic22X"
+                            Pic22X = aryString(1)
+                        Case "Pic22Y"
+                            Pic22Y = aryString(1)
+                        Case "Pic30X"
+                            Pic30X = aryString(1)
+                        Case "Pic30Y"
+                            Pic30Y = aryString(1)
+                        Case "Pic32X"
+                            Pic32X = aryString(1)
+                        Case "Pic32Y"
+                            Pic32Y = aryString(1)
+                        Case "Pic34X"
+                            Pic34X = aryString(1)
+                        Case "Pic34Y"
+                            Pic34Y = aryString(1)
+                        Case "Pic37X"
+                            Pic37X = aryString(1)
+                        Case "Pic37Y"
+                            Pic37Y = aryString(1)
+
+                        Case "Pic48X"
+                            Pic48X = aryString(1)
+                        Case "Pic48Y"
+                            Pic48Y = aryString(1)
+                        Case "Pic2SizeW"
+                            PictureBox2.Width = aryString(1)
+                        Case "Pic2SizeH"
+                            PictureBox2.Height = aryString(1)
+
+                        Case "Pic49X"
+                            Pic49X = aryString(1)
+                        Case "Pic49Y"
+                            Pic49Y = aryString(1)
+                        Case "Pic3SizeW"
+                            PictureBox3.Width = aryString(1)
+                        Case "Pic3SizeH"
+                            PictureBox3.Height = aryString(1)
+
+                        Case "Pic50X"
+                            Pic50X = aryString(1)
+                        Case "Pic50Y"
+                            Pic50Y = aryString(1)
+                        Case "Pic40W"
+                            PictureBox40.Width = aryString(1)
+                        Case "Pic40H"
+                            PictureBox40.Height = aryString(1)
+                        Case "S_Bar1"
+                            Obi1_NumericUpDown1.Value = CInt(aryString(1))
+
+                        Case "Pic52X"
+                            Pic52X = aryString(1)
+                        Case "Pic52Y"
+                            Pic52Y = aryString(1)
+                        Case "Pic42W"
+                            PictureBox42.Width = aryString(1)
+                        Case "Pic42H"
+                            PictureBox42.Height = aryString(1)
+                        Case "S_Bar2"
+                            Obi2_NumericUpDown1.Value = CInt(aryString(1))
+
+                        Case "ALL_CH2"
+                            ALL_CheckBox2.Checked = CBool(aryString(1))
+                        Case "ALL_A"
+                            ALL_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "ALL_B"
+                            ALL_NumericUpDown2.Value = CInt(aryString(1))
+                        Case "ALL_F"
+                            ALL_NumericUpDown3.Value = CInt(aryString(1))
+                        Case "ALL_FZ"
+                            ALL_NumericUpDown4.Value = CInt(aryString(1))
+                        Case "ALL_Name"
+                            ALL_TextBox1.Text = aryString(1)
+                        Case "ALL_Size"
+                            ALL_TextBox2.Text = aryString(1)
+                        Case "ALL_Color"
+                            ALL_TextBox3.Text = aryString(1)
+                        Case "ALL_Bold"
+                            ALL_TextBox4.Text = aryString(1)
+                        Case "ALL_Italic"
+                            ALL_TextBox5.Text = aryString(1)
+                        Case "ALL_Underline"
+                            ALL_TextBox6.Text = aryString(1)
+                        Case "ALL_Style"
+                            ALL_TextBox7.Text = aryString(1)
+                        Case "ALL_BackColor"
+                            ALL_TextBox8.Text = aryString(1)
+                        Case "ALL_FutiColor"
+                            ALL_TextBox9.Text = aryString(1)
+                        Case "ALL_Yobi"
+                            ALL_TextBox10.Text = aryString(1)
+                        Case "QSL_No"
+                            Qsl_CheckBox1.Checked = CBool(aryString(1))
+                        Case "JCC_JCG"
+                            Jcc_CheckBox1.Checked = CBool(aryString(1))
+                        Case "GL"
+                            GL_CheckBox1.Checked = CBool(aryString(1))
+
+                        Case "Conf_CH1"
+                            Conf_CheckBox1.Checked = CBool(aryString(1))
+                        Case "Conf_CH2"
+                            Conf_CheckBox2.Checked = CBool(aryString(1))
+                        Case "Conf_T"
+                            TextBox1.Text = aryString(1)
+                        Case "Conf_A"
+                            Conf_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "Conf_B"
+                            Conf_NumericUpDown2.Value = CInt(aryString(1))
+                        Case "Conf_F"
+                            Conf_NumericUpDown3.Value = CInt(aryString(1))
+                        Case "Conf_FZ"
+                            Conf_NumericUpDown4.Value = CInt(aryString(1))
+                        Case "Pic4X"
+                            Pic4X = aryString(1)
+                        Case "Pic4Y"
+                            Pic4Y = aryString(1)
+                        Case "Conf_Name"
+                            Conf_TextBox1.Text = aryString(1)
+                        Case "Conf_Size"
+                            Conf_TextBox2.Text = aryString(1)
+                        Case "Conf_Color"
+                            Conf_TextBox3.Text = aryString(1)
+                        Case "Conf_Bold"
+                            Conf_TextBox4.Text = aryString(1)
+                        Case "Conf_Italic"
+                            Conf_TextBox5.Text = aryString(1)
+                        Case "Conf_Underline"
+                            Conf_TextBox6.Text = aryString(1)
+                        Case "Conf_Style"
+                            Conf_TextBox7.Text = aryString(1)
+                        Case "Conf_BackColor"
+                            Conf_TextBox8.Text = aryString(1)
+                        Case "Conf_FutiColor"
+                            Conf_TextBox9.Text = aryString(1)
+                        Case "Conf_Yobi"
+                            Conf_TextBox10.Text = aryString(1)
+
+                        Case "MyCall_CH2"
+                            My_CheckBox2.Checked = CBool(aryString(1))
+                        Case "MyCall_CH3"
+                            My_CheckBox3.Checked = CBool(aryString(1))
+                        Case "MyCall_T1"
+                            MyT_TextBox1.Text = aryString(1)
+                        Case "MyCall_T2"
+                            MyT_TextBox2.Text = aryString(1)
+                        Case "MyCall_A"
+                            My_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "MyCall_B"
+                            My_NumericUpDown2.Value = CInt(aryString(1))
+                        Case "MyCall_F"
+                            My_NumericUpDown3.Value = CInt(aryString(1))
+                        Case "MyCall_FZ"
+                            My_NumericUpDown4.Value = CInt(aryString(1))
+                        Case "Pic5X"
+                            Pic5X = aryString(1)
+                        Case "Pic5Y"
+                            Pic5Y = aryString(1)
+                        Case "MyCall_Name"
+                            My_TextBox1.Text = aryString(1)
+                        Case "MyCall_Size"
+                            My_TextBox2.Text = aryString(1)
+                        Case "MyCall_Color"
+                            My_TextBox3.Text = aryString(1)
+                        Case "MyCall_Bold"
+                            My_TextBox4.Text = aryString(1)
+                        Case "MyCall_Italic"
+                            My_TextBox5.Text = aryString(1)
+                        Case "MyCall_Underline"
+                            My_TextBox6.Text = aryString(1)
+                        Case "MyCall_Style"
+                            My_TextBox7.Text = aryString(1)
+                        Case "MyCall_BackColor"
+                            My_TextBox8.Text = aryString(1)
+                        Case "MyCall_FutiColor"
+                            My_TextBox9.Text = aryString(1)
+                        Case "MyCall_Yobi"
+                            My_TextBox10.Text = aryString(1)
+
+                        Case "ToUrCall_CH1"
+                            Ur_CheckBox1.Checked = CBool(aryString(1))
+                        Case "ToUrCall_CH2"
+                            Ur_CheckBox2.Checked = CBool(aryString(1))
+                        Case "ToUrCall_CH3"
+                            Ur_CheckBox3.Checked = CBool(aryString(1))
+                        Case "ToUrCall_T"
+                            TextBox20.Text = aryString(1)
+                        Case "ToUrCall_A"
+                            Ur_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "ToUrCall_B"
+                            Ur_NumericUpDown2.Value = CInt(aryString(1))
+                        Case "ToUrCall_F"
+                            Ur_NumericUpDown3.Value = CInt(aryString(1))
+                        Case "ToUrCall_FZ"
+                            Ur_NumericUpDown4.Value = CInt(aryString(1))
+                        Case "Pic6X"
+                            Pic6X = aryString(1)
+                        Case "Pic6Y"
+                            Pic6Y = aryString(1)
+                        Case "ToUrCall_Name"
+                            Ur_TextBox1.Text = aryString(1)
+                        Case "ToUrCall_Size"
+                            Ur_TextBox2.Text = aryString(1)
+                        Case "ToUrCall_Color"
+                            Ur_TextBox3.Text = aryString(1)
+                        Case "ToUrCall_Bold"
+                            Ur_TextBox4.Text = aryString(1)
+                        Case "ToUrCall_Italic"
+                            Ur_TextBox5.Text = aryString(1)
+                        Case "ToUrCall_Underline"
+                            Ur_TextBox6.Text = aryString(1)
+                        Case "ToUrCall_Style"
+                            Ur_TextBox7.Text = aryString(1)
+                        Case "ToUrCall_BackColor"
+                            Ur_TextBox8.Text = aryString(1)
+                        Case "ToUrCall_FutiColor"
+                            Ur_TextBox9.Text = aryString(1)
+                        Case "ToUrCall_Yobi"
+                            Ur_TextBox10.Text = aryString(1)
+
+                        Case "Rem_CH1"
+                            Rem_CheckBox1.Checked = CBool(aryString(1))
+                        Case "Rem_CH2"
+                            Rem_CheckBox2.Checked = CBool(aryString(1))
+                        Case "Rem_T1"
+                            TextBox118.Text = aryString(1)
+                        Case "Rem_T2"
+                            TextBox15.Text = aryString(1)
+                        Case "Rem_A"
+                            Rem_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "Rem_B"
+                            Rem_NumericUpDown2.Value = CInt(aryString(1))
+                        Case "Rem_F"
+                            Rem_NumericUpDown3.Value = CInt(aryString(1))
+                        Case "Rem_FZ"
+                            Rem_NumericUpDown4.Value = CInt(aryString(1))
+                        Case "Pic24X"
+                            Pic24X = aryString(1)
+                        Case "Pic24Y"
+                            Pic24Y = aryString(1)
+                        Case "Rem_Name"
+                            Rem_TextBox1.Text = aryString(1)
+                        Case "Rem_Size"
+                            Rem_TextBox2.Text = aryString(1)
+                        Case "Rem_Color"
+                            Rem_TextBox3.Text = aryString(1)
+                        Case "Rem_Bold"
+                            Rem_TextBox4.Text = aryString(1)
+                        Case "Rem_Italic"
+                            Rem_TextBox5.Text = aryString(1)
+                        Case "Rem_Underline"
+                            Rem_TextBox6.Text = aryString(1)
+                        Case "Rem_Style"
+                            Rem_TextBox7.Text = aryString(1)
+                        Case "Rem_BackColor"
+                            Rem_TextBox8.Text = aryString(1)
+                        Case "Rem_FutiColor"
+                            Rem_TextBox9.Text = aryString(1)
+                        Case "Rem_Yobi"
+                            Rem_TextBox10.Text = aryString(1)
+
+                        Case "RigAnt_CH1"
+                            Rig_CheckBox1.Checked = CBool(aryString(1))
+                        Case "RigAnt_CH2"
+                            Rig_CheckBox2.Checked = CBool(aryString(1))
+                        Case "RigAnt_T"
+                            TextBox114.Text = aryString(1)
+                        Case "RigAnt_A"
+                            Rig_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "RigAnt_B"
+                            Rig_NumericUpDown2.Value = CInt(aryString(1))
+                        Case "RigAnt_F"
+                            Rig_NumericUpDown3.Value = CInt(aryString(1))
+                        Case "RigAnt_FZ"
+                            Rig_NumericUpDown4.Value = CInt(aryString(1))
+                        Case "Pic51X"
+                            Pic51X = aryString(1)
+                        Case "Pic51Y"
+                            Pic51Y = aryString(1)
+                        Case "RigAnt_Name"
+                            Rig_TextBox1.Text = aryString(1)
+                        Case "RigAnt_Size"
+                            Rig_TextBox2.Text = aryString(1)
+                        Case "RigAnt_Color"
+                            Rig_TextBox3.Text = aryString(1)
+                        Case "RigAnt_Bold"
+                            Rig_TextBox4.Text = aryString(1)
+                        Case "RigAnt_Italic"
+                            Rig_TextBox5.Text = aryString(1)
+                        Case "RigAnt_Underline"
+                            Rig_TextBox6.Text = aryString(1)
+                        Case "RigAnt_Style"
+                            Rig_TextBox7.Text = aryString(1)
+                        Case "RigAnt_BackColor"
+                            Rig_TextBox8.Text = aryString(1)
+                        Case "RigAnt_FutiColor"
+                            Rig_TextBox9.Text = aryString(1)
+                        Case "RigAnt_Yobi"
+                            Rig_TextBox10.Text = aryString(1)
+
+                        Case "QthQra_CH1"
+                            Qth_CheckBox1.Checked = CBool(aryString(1))
+                        Case "QthQra_CH2"
+                            Qth_CheckBox2.Checked = CBool(aryString(1))
+                        Case "QthQra_T"
+                            TextBox116.Text = aryString(1)
+                        Case "QthQra_A"
+                            Qth_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "QthQra_B"
+                            Qth_NumericUpDown2.Value = CInt(aryString(1))
+                        Case "QthQra_F"
+                            Qth_NumericUpDown3.Value = CInt(aryString(1))
+                        Case "QthQra_FZ"
+                            Qth_NumericUpDown4.Value = CInt(aryString(1))
+                        Case "Pic53X"
+                            Pic53X = aryString(1)
+                        Case "Pic53Y"
+                            Pic53Y = aryString(1)
+                        Case "QthQra_Name"
+                            Qth_TextBox1.Text = aryString(1)
+                        Case "QthQra_Size"
+                            Qth_TextBox2.Text = aryString(1)
+                        Case "QthQra_Color"
+                            Qth_TextBox3.Text = aryString(1)
+                        Case "QthQra_Bold"
+                            Qth_TextBox4.Text = aryString(1)
+                        Case "QthQra_Italic"
+                            Qth_TextBox5.Text = aryString(1)
+                        Case "QthQra_Underline"
+                            Qth_TextBox6.Text = aryString(1)
+                        Case "QthQra_Style"
+                            Qth_TextBox7.Text = aryString(1)
+                        Case "QthQra_BackColor"
+                            Qth_TextBox8.Text = aryString(1)
+                        Case "QthQra_FutiColor"
+                            Qth_TextBox9.Text = aryString(1)
+                        Case "QthQra_Yobi"
+                            Qth_TextBox10.Text = aryString(1)
+
+                        Case "F1_CH1"
+                            F1_CheckBox1.Checked = CBool(aryString(1))
+                        Case "F1_CH2"
+                            F1_CheckBox2.Checked = CBool(aryString(1))
+                        Case "F1_A"
+                            F1_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "F1_B"
+                            F1_NumericUpDown2.Value = CInt(aryString(1))
+                        Case "F1_F"
+                            F1_NumericUpDown3.Value = CInt(aryString(1))
+                        Case "F1_FZ"
+                            F1_NumericUpDown4.Value = CInt(aryString(1))
+                        Case "Pic38X"
+                            Pic38X = aryString(1)
+                        Case "Pic38Y"
+                            Pic38Y = aryString(1)
+                        Case "F1_Name"
+                            F1_TextBox1.Text = aryString(1)
+                        Case "F1_Size"
+                            F1_TextBox2.Text = aryString(1)
+                        Case "F1_Color"
+                            F1_TextBox3.Text = aryString(1)
+                        Case "F1_Bold"
+                            F1_TextBox4.Text = aryString(1)
+                        Case "F1_Italic"
+                            F1_TextBox5.Text = aryString(1)
+                        Case "F1_Underline"
+                            F1_TextBox6.Text = aryString(1)
+                        Case "F1_Style"
+                            F1_TextBox7.Text = aryString(1)
+                        Case "F1_BackColor"
+                            F1_TextBox8.Text = aryString(1)
+                        Case "F1_FutiColor"
+                            F1_TextBox9.Text = aryString(1)
+                        Case "F1_Yobi"
+                            F1_TextBox10.Text = aryString(1)
+
+                        Case "WakuABC"
+                            WakuABC = aryString(1)
+                        Case "Pic47X"
+                            Pic47X = aryString(1)
+                        Case "Pic47Y"
+                            Pic47Y = aryString(1)
+                        Case "A47X"
+                            A47X = aryString(1)
+                        Case "A47Y"
+                            A47Y = aryString(1)
+                        Case "A47F"
+                            A47F = aryString(1)
+                        Case "A47C"
+                            A47C = aryString(1)
+                        Case "B47X"
+                            B47X = aryString(1)
+                        Case "B47Y"
+                            B47Y = aryString(1)
+                        Case "B47F"
+                            B47F = aryString(1)
+                        Case "B47C"
+                            B47C = aryString(1)
+                        Case "C47X"
+                            C47X = aryString(1)
+                        Case "C47Y"
+                            C47Y = aryString(1)
+                        Case "C47F"
+                            C47F = aryString(1)
+                        Case "C47C"
+                            C47C = aryString(1)
+                        Case "D47X"
+                            D47X = aryString(1)
+                        Case "D47Y"
+                            D47Y = aryString(1)
+                        Case "D47F"
+                            D47F = aryString(1)
+                        Case "D47C"
+                            D47C = aryString(1)
+                        Case "E47X"
+                            E47X = aryString(1)
+                        Case "E47Y"
+                            E47Y = aryString(1)
+                        Case "E47F"
+                            E47F = aryString(1)
+                        Case "E47C"
+                            E47C = aryString(1)
+                        Case "F47X"
+                            F47X = aryString(1)
+                        Case "F47Y"
+                            F47Y = aryString(1)
+                        Case "F47F"
+                            F47F = aryString(1)
+                        Case "F47C"
+                            F47C = aryString(1)
+
+                        Case "ToRadio"
+                            TextBox100.Text = aryString(1)
+                        Case "DATE"
+                            TextBox102.Text = aryString(1)
+                        Case "TIME"
+                            TextBox104.Text = aryString(1)
+                        Case "UrRST"
+                            TextBox106.Text = aryString(1)
+                        Case "BAND"
+                            TextBox110.Text = aryString(1)
+                        Case "2xMODE"
+                            TextBox112.Text = aryString(1)
+
+                        Case "RIG_ANT_P"
+                            TabControl4.SelectedIndex = aryString(1)
+                        Case "QTH_QRA_P"
+                            TabControl5.SelectedIndex = aryString(1)
+                        Case "IdouP"
+                            My_CheckBox4.Checked = CBool(aryString(1))
+
+                        Case "QSLp_Yoko_CH"
+                            CheckBox13.Checked = CBool(aryString(1))
+                        Case "QSLp_Tate_CH"
+                            CheckBox14.Checked = CBool(aryString(1))
+
+                        Case "P2_CH"
+                            P2_CheckBox1.Checked = CBool(aryString(1))
+                        Case "P3_CH"
+                            P3_CheckBox1.Checked = CBool(aryString(1))
+                        Case "Obi1_CH"
+                            Obi1_CheckBox1.Checked = CBool(aryString(1))
+                        Case "Obi2_CH"
+                            Obi2_CheckBox1.Checked = CBool(aryString(1))
+
+                        Case "QSO_DataWaku_CH"
+                            CheckBox17.Checked = CBool(aryString(1))
+
+                        Case "QsoD_UeSita"
+                            CheckBox8.Checked = CBool(aryString(1))
+                        Case "QsoD_MigiHidari"
+                            CheckBox9.Checked = CBool(aryString(1))
+
+                        Case "MgazouWaku"
+                            CheckBox18.Checked = CBool(aryString(1))
+                        Case "MgazouWakuColor"
+                            TextBox210.Text = aryString(1)
+                        Case "MgazouWakuHaba"
+                            NumericUpDown1.Value = CInt(aryString(1))
+                        Case "P2_WakuColor"
+                            TextBox211.Text = aryString(1)
+                        Case "P2_WakuHaba"
+                            P2_NumericUpDown1.Value = CInt(aryString(1))
+                        Case "P3_WakuColor"
+                            TextBox212.Text = aryString(1)
+                        Case "P3_WakuHaba"
+                            P3_NumericUpDown1.Value = CInt(aryString(1))
+
+                        ' Multi-line texts, each ending in "#", go through the Bmoji buffer in the
+                        ' same way as the templates in LOAD_ini_File: each key writes the buffer into
+                        ' the box of the key before it and starts a new one. QTH_QRA_5 (always "#")
+                        ' only flushes QTH_QRA_4.
+                        Case "RIG_ANT_1"
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_2"
+                            TextBoxRig1.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_3"
+                            TextBoxRig2.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_4"
+                            TextBoxRig3.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_5"
+                            TextBoxRig4.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_6"
+                            TextBoxRig5.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_7"
+                            TextBoxRig6.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_8"
+                            TextBoxRig7.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_9"
+                            TextBoxRig8.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "RIG_ANT_10"
+                            TextBoxRig9.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "FreeTMsg_1"
+                            TextBoxRig10.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "QTH_QRA_1"
+                            Free_TextBox1.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "QTH_QRA_2"
+                            TextBox54.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "QTH_QRA_3"
+                            TextBox55.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "QTH_QRA_4"
+                            TextBox56.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+                        Case "QTH_QRA_5"
+                            TextBox57.Text = Bmoji
+                            Bmoji = aryString(1) & vbNewLine
+
+                        ' Lines that match no key are continuation lines of the text being buffered.
+                        ' TextBox3 is this reader's scratch box, as TextBox49 is LOAD_ini_File's.
+                        Case Else
+                            TextBox3.Text = Bmoji
+                            lline = aryString(0)
+                            Bmoji = Bmoji & lline & vbNewLine
+                    End Select
+                End If
+            End While
+            r.Close()
+
+        Catch ex As Exception
+            MessageBox.Show("QSLp_LOAD_ini        Error !!               " & vbCrLf & "Error:" & ex.Message)
+        Finally
+            If Not r Is Nothing Then
+                r.Close()
+            End If
+        End Try
+    End Sub
+
 #End Region
 
 End Class

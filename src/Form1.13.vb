@@ -9,7 +9,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     'APIの定数を宣言
-    Const WM_COPYDATA As Integer = &H4A
 
     ''' <summary>
     ''' Cuts each text at its first "#". Appending a "#" first guarantees IndexOf finds one, so

@@ -3,7 +3,6 @@ Imports System.Net.Mail
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Const WM_COPYDATA As Integer = &H4A
 
     Private Sub HamData2()
         Try

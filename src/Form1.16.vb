@@ -37,26 +37,26 @@ Partial Public Class Form1
             ' overwritten on every save and is the name kept in E_QSLp_Name.
             If Button50.BackColor = Color.White Then
                 If CheckBox28.Checked = True Then
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox216.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox214.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox216.Text & ".jpg").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Jpeg)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox214.Text & ".jpg").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Jpeg)
                     E_QSLp_Name = TextBox214.Text & ".jpg"
                 End If
                 ' With both formats checked the BMP branch runs last, so the recorded name ends in
                 ' ".bmp". With neither checked it keeps its previous value. The same holds for
                 ' F_QSLp_Name below.
                 If CheckBox29.Checked = True Then
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox216.Text & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox214.Text & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox216.Text & ".bmp").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Bmp)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox214.Text & ".bmp").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Bmp)
                     E_QSLp_Name = TextBox214.Text & ".bmp"
                 End If
             End If
             If Button51.BackColor = Color.White Then
                 If CheckBox28.Checked = True Then
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox14.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox14.Text & ".jpg").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Jpeg)
                     F_QSLp_Name = TextBox14.Text & ".jpg"
                 End If
                 If CheckBox29.Checked = True Then
-                    PictureBox1.Image.Save(QSLpSaveAD & TextBox14.Text & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                    PictureBox1.Image.Save((QSLpSaveAD & TextBox14.Text & ".bmp").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Bmp)
                     F_QSLp_Name = TextBox14.Text & ".bmp"
                 End If
             End If
@@ -191,7 +191,7 @@ Partial Public Class Form1
             End If
             QSLpSaveAD = MyPath_exe & "\QSLpSave\"
             ' This saves as JPEG only and overwrites any file of the same name in QSLpSave.
-            PictureBox46.Image.Save(QSLpSaveAD & MyT_TextBox1.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            PictureBox46.Image.Save((QSLpSaveAD & MyT_TextBox1.Text & ".jpg").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Jpeg)
             '-------------------------------------------------------------------------------------------------
         Catch ex As System.Exception
             MessageBox.Show("HybridQSLp_SAVE_SET          Error ! !       " & vbCrLf & "Error:" & ex.Message)

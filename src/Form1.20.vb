@@ -725,7 +725,7 @@ Partial Public Class Form1
     ''' Never throws: on any failure the lines read so far are returned, so an empty array can mean
     ''' either an empty directory or a failed request.
     ''' </summary>
-    Private Function GetFtpDirectoryList(ByVal dirUri As String) As String()
+    Friend Function GetFtpDirectoryList(ByVal dirUri As String) As String()
 
         Dim lines As List(Of String) = New List(Of String)()
 

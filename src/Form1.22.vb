@@ -66,7 +66,7 @@ Partial Public Class Form1
                 'クリップボードの中味の消去
                 Thread.Sleep(500) 'ミリ秒
                 ' Always written in BMP format, whatever format was pasted.
-                PictureBox1.Image.Save(MyPath_exe & "\1010pM.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                PictureBox1.Image.Save((MyPath_exe & "\1010pM.bmp").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Bmp)
             End If
         Catch ex As Exception
             MessageBox.Show("TOP-Pic1_Pest_Click" & vbCrLf _
@@ -240,6 +240,16 @@ Partial Public Class Form1
         ' Timer5 stays off while a handle is dragged. It is restarted with a 500 ms interval on
         ' release.
         Timer5.Enabled = False
+    End Sub
+    ''' <summary>
+    ''' While the left button holds a handle, applies the move since the last step and takes that
+    ''' point as the new grab point, so each step is applied once.
+    ''' </summary>
+    Private Sub MouseMove_PictureBox2_Edit_2(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        mp_IdouK_2 = New Point(e.X - Click_PointS_2.X, e.Y - Click_PointS_2.Y)
+        Click_PointS_2 = e.Location
+        PictureBox2_SizeEdit_2(lbl_idouLabel_2)
     End Sub
     Private Sub MouseUp_Pic2(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Click_PointS_2 = e.Location 'マウスが押されたときの座標を記憶する()

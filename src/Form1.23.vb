@@ -76,7 +76,7 @@ Partial Public Class Form1
                 Clipboard.SetDataObject(New DataObject())
                 Thread.Sleep(500)
                 ' Unlike loading, this writes a real BMP encoding of the pasted image.
-                PictureBox2.Image.Save(MyPath_exe & "\1010pT.bmp", Imaging.ImageFormat.Bmp)
+                PictureBox2.Image.Save((MyPath_exe & "\1010pT.bmp").Replace("\", "/"), Imaging.ImageFormat.Bmp)
             End If
 
         Catch ex As Exception
@@ -207,6 +207,16 @@ Partial Public Class Form1
         Timer5.Enabled = False
     End Sub
 
+    ''' <summary>
+    ''' While the left button holds a handle, applies the move since the last step and takes that
+    ''' point as the new grab point, so each step is applied once.
+    ''' </summary>
+    Private Sub MouseMove_PictureBox3_Edit_3(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        mp_IdouK_3 = New Point(e.X - Click_PointS_3.X, e.Y - Click_PointS_3.Y)
+        Click_PointS_3 = e.Location
+        PictureBox3_SizeEdit_3(lbl_idouLabel_3)
+    End Sub
     Private Sub MouseUp_Pic3(ByVal sender As Object, ByVal e As MouseEventArgs)         '  Pic3 画像移動用・MouseUp
         Click_PointS_3 = e.Location
         lbl_idouLabel_3 = DirectCast(sender, Label)                                                     '  移動中のLabel選択

@@ -121,7 +121,7 @@ Partial Public Class Form1
                 Clipboard.SetDataObject(New DataObject)
                 System.Threading.Thread.Sleep(500)
                 ' This overwrites 1010pH.bmp with the pasted picture in BMP format.
-                PictureBox3.Image.Save(MyPath_exe & "\1010pH.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                PictureBox3.Image.Save((MyPath_exe & "\1010pH.bmp").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Bmp)
             End If
         Catch ex As System.Exception
             MessageBox.Show("Pic3_Past_Click" & vbCrLf & "Error:" & ex.Message)
@@ -191,6 +191,16 @@ Partial Public Class Form1
         Click_PointS_40 = e.Location '拡大縮小の験始めの位置を保存
         lbl_idouLabel_40 = DirectCast(sender, Label)
         Timer5.Enabled = False
+    End Sub
+    ''' <summary>
+    ''' While the left button holds a handle, applies the move since the last step and takes that
+    ''' point as the new grab point, so each step is applied once.
+    ''' </summary>
+    Private Sub MouseMove_PictureBox40_Edit_40(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        mp_IdouK_40 = New Point(e.X - Click_PointS_40.X, e.Y - Click_PointS_40.Y)
+        Click_PointS_40 = e.Location
+        PictureBox40_SizeEdit_40(lbl_idouLabel_40)
     End Sub
     Private Sub MouseUp_Pic40(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         'MouseDown時のカーソルの位置をPointS(位置)に反映する
@@ -502,7 +512,7 @@ Partial Public Class Form1
                 Clipboard.SetDataObject(New DataObject)
                 System.Threading.Thread.Sleep(500)
                 ' This overwrites 1010pD40.bmp with the pasted picture in BMP format.
-                PictureBox40.Image.Save(MyPath_exe & "\1010pD40.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                PictureBox40.Image.Save((MyPath_exe & "\1010pD40.bmp").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Bmp)
             End If
         Catch ex As System.Exception
             MessageBox.Show(" Private Sub Obi1_Pest_Click" & vbCrLf & "Error:" & ex.Message)

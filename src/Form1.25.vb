@@ -52,7 +52,7 @@ Partial Public Class Form1
             Dim newbitmap As New Bitmap(PictureBox40.Width, PictureBox40.Height)
             Dim g As Graphics = Graphics.FromImage(newbitmap)
             Dim Appstartup As String = Application.StartupPath
-            Dim imagefile As System.Drawing.Image = System.Drawing.Image.FromFile(Appstartup + "\1010pD40.bmp")
+            Dim imagefile As System.Drawing.Image = System.Drawing.Image.FromFile((Appstartup + "\1010pD40.bmp").Replace("\", "/"))
             Dim ImageAttAttributes As System.Drawing.Imaging.ImageAttributes = New System.Drawing.Imaging.ImageAttributes()
             Dim ClrMatrix As System.Drawing.Imaging.ColorMatrix = New System.Drawing.Imaging.ColorMatrix()
             ClrMatrix.Matrix33 = 1 - int100
@@ -80,6 +80,16 @@ Partial Public Class Form1
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' While the left button holds a handle, applies the move since the last step and takes that
+    ''' point as the new grab point, so each step is applied once.
+    ''' </summary>
+    Private Sub MouseMove_PictureBox42_Edit_42(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        mp_IdouK_42 = New Point(e.X - Click_PointS_42.X, e.Y - Click_PointS_42.Y)
+        Click_PointS_42 = e.Location
+        PictureBox42_SizeEdit_42(lbl_idouLabel_42)
+    End Sub
 #Region "MouseUp_Pic42(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)"
     Private Sub MouseUp_Pic42(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Click_PointS_42 = e.Location
@@ -385,7 +395,7 @@ Partial Public Class Form1
                 Clipboard.SetDataObject(New System.Windows.Forms.DataObject())
                 Thread.Sleep(500)
                 ' Saved as a real BMP to the same file Pic42T2_Scroll reads.
-                PictureBox42.Image.Save(MyPath_exe & "\1010pD42.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                PictureBox42.Image.Save((MyPath_exe & "\1010pD42.bmp").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Bmp)
             End If
         Catch ex As Exception
             MessageBox.Show(" Private Sub Obi2_Pest_Click" & vbCrLf & "Error:" & ex.Message)
@@ -445,7 +455,7 @@ Partial Public Class Form1
             Dim newbitmap As New Bitmap(PictureBox42.Width, PictureBox42.Height)
             Dim g As Graphics = Graphics.FromImage(newbitmap)
             Dim Appstartup As String = Application.StartupPath
-            Dim imagefile As System.Drawing.Image = System.Drawing.Image.FromFile(Appstartup + "\1010pD42.bmp")
+            Dim imagefile As System.Drawing.Image = System.Drawing.Image.FromFile((Appstartup + "\1010pD42.bmp").Replace("\", "/"))
             Dim ImageAttAttributes As System.Drawing.Imaging.ImageAttributes = New System.Drawing.Imaging.ImageAttributes()
             Dim ClrMatrix As System.Drawing.Imaging.ColorMatrix = New System.Drawing.Imaging.ColorMatrix()
             ' Matrix33 scales each pixel's alpha. The spinner counts tenths, so 3 gives 0.3 and

@@ -4,7 +4,6 @@ Imports System.Runtime.InteropServices
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Const WM_COPYDATA As Int32 = 74
 
     ''' <summary>
     ''' The letter drawn in PictureBox47 comes from ComboBox3. If no Type_ entry matches, TextBox215

@@ -2,7 +2,6 @@ Imports System.Runtime.InteropServices.Marshal
 Imports System.Runtime.InteropServices
 Imports System.Resources
 Imports System.IO
-Imports Interop
 Imports System.Net.Mail
 Imports System.Drawing.Printing
 

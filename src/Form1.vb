@@ -445,21 +445,21 @@ Partial Public Class Form1
     Private Url_QSLp As String
 
     'Ftp
-    Private FtpUserName As String
-    Private FtpPassword As String
-    Private FtpUrl As String
+    Friend FtpUserName As String
+    Friend FtpPassword As String
+    Friend FtpUrl As String
     ''' <summary>
     ''' FTP paths use forward slashes. Path.Combine inserts backslashes on Windows, so it does not
     ''' suit joining FtpUrl, FtpDir and FtpFileName.
     ''' </summary>
-    Private FtpDir As String
+    Friend FtpDir As String
     Private FtpFileName As String
 
     Private UploadFileDir As String
     Private UploadFileName As String
 
     'credential Structure
-    Private ftpCredential As System.Net.NetworkCredential
+    Friend ftpCredential As System.Net.NetworkCredential
 
     ''' <summary>
     ''' 74 (&amp;H4A) is the Win32 WM_COPYDATA message. Its lParam has to point to a COPYDATASTRUCT,
