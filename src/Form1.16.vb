@@ -458,7 +458,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseClick
         HamlogwEXE()
     End Sub
     Private Sub HamlogwEXE()
@@ -504,7 +504,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button2.MouseClick
         Try
             Dim ret As Boolean
             Dim ret2 As Boolean
@@ -659,7 +659,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button7_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button7_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button7.MouseClick
         'PicOpen
         Try
             OpenFileDialog1.InitialDirectory = MyPath_exe & "\QSLpSave\"
@@ -680,7 +680,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button3_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button3_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button3.MouseClick
         'PicOpen
         Try
             OpenFileDialog1.InitialDirectory = Form2.TextBox2.Text
@@ -707,7 +707,7 @@ Partial Public Class Form1
         TextBox46.Text = ""
     End Sub
 
-    Private Sub Button12_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button12_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button12.MouseClick
 
         Try
             OpenFileDialog1.InitialDirectory = ("C:\Hamlog\")

@@ -138,7 +138,7 @@ Partial Public Class Form1
     Private Sub Button22_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button22.MouseClick
         TextBox16.Text = ""
     End Sub
-    Private Sub Button23_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button23_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button23.MouseClick
         Try
             ' Disables itself first, so a second click cannot repeat the step. When CheckBox46 is
             ' unchecked, the button stays disabled and nothing else happens.
@@ -248,7 +248,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button28_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button28_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button28.MouseClick
         Try
             ' Same pattern as Button23: disabled immediately, and the rest runs only when
             ' CheckBox47 is checked.
@@ -388,7 +388,7 @@ Partial Public Class Form1
     ''' Resets the send sequence for the next card. Both send steps are disabled, and the start
     ''' buttons are re-enabled only for the checked methods.
     ''' </summary>
-    Private Sub Button37_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button37_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button37.MouseClick
         Try
             Button50.BackColor = Color.LightGray
             Button51.BackColor = Color.LightGray

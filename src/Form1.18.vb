@@ -70,7 +70,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button66_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button66_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button66.MouseClick
         ' Each address is kept in its own file under Email_AD, and the call sign is the file name.
         Dim MyPath_AD As String = MyPath_exe + "\Email_AD\"
         If TextBox5.Text = "" Then
@@ -123,7 +123,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub CheckBox5_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox5_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox5.CheckedChanged
         Dim CH5ch As String
         Try
             CH5ch = CheckBox5.Checked
@@ -143,7 +143,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub CheckBox6_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CheckBox6_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles CheckBox6.MouseClick
         CH6ch()
 
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class Form1
             Exit Sub
         End Try
     End Sub
-    Private Sub CheckBox7_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CheckBox7_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles CheckBox7.MouseClick
 
         Try
             If CheckBox7.Checked = True Then

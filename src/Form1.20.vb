@@ -5,7 +5,7 @@ Imports System.Net
 Partial Public Class Form1
     Inherits Form
 
-    Private Sub CheckBox8_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox8_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox8.MouseClick
 
       
         '-----------------------------------
@@ -59,7 +59,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub CheckBox9_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox9_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox9.MouseClick
 
         
         '--------------------------------------------
@@ -143,7 +143,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub CheckBox13_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox13_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox13.MouseClick
 
         Try
             ' Forcing Checked to True means a second click cannot clear the box; CheckBox13 and
@@ -177,7 +177,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub CheckBox14_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox14_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox14.MouseClick
 
         Try
             ' Mirror of CheckBox13: a second click cannot clear the box.
@@ -355,7 +355,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub CheckBox46_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox46_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox46.MouseClick
 
         Try
             ' Both Hamlog options need the Hamlogw.exe path in TextBox25; without it both boxes
@@ -397,7 +397,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub CheckBox47_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox47_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox47.MouseClick
 
 
         Try
@@ -462,7 +462,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub CheckBox60_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox60_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox60.MouseClick
 
         Try
 
@@ -482,7 +482,7 @@ Partial Public Class Form1
         End Try
 
     End Sub
-    Private Sub CheckBox61_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox61_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox61.MouseClick
 
         Try
 
@@ -499,7 +499,7 @@ Partial Public Class Form1
             MessageBox.Show("Error !! CheckBox61.CheckedChanged " & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub CheckBox62_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox62_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox62.MouseClick
 
         Try
 
@@ -633,7 +633,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub NumericUpDown15_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumericUpDown15_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown15.ValueChanged
         Try
             ' The range 0 to 999 with step 1 is reapplied on every value change.
             NumericUpDown15.Maximum = 999
@@ -646,7 +646,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
         Try
             'ブラウザとかメーラー、ファイルなど関連付けが可能
@@ -663,7 +663,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub LinkLabel2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
 
         Try
             'ブラウザとかメーラー、ファイルなど関連付けが可能
@@ -678,7 +678,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Private Sub LinkLabel3_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel3_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
 
         Try
             'ブラウザとかメーラー、ファイルなど関連付けが可能
@@ -704,7 +704,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub LinkLabel5_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel5_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
 
         Try
             'ブラウザとかメーラー、ファイルなど関連付けが可能

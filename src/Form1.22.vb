@@ -6,6 +6,18 @@ Imports TKMP
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        Try
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic1_Load, Pic1_Pest, Pic1_Lain2A, QSLp_Check, Copy1A})
+                PictureBox1.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox1.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub Pic1_Load_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             ' When the remembered file is gone, the dialog opens at C:\ with the default card file
@@ -160,7 +172,7 @@ Partial Public Class Form1
                 & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub Button4_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button4_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button4.MouseClick
         Try
             Dim result As DialogResult = Me.ColorDialog1.ShowDialog()
             '何か選択されていれば
@@ -213,7 +225,7 @@ Partial Public Class Form1
                 & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
         Try
             ' Blocks the UI thread for half a second on every value change before the frame is
             ' redrawn.
@@ -449,7 +461,7 @@ Partial Public Class Form1
                 & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox48_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox48_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox48.Paint
 
         Try
             '新しいフォントを作成する
@@ -484,7 +496,7 @@ Partial Public Class Form1
                 & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox48_MouseUP(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox48_MouseUP(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox48.MouseUp
         Try
             '=======================================================================
             Pic48X = PictureBox48.Location.X
@@ -506,7 +518,7 @@ Partial Public Class Form1
                 & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox48_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox48_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox48.MouseMove
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 CType(sender, PictureBox).Location = _

@@ -107,7 +107,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub P2_NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub P2_NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles P2_NumericUpDown1.ValueChanged
         Try
             PictureBox1.Invalidate()
         Catch ex As Exception
@@ -393,7 +393,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox49_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub PictureBox49_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox49.Paint
         Try
             Dim Mj3 As New Font("Arial", 9.75, FontStyle.Regular)
             Dim Mrgb3 As New SolidBrush(Color.FromName("Blue"))
@@ -422,7 +422,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox49_MouseUP(sender As Object, e As MouseEventArgs)                 '  Labelから外れた時
+    Private Sub PictureBox49_MouseUP(sender As Object, e As MouseEventArgs) Handles PictureBox49.MouseUp                 '  Labelから外れた時
         Try
             Pic49X = PictureBox49.Location.X                                                        '  PictureBoxXの位置を保存
             Pic49Y = PictureBox49.Location.Y                                                        '  PictureBoxYの位置を保存
@@ -438,7 +438,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox49_MouseMove(sender As Object, e As MouseEventArgs)        '  Labelから外れた事と無関係に初期移動する場合
+    Private Sub PictureBox49_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox49.MouseMove        '  Labelから外れた事と無関係に初期移動する場合
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 ' The cursor is mapped into form coordinates and the stored offset subtracted, so

@@ -57,7 +57,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Any change of the value redraws PictureBox1.
     ''' </summary>
-    Private Sub P3_NumericUpDown1_ValueChanged(sender As System.Object, e As System.EventArgs) '改 P3_ 'PictureBoxの透明度
+    Private Sub P3_NumericUpDown1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles P3_NumericUpDown1.ValueChanged '改 P3_ 'PictureBoxの透明度
         Try
             PictureBox1.Invalidate()
         Catch ex As System.Exception
@@ -390,7 +390,7 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox40.Paint" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox50_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox50_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox50.Paint
         Try
             'http://dobon.net/vb/dotnet/graphics/drawstring.html
             'フォントの作成
@@ -421,7 +421,7 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox40.MouseDown" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox50_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox50_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox50.MouseUp
         Try
             Pic50X = PictureBox50.Location.X
             Pic50Y = PictureBox50.Location.Y
@@ -440,7 +440,7 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox50.MouseUp" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox50_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox50_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox50.MouseMove
         Try
             'マウスボタンが押されているときだけ処理
             If e.Button = Windows.Forms.MouseButtons.Left Then

@@ -263,7 +263,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "PictureBox52_Paint"
-    Private Sub PictureBox52_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox52_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles PictureBox52.Paint
         Try
             Dim objSytle As FontStyle = FontStyle.Regular
             Dim objFont As New Font("Arial", 9.75, objSytle)
@@ -295,7 +295,7 @@ Partial Public Class Form1
 #End Region
 
 #Region " PictureBox52_MouseUp(sender As Object, e As MouseEventArgs) "
-    Private Sub PictureBox52_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox52_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox52.MouseUp
         Try
             Pic52X = PictureBox52.Location.X
             Pic52Y = PictureBox52.Location.Y
@@ -317,8 +317,23 @@ Partial Public Class Form1
     End Sub
 #End Region
 
+    Private Sub PictureBox52_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox52.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox52_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic52a})
+                PictureBox52.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox52.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
 #Region " PictureBox52_MouseMove(sender As Object, e As MouseEventArgs) "
-    Private Sub PictureBox52_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub PictureBox52_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox52.MouseMove
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 ' PictureBox52_NewSize is subtracted from the cursor position so the box keeps its

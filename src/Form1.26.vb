@@ -1,6 +1,21 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    Private Sub PictureBox4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox4_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic4a})
+                PictureBox4.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox4.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub PictureBox4_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseMove
         ' The box moves only while the left button is held.
         If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -142,7 +157,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button16_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button16_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button16.MouseClick
         Try
             Dim Dialog1 As DialogResult = ColorDialog1.ShowDialog
 

@@ -8,6 +8,21 @@ Imports System.Drawing.Printing
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    Private Sub PictureBox5_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox5_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic5a})
+                PictureBox5.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox5.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub PictureBox5_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox5.MouseMove
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             Try
@@ -27,7 +42,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub My_Button1_MouseClick1(sender As Object, e As MouseEventArgs)
+    Private Sub My_Button1_MouseClick1(sender As Object, e As MouseEventArgs) Handles My_Button1.MouseClick
         Dim Fnt As Font
         Dim FntStyl As FontStyle
         Dim FntStr, FntClr As String
@@ -141,7 +156,7 @@ Partial Public Class Form1
     ''' Some of these are swapped for a nearby known name, so that Color.FromName in the paint code
     ''' yields a visible brush. The result is approximate.
     ''' </summary>
-    Private Sub My_Button2_MouseClick1(sender As Object, e As MouseEventArgs)
+    Private Sub My_Button2_MouseClick1(sender As Object, e As MouseEventArgs) Handles My_Button2.MouseClick
         '***************************************************************************************************
         Dim res As DialogResult
         Try
@@ -262,7 +277,7 @@ Partial Public Class Form1
     ''' Same as My_Button2, but for the outline colour in My_TextBox9. The outline branch of
     ''' PictureBox32_Paint uses this colour.
     ''' </summary>
-    Private Sub My_Button3_MouseClick1(sender As Object, e As MouseEventArgs)
+    Private Sub My_Button3_MouseClick1(sender As Object, e As MouseEventArgs) Handles My_Button3.MouseClick
         '***************************************************************************************************
         Dim res As DialogResult
         Try
@@ -494,7 +509,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub MyT_TextBox1_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub MyT_TextBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles MyT_TextBox1.KeyUp
         '***************************************************************************************************
         PictureBox5.Invalidate()
     End Sub
@@ -638,6 +653,17 @@ Partial Public Class Form1
         End Try
     End Sub
 
+
+    Private Sub PictureBox32_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox32.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox32_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox32.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
 
     Private Sub PictureBox32_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox32.MouseMove
         '***************************************************************************************************

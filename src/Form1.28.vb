@@ -123,6 +123,20 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox6.Paint" & Chr(13) & Chr(10) & "Error:" & ex.Message)
         End Try
     End Sub
+    Private Sub PictureBox6_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox6.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox6_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic6a})
+                PictureBox6.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox6.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
     Private Sub PictureBox6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox6.MouseMove
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             Try
@@ -168,7 +182,7 @@ Partial Public Class Form1
     ''' Seeds a FontDialog with the current settings. The picked font is written back as the strings
     ''' PictureBox6_Paint parses: name, size, and "True"/"False" for each style.
     ''' </summary>
-    Private Sub Button15_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button15_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button15.MouseClick
         Try
             Dim fd As FontDialog
             Dim upparafon As Font
@@ -260,7 +274,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles Button15.MouseClick" & Chr(13) & Chr(10) & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub Button17_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button17_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button17.MouseClick
         Try
             ' ColorDialog1 is shared with Button34, so it opens on the last colour chosen with
             ' either button.

@@ -266,6 +266,20 @@ Partial Public Class Form1
             MessageBox.Show("Private Sub Pic10a_Click" & vbCrLf & "Error:" + ex.Message)
         End Try
     End Sub
+    Private Sub PictureBox10_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox10.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox10_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic10a})
+                PictureBox10.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox10.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
     Private Sub PictureBox10_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
         PictureBox10.MouseMove
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
@@ -281,6 +295,16 @@ Partial Public Class Form1
                 MessageBox.Show("Handles PictureBox10.MouseMove" & vbCrLf & "Error:" + ex.Message)
             End Try
         End If
+    End Sub
+    Private Sub PictureBox11_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox11.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox11_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox11.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
     Private Sub PictureBox11_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
         PictureBox11.MouseMove

@@ -306,11 +306,11 @@ Partial Public Class Form1
         TextBox8.SelectAll()
     End Sub
 
-    Private Sub TextBox4_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox4_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox4.KeyUp
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox4_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox4_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles TextBox4.MouseClick
         TextBox4.SelectAll()
     End Sub
 

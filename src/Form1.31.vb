@@ -130,6 +130,21 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub PictureBox12_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox12.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox12_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic12a})
+                PictureBox12.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox12.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Drags the box only while the left button is held. Hovering or other buttons do nothing.
     ''' </summary>
@@ -146,6 +161,17 @@ Partial Public Class Form1
                 MessageBox.Show("andles PictureBox12.MouseMove" & vbCrLf & "Error:" & ex.Message)
             End Try
         End If
+    End Sub
+
+    Private Sub PictureBox13_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox13.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox13_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox13.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
 
     ''' <summary>
@@ -346,6 +372,21 @@ Partial Public Class Form1
     End Sub
 
 
+    Private Sub PictureBox14_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox14.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox14_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic14a})
+                PictureBox14.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox14.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Drags PictureBox14. The Pic14X/Pic14Y values it records are the ones PictureBox15's paint
     ''' uses to place itself.
@@ -360,6 +401,17 @@ Partial Public Class Form1
                 MessageBox.Show("Handles PictureBox14.MouseMove" & vbCrLf & "Error:" & ex.Message)
             End Try
         End If
+    End Sub
+
+    Private Sub PictureBox15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox15.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox15_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox15.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
 
     Private Sub PictureBox15_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox15.MouseMove

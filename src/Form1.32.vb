@@ -3,6 +3,21 @@ Imports System.Drawing.Text
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    Private Sub PictureBox16_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox16.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox16_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic16a})
+                PictureBox16.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox16.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub PictureBox16_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox16.MouseMove
         ' Only a left-button drag moves the box; plain hover moves are ignored.
         If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -17,6 +32,16 @@ Partial Public Class Form1
                 MessageBox.Show("Handles PictureBox16.MouseMove" + vbNewLine + "Error:" + ex.Message)
             End Try
         End If
+    End Sub
+    Private Sub PictureBox17_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox17.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox17_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox17.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
     Private Sub PictureBox17_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox17.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -34,7 +59,7 @@ Partial Public Class Form1
     ''' Draws TextBox110 in PictureBox20 with the shared style, links PictureBox21 to it, then
     ''' resizes the box to fit the text.
     ''' </summary>
-    Private Sub PictureBox20_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox20_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox20.Paint
         Try
 
             ' Record this box's position before placing its partner relative to it.
@@ -160,7 +185,7 @@ Partial Public Class Form1
     ''' Same steps as PictureBox20_Paint for TextBox4, with PictureBox20 placed relative to this
     ''' box.
     ''' </summary>
-    Private Sub PictureBox21_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox21_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox21.Paint
         Try
             If CheckBox17.Checked = False Then
 
@@ -249,7 +274,21 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox21.Paint" + vbNewLine + "Error:" + ex.Message)
         End Try
     End Sub
-    Private Sub PictureBox20_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox20_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox20.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox20_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic20a})
+                PictureBox20.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox20.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox20_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox20.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
                 CType(sender, PictureBox).Location = Me.PointToClient(Cursor.Position) - PictureBox20_NewSize
@@ -260,7 +299,7 @@ Partial Public Class Form1
             End Try
         End If
     End Sub
-    Private Sub PictureBox21_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox21_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox21.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
                 CType(sender, PictureBox).Location = Me.PointToClient(Cursor.Position) - PictureBox21_NewSize
@@ -448,6 +487,20 @@ Partial Public Class Form1
             MessageBox.Show("Handles PictureBox23.Paint" + vbNewLine + "Error:" + ex.Message)
         End Try
     End Sub
+    Private Sub PictureBox22_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox22.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox22_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic22a})
+                PictureBox22.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox22.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
     Private Sub PictureBox22_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox22.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
@@ -458,6 +511,16 @@ Partial Public Class Form1
                 MessageBox.Show("Handles PictureBox22.MouseMove" + vbNewLine + "Error:" + ex.Message)
             End Try
         End If
+    End Sub
+    Private Sub PictureBox23_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox23.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox23_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox23.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
     Private Sub PictureBox23_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox23.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then

@@ -217,6 +217,21 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub PictureBox24_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox24.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox24_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic24a})
+                PictureBox24.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox24.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub PictureBox24_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox24.MouseMove
         ' Dragging only follows the left button. The new location is the cursor in form client
         ' coordinates minus the offset size, which matches the box's own coordinates only while
@@ -231,6 +246,21 @@ Partial Public Class Form1
                 MessageBox.Show("Handles PictureBox24.MouseMove" & vbCrLf & "Error:" & ex.Message)
             End Try
         End If
+    End Sub
+
+    Private Sub PictureBox25_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox25.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox25_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic25a})
+                PictureBox25.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox25.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
 
     Private Sub PictureBox25_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox25.MouseMove

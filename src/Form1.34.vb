@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Pick a colour. The box shows it as its background and holds its name as text
     ''' </summary>
-    Private Sub Button71_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button71_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Button71.MouseClick
         Try
             Dim result As DialogResult = ColorDialog1.ShowDialog()
             If result = DialogResult.OK Then
@@ -95,7 +95,7 @@ Partial Public Class Form1
     ''' Shadow on shows the shadow spinners 3/4 and Button71, shadow off shows position spinners 1/2
     ''' and Button55, so only one set is ever visible
     ''' </summary>
-    Private Sub Rem_CheckBox2_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Rem_CheckBox2_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Rem_CheckBox2.MouseClick
         Try
             If Rem_CheckBox2.Checked = True Then
                 Rem_NumericUpDown3.Visible = True
@@ -135,12 +135,12 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Rem_NumericUpDown3_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub Rem_NumericUpDown3_ValueChanged(sender As Object, e As EventArgs) Handles Rem_NumericUpDown3.ValueChanged
         PictureBox24.Invalidate()
         PictureBox25.Invalidate()
     End Sub
 
-    Private Sub Rem_NumericUpDown4_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub Rem_NumericUpDown4_ValueChanged(sender As Object, e As EventArgs) Handles Rem_NumericUpDown4.ValueChanged
         PictureBox24.Invalidate()
         PictureBox25.Invalidate()
     End Sub
@@ -152,10 +152,10 @@ Partial Public Class Form1
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox15_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox15_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox15.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox15_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TextBox15_MouseClick(sender As Object, e As MouseEventArgs) Handles TextBox15.MouseClick
         Me.TextBox15.SelectAll()
     End Sub
 #End Region
@@ -352,7 +352,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Keep the marker within the card, draw a red R in it and repaint the card
     ''' </summary>
-    Private Sub PictureBox51_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox51_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles PictureBox51.Paint
         Try
             'Draw the R by the QSL Card
             Pic51X = PictureBox51.Location.X
@@ -414,7 +414,21 @@ Partial Public Class Form1
 #End Region
 
 #Region "PictureBox51 Mouse"
-    Private Sub PictureBox51_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox51_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox51.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox51_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic51a})
+                PictureBox51.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox51.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+    Private Sub PictureBox51_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox51.MouseMove
         ' Only a left-button drag moves the marker
         If e.Button <> Windows.Forms.MouseButtons.Left Then Return
         Try
@@ -428,7 +442,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub PictureBox51_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox51_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox51.MouseUp
         ' Record the final drop position for later paints
         Pic51X = PictureBox51.Location.X
         Pic51Y = PictureBox51.Location.Y

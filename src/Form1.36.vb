@@ -5,7 +5,7 @@ Partial Public Class Form1
 
 
     'Current Hop Microwave System
-    Private Sub CheckBox2_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub CheckBox2_MouseClick(sender As Object, e As MouseEventArgs) Handles CheckBox2.MouseClick
 
         Try
 
@@ -163,7 +163,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Rig_CheckBox2_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub Rig_CheckBox2_MouseClick(sender As Object, e As MouseEventArgs) Handles Rig_CheckBox2.MouseClick
         Try
             ' Only one position pair is visible at a time: either up-downs 1 and 2 with Button59,
             ' or up-downs 3 and 4 with Button69.
@@ -357,15 +357,15 @@ Partial Public Class Form1
         PictureBox27.Invalidate()
 
     End Sub
-    Private Sub Rig_NumericUpDown3_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub Rig_NumericUpDown3_ValueChanged(sender As Object, e As EventArgs) Handles Rig_NumericUpDown3.ValueChanged
         PictureBox26.Invalidate()
         PictureBox27.Invalidate()
     End Sub
-    Private Sub Rig_NumericUpDown4_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub Rig_NumericUpDown4_ValueChanged(sender As Object, e As EventArgs) Handles Rig_NumericUpDown4.ValueChanged
         PictureBox26.Invalidate()
         PictureBox27.Invalidate()
     End Sub
-    Private Sub TabControl4_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub TabControl4_MouseClick(sender As Object, e As MouseEventArgs) Handles TabControl4.MouseClick
         Try
 
             'TabPage67 - MW images
@@ -522,16 +522,16 @@ Partial Public Class Form1
     Private Sub TextBox114_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox114.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBoxRig1_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig1_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig1.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBoxRig2_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig2_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig2.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBoxRig3_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig3_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig3.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBoxRig4_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub TextBoxRig4_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBoxRig4.KeyUp
         PictureBox1.Invalidate()
     End Sub
 

@@ -150,7 +150,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox53_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox53_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles PictureBox53.Paint
         Try
             Pic53X = PictureBox53.Location.X
             Pic53Y = PictureBox53.Location.Y
@@ -212,7 +212,22 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox53_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PictureBox53_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox53.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox53_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic53a})
+                PictureBox53.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox53.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub PictureBox53_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox53.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
 
@@ -231,7 +246,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub PictureBox53_MouseUp(sender As Object, e As System.EventArgs)
+    Private Sub PictureBox53_MouseUp(sender As Object, e As System.EventArgs) Handles PictureBox53.MouseUp
 
         Pic53X = PictureBox53.Location.X
         Pic53Y = PictureBox53.Location.Y

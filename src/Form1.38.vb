@@ -31,7 +31,7 @@ Partial Public Class Form1
             MessageBox.Show("Handles Qth_CheckBox1.MouseClick" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
-    Private Sub CheckBox3_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CheckBox3_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles CheckBox3.MouseClick
         Try
             Dim str11 As String
             str11 = CheckBox3.Checked
@@ -130,7 +130,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CheckBox10_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub CheckBox10_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles CheckBox10.MouseClick
         If CheckBox10.Checked = True Then
             PictureBox36.Visible = True
             PictureBox36.Invalidate()
@@ -325,6 +325,17 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub PictureBox33_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox33.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox33_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox33.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Dragging happens only while the left button is held; the cached Pic33X and Pic33Y follow
     ''' each move.
@@ -351,6 +362,17 @@ Partial Public Class Form1
         Pic33X = PictureBox33.Location.X
         Pic33Y = PictureBox33.Location.Y
         PictureBox33.Location = New Point(Pic33X, Pic33Y)
+    End Sub
+
+    Private Sub PictureBox36_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox36.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox36_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox36.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
 
     Private Sub PictureBox36_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox36.MouseMove
@@ -405,7 +427,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Blocks the UI thread for THW_Get_CALL milliseconds (100) before PictureBox1 is repainted.
     ''' </summary>
-    Private Sub TabControl5_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TabControl5_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TabControl5.MouseClick
         Thread.Sleep(THW_Get_CALL)
         PictureBox1.Invalidate()
     End Sub
@@ -415,16 +437,16 @@ Partial Public Class Form1
     Private Sub TextBox116_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox116.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox54_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox54_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox54.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox55_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox55_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox55.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox56_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox56_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox56.KeyUp
         PictureBox1.Invalidate()
     End Sub
-    Private Sub TextBox57_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox57_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox57.KeyUp
         PictureBox1.Invalidate()
     End Sub
     Private Sub TextBox12_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox12.KeyUp

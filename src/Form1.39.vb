@@ -101,6 +101,17 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub PictureBox30_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox30.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox30_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox30.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub PictureBox30_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox30.MouseMove
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -115,6 +126,17 @@ Partial Public Class Form1
             End If
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox30.MouseMove" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub PictureBox31_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox31.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox31_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox31.MouseDown" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
 
@@ -312,6 +334,17 @@ Partial Public Class Form1
     End Sub
 
 
+    Private Sub PictureBox34_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox34.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox34_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox34.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub PictureBox34_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox34.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
@@ -324,6 +357,17 @@ Partial Public Class Form1
                 MessageBox.Show("Handles PictureBox34.MouseMove" & vbCrLf & "Error:" & ex.Message)
             End Try
         End If
+    End Sub
+
+    Private Sub PictureBox35_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox35.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox35_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+        Catch ex As Exception
+            MessageBox.Show("PictureBox35.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
     End Sub
 
     Private Sub PictureBox35_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox35.MouseMove
@@ -340,7 +384,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Jcc_CheckBox1_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Jcc_CheckBox1_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles Jcc_CheckBox1.MouseClick
         Try
             Dim ChkTx2 As String = Jcc_CheckBox1.Checked
             If ChkTx2 = "" Then
@@ -365,22 +409,22 @@ Partial Public Class Form1
 
 #Region "  GL  "
 
-    Private Sub TextBox26_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox26_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox26.KeyUp
         PictureBox1.Invalidate()
     End Sub
 
     ''' <summary>
     ''' Selecting all on click lets a new code typed in replace the old one whole.
     ''' </summary>
-    Private Sub TextBox26_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox26_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles TextBox26.MouseClick
         TextBox26.SelectAll()
     End Sub
 
-    Private Sub TextBox33_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox33_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox33.KeyUp
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox33_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox33_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles TextBox33.MouseClick
         TextBox33.SelectAll()
     End Sub
 
@@ -471,7 +515,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub GL_CheckBox1_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub GL_CheckBox1_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles GL_CheckBox1.MouseClick
         Try
             Dim ChkTx4 As String = GL_CheckBox1.Checked
             If ChkTx4 = "" Then
@@ -493,11 +537,11 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub TextBox27_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox27_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox27.KeyUp
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub TextBox27_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox27_MouseClick(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles TextBox27.MouseClick
         TextBox27.SelectAll()
     End Sub
 

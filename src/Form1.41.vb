@@ -70,6 +70,21 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub PictureBox47_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox47.MouseDown
+        Try
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                PictureBox47_NewSize = New Size(e.X, e.Y)
+            End If
+            ContextMenuStrip1.Items.Clear()
+            If e.Button = Windows.Forms.MouseButtons.Right Then
+                ContextMenuStrip1.Items.AddRange(New ToolStripItem() {Pic47a})
+                PictureBox47.ContextMenuStrip = ContextMenuStrip1
+            End If
+        Catch ex As Exception
+            MessageBox.Show("PictureBox47.MouseDown" & vbCrLf & "Error:" & ex.Message)
+        End Try
+    End Sub
+
     Private Sub PictureBox47_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox47.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' The box moves so that the cursor stays PictureBox47_NewSize away from the box's
@@ -352,7 +367,7 @@ Partial Public Class Form1
     ''' TextBox10 into the new unit. The label changes first, so the shown value is always in the
     ''' unit the button now reads.
     ''' </summary>
-    Private Sub Button14_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Button14_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button14.MouseClick
         Try
             If Button14.Text = "M" Then
                 Button14.Text = "K"

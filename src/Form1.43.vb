@@ -5,7 +5,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' The timer is disabled first, so each Enabled = True produces exactly one layout pass.
     ''' </summary>
-    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         Timer4.Enabled = False
 
         Try
