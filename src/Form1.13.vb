@@ -221,9 +221,10 @@ Partial Public Class Form1
                 Me.NumericUpDown1.Location = New Point(528, 1)   'NumericUpDown1再配置
                 Me.Button4.Location = New Point(563, 1)   'ReLoad ボタン再配置
                 If CheckBox13.Checked = True Then
-                    ' LoadAsync returns before the image has loaded. Clearing the other picture
-                    ' box leaves only one card image shown.
-                    Me.PictureBox18.LoadAsync(MyPath_exe + "\YokoQSLp.jpg")
+                    ' Loaded at once: under Mono a LoadAsync while the caller's own LoadAsync of
+                    ' this box is still running throws. Clearing the other picture box leaves only
+                    ' one card image shown.
+                    Me.PictureBox18.Load((MyPath_exe + "\YokoQSLp.jpg").Replace("\", "/"))
                     Me.PictureBox19.Image = Nothing
                 End If
                 CheckBox14.Checked = False
@@ -243,7 +244,7 @@ Partial Public Class Form1
                 Me.NumericUpDown1.Location = New Point(342, 1)   'NumericUpDown1再配置
                 Me.Button4.Location = New Point(378, 1)   'ReLoad ボタン再配置
                 If CheckBox14.Checked = True Then
-                    Me.PictureBox19.LoadAsync(MyPath_exe + "\TateQSLp.jpg")
+                    Me.PictureBox19.Load((MyPath_exe + "\TateQSLp.jpg").Replace("\", "/"))
                     Me.PictureBox18.Image = Nothing
                 End If
                 CheckBox13.Checked = False
