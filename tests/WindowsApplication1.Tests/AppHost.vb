@@ -9,6 +9,8 @@ Imports System.Threading
 Public Module AppHost
     Private marshal As Control
     Public ReadOnly Shown As New List(Of String)
+    ''' <summary>Set by a test to answer a modal box or dialog itself; True when it did.</summary>
+    Public Answer As Func(Of Form, Boolean)
 
     Private Sub Start()
         If marshal IsNot Nothing Then Exit Sub
@@ -36,6 +38,7 @@ Public Module AppHost
                 SyncLock Shown
                     Shown.Add(f.Text & "|" & String.Join("|", texts))
                 End SyncLock
+                If Answer IsNot Nothing AndAlso Answer(f) Then Continue For
                 f.DialogResult = DialogResult.Cancel
                 f.Close()
             End If
