@@ -2,8 +2,8 @@ Imports System.Drawing.Printing
 
 ''' <summary>
 ''' "QSL CH / Print": shows the card with the two mail texts and prints it on a postcard.
-''' Form1.TextBox222 says where the card comes from: "QSLp_Paste" (the composed card on the
-''' clipboard) or "List1_Click" (a sent card, in Form1.PictureBox46).
+''' Form1.TextBox222 says where the card comes from: "QSLp_Paste" (the composed card) or
+''' "List1_Click" (a sent card).
 ''' </summary>
 Public Class Form3
 
@@ -12,14 +12,19 @@ Public Class Form3
         Me.Top = Form1.TextBox176.Text
     End Sub
 
-    ''' <summary>Show() on an open Form3 brings no Load, so the card is taken on each activation.</summary>
-    Private Sub Form3_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    ''' <summary>
+    ''' Each Show(), also on an open Form3, takes a copy of the card while the caller still holds it:
+    ''' for "QSLp_Paste" the composed card in Form1.PictureBox1 (the copy the caller puts on the
+    ''' clipboard), for "List1_Click" the sent card in Form1.PictureBox46.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
         Try
-            If Form1.TextBox222.Text = "QSLp_Paste" AndAlso Clipboard.ContainsImage() Then PictureBox1.Image = Clipboard.GetImage()
-            If Form1.TextBox222.Text = "List1_Click" Then PictureBox1.Image = Form1.PictureBox46.Image
+            If value AndAlso Form1.TextBox222.Text = "QSLp_Paste" Then PictureBox1.Image = New Bitmap(Form1.PictureBox1.Image)
+            If value AndAlso Form1.TextBox222.Text = "List1_Click" Then PictureBox1.Image = New Bitmap(Form1.PictureBox46.Image)
         Catch ex As Exception
-            MessageBox.Show("Error:Form3_Activated" & vbCrLf & "Error:" & ex.Message)
+            MessageBox.Show("Error:Form3.Show" & vbCrLf & "Error:" & ex.Message)
         End Try
+        MyBase.SetVisibleCore(value)
     End Sub
 
     Private Sub Button1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseClick
