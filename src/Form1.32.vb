@@ -299,6 +299,9 @@ Partial Public Class Form1
             End Try
         End If
     End Sub
+    Private Sub PictureBox21_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox21.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox21_NewSize = New Size(e.X, e.Y)
+    End Sub
     Private Sub PictureBox21_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox21.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try

@@ -501,6 +501,10 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub PictureBox37_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox37.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox37_NewSize = New Size(e.X, e.Y)
+    End Sub
+
     Private Sub PictureBox37_MouseMove(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox37.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Try
