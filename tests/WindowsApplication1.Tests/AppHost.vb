@@ -104,11 +104,10 @@ Public Module Raise
         Ui(Sub() c.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {e.GetType()}, Nothing).Invoke(c, {e}))
     End Sub
 
-    ''' <summary>A left click: MouseDown, Click, MouseClick and MouseUp.</summary>
+    ''' <summary>A left click: MouseDown, Click (a CheckBox's OnClick toggles it), MouseClick and MouseUp.</summary>
     Public Sub Click(c As Control, Optional button As MouseButtons = MouseButtons.Left, Optional x As Integer = 1, Optional y As Integer = 1)
         Dim e As New MouseEventArgs(button, 1, x, y, 0)
         Fire(c, "OnMouseDown", e)
-        If TypeOf c Is CheckBox AndAlso button = MouseButtons.Left Then Ui(Sub() CType(c, CheckBox).Checked = Not CType(c, CheckBox).Checked)
         Fire(c, "OnClick", e)
         Fire(c, "OnMouseClick", e)
         Fire(c, "OnMouseUp", e)
