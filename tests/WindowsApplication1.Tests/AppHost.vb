@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' One test at a time: all share the display (StartTests lists its windows) and the clipboard.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs the program's Form1 in this process on one UI thread, as its own Main does (through the
 ''' default instance), so that Form2 and Form3 find it. Modal boxes are closed as they open and
