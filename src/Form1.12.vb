@@ -8,11 +8,9 @@ Partial Public Class Form1
     ''' <summary>
     ''' Loads a saved card layout: reads its settings, shows its five bitmaps, copies them to fixed
     ''' working files, then applies the saved control states. The old image of PictureBox1 is
-    ''' disposed before anything else, so a new one must be assigned by the first Try below.
+    ''' disposed only once the new card bitmap is open, so a missing one leaves the card drawable.
     ''' </summary>
     Private Sub QSLp_LOAD_A()
-
-        PictureBox1.Image.Dispose()
 
         ' Both settings readers run before any bitmap is opened and before QSLp_LOAD_ini_SET,
         ' which reads the checkbox states and WakuABC.
@@ -33,6 +31,7 @@ Partial Public Class Form1
             ' missing card1T.bmp leaves PictureBox3, PictureBox40 and PictureBox42 with their
             ' earlier images.
             Dim MyFileStream1 As New FileStream(MyPath_exe & "\QSLp\" & NametxtQ & "M.bmp", FileMode.Open)
+            PictureBox1.Image.Dispose()
             PictureBox1.Image = Image.FromStream(MyFileStream1)
             MyFileStream1.Close()
 

@@ -4,6 +4,17 @@ Imports System.IO
 Public Class LayoutTests
     Private Shared ReadOnly Here As String = AppDomain.CurrentDomain.BaseDirectory
 
+    ''' <summary>
+    ''' An exception on the UI thread fails the test. Left alone, Mono closes the form, and the
+    ''' program's FormClosing ends the process with exit code 0.
+    ''' </summary>
+    Public Sub New()
+        AddHandler Application.ThreadException, Sub(s, e)
+                                                    Console.Error.WriteLine(e.Exception)
+                                                    Environment.Exit(1)
+                                                End Sub
+    End Sub
+
     ''' <summary>Answers Mono's file dialog with this file name, and a Yes/No box with Yes.</summary>
     Private Shared Function Answering(name As String) As Func(Of Form, Boolean)
         Return Function(d)
@@ -105,6 +116,10 @@ Public Class LayoutTests
     Public Sub ANamedLayoutIsSavedWithItsBitmapsAndLoadedBack()
         If InOwnFolder(Me) Then Return
         Dim f = AppHost.Main()
+        Dim card As Integer = Ui(Function() Member(f, "PictureBox1").Image.Width)
+        Raise.Click(Member(f, "Button5"))
+        Pump(500)
+        Assert.Equal(card, Ui(Function() Member(f, "PictureBox1").Image.Width))
         Using b As New Bitmap(7, 5)
             b.Save(Path.Combine(Here, "1010pT.bmp"), Imaging.ImageFormat.Bmp)
         End Using
