@@ -56,7 +56,8 @@ Public Module Isolated
             code = 1
         End Try
         Console.WriteLine(String.Join(vbLf, AppHost.Shown))
-        Environment.Exit(code)
+        ' Ended from the UI thread: Mono aborts or hangs when it exits while that thread paints.
+        Ui(Sub() Environment.Exit(code))
         Return code
     End Function
 End Module
