@@ -458,7 +458,7 @@ Partial Public Class Form1
 
             ' Path is assigned after events are enabled. Assigning a new Path to a running watcher
             ' restarts it on that folder.
-            FileWatcher.Path = MyPath_exe & "\QSLpSave"
+            FileWatcher.Path = (MyPath_exe & "\QSLpSave").Replace("\", "/")
 
             '--------------------  listBox スクロールバー 表示
             With ListBox1
