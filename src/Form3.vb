@@ -15,16 +15,17 @@ Public Class Form3
     ''' <summary>
     ''' Each Show(), also on an open Form3, takes a copy of the card while the caller still holds it:
     ''' for "QSLp_Paste" the composed card in Form1.PictureBox1 (the copy the caller puts on the
-    ''' clipboard), for "List1_Click" the sent card in Form1.PictureBox46.
+    ''' clipboard), for "List1_Click" the sent card in Form1.PictureBox46. (Not in SetVisibleCore:
+    ''' Mono calls that only when Visible changes, not on Show() of an open form.)
     ''' </summary>
-    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+    Public Shadows Sub Show()
         Try
-            If value AndAlso Form1.TextBox222.Text = "QSLp_Paste" Then PictureBox1.Image = New Bitmap(Form1.PictureBox1.Image)
-            If value AndAlso Form1.TextBox222.Text = "List1_Click" Then PictureBox1.Image = New Bitmap(Form1.PictureBox46.Image)
+            If Form1.TextBox222.Text = "QSLp_Paste" Then PictureBox1.Image = New Bitmap(Form1.PictureBox1.Image)
+            If Form1.TextBox222.Text = "List1_Click" Then PictureBox1.Image = New Bitmap(Form1.PictureBox46.Image)
         Catch ex As Exception
             MessageBox.Show("Error:Form3.Show" & vbCrLf & "Error:" & ex.Message)
         End Try
-        MyBase.SetVisibleCore(value)
+        MyBase.Show()
     End Sub
 
     Private Sub Button1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button1.MouseClick

@@ -44,19 +44,23 @@ Public Class CheckPrintTests
     Public Sub ClickOnASentCardShowsIt()
         If InOwnFolder(Me) Then Return
         Dim f = AppHost.Main()
-        Using sent As New Bitmap(120, 80)
-            Graphics.FromImage(sent).Clear(Color.Red)
-            sent.Save(Path.Combine("QSLpSave", "JA1XYZ_sent.png"), Imaging.ImageFormat.Png)
-        End Using
         Dim list As ListBox = Member(f, "ListBox1")
-        For i = 1 To 50
-            Pump(100)
-            If Ui(Function() list.Items.Contains("JA1XYZ_sent.png")) Then Exit For
+        ' One sent card after another: the open Form3 shows each in turn.
+        For Each c In {Color.Red, Color.Blue}
+            Dim name = c.Name & "_sent.png"
+            Using sent As New Bitmap(120, 80)
+                Graphics.FromImage(sent).Clear(c)
+                sent.Save(Path.Combine("QSLpSave", name), Imaging.ImageFormat.Png)
+            End Using
+            For i = 1 To 50
+                Pump(100)
+                If Ui(Function() list.Items.Contains(name)) Then Exit For
+            Next
+            Ui(Sub() list.SelectedItem = name)
+            Click(list)
+            Dim card As Image = Member(DefaultForm("Form3"), "PictureBox1").Image
+            Assert.Equal(File.ReadAllBytes(Path.Combine("QSLpSave", name)), Png(card))
         Next
-        Ui(Sub() list.SelectedItem = "JA1XYZ_sent.png")
-        Click(list)
-        Dim card As Image = Member(DefaultForm("Form3"), "PictureBox1").Image
-        Assert.Equal(File.ReadAllBytes(Path.Combine("QSLpSave", "JA1XYZ_sent.png")), Png(card))
     End Sub
 
     <Fact>
