@@ -20,7 +20,7 @@ Partial Public Class Form1
 
             ' All working paths derive from MyPath, so these must be set before any folder or file
             ' step below.
-            MyPath_JARL = MyPath & "\JARL_CALL"
+            MyPath_JARL = MyPath & "/JARL_CALL"
             MyPath_exe = MyPath        '*.exe, QSLp_Default, Setup
             MyPath_BMP = MyPath & "\QSLpBMP"
 
