@@ -25,6 +25,12 @@ Public Module AppHost
                                 Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
                                 AddHandler closer.Tick, AddressOf CloseModals
                                 closer.Start()
+                                ' Left alone, Mono closes the form on such an exception, and the
+                                ' program's FormClosing ends the process with exit code 0.
+                                AddHandler Application.ThreadException, Sub(s, e)
+                                                                            Console.Error.WriteLine(e.Exception)
+                                                                            Environment.Exit(1)
+                                                                        End Sub
                                 ready.Set()
                                 Application.Run()
                             End Sub)

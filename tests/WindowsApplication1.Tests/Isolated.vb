@@ -30,7 +30,14 @@ Public Module Isolated
     Public Function InOwnFolder(test As Object, <CallerMemberName> Optional name As String = "") As Boolean
         If inCopy Then Return False
         Dim dir = FreshFolder()
-        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(dir, "WindowsApplication1.Tests.exe") & """ " & test.GetType().FullName & " " & name) With {
+        RunCopy(dir, test.GetType(), name)
+        Directory.Delete(dir, True)
+        Return True
+    End Function
+
+    ''' <summary>Runs one test method as the program in the folder dir, and fails if it fails there.</summary>
+    Public Sub RunCopy(dir As String, test As Type, name As String)
+        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(dir, "WindowsApplication1.Tests.exe") & """ " & test.FullName & " " & name) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = dir}
         start.EnvironmentVariables("QSLP_TEST_COPY") = "1"
         start.EnvironmentVariables("MONO_IOMAP") = "all"
@@ -41,9 +48,7 @@ Public Module Isolated
             If Not ended Then p.Kill()
             Assert.True(ended AndAlso p.ExitCode = 0, name & " failed in " & dir & ":" & vbLf & out.Result & vbLf & err.Result)
         End Using
-        Directory.Delete(dir, True)
-        Return True
-    End Function
+    End Sub
 
     ''' <summary>Entry point of the copy: runs one test method, exit code 0 when it passes.</summary>
     Public Function Main(args() As String) As Integer

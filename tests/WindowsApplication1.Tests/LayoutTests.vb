@@ -4,17 +4,6 @@ Imports System.IO
 Public Class LayoutTests
     Private Shared ReadOnly Here As String = AppDomain.CurrentDomain.BaseDirectory
 
-    ''' <summary>
-    ''' An exception on the UI thread fails the test. Left alone, Mono closes the form, and the
-    ''' program's FormClosing ends the process with exit code 0.
-    ''' </summary>
-    Public Sub New()
-        AddHandler Application.ThreadException, Sub(s, e)
-                                                    Console.Error.WriteLine(e.Exception)
-                                                    Environment.Exit(1)
-                                                End Sub
-    End Sub
-
     ''' <summary>Answers Mono's file dialog with this file name, and a Yes/No box with Yes.</summary>
     Private Shared Function Answering(name As String) As Func(Of Form, Boolean)
         Return Function(d)
@@ -38,26 +27,11 @@ Public Class LayoutTests
         Next
     End Sub
 
-    ''' <summary>
-    ''' Runs a method of this class as the program, in its own process, in the folder dir, which
-    ''' stays: closing the program ends its process (End), and starting again needs a new one.
-    ''' </summary>
-    Private Sub RunIn(dir As String, method As String)
-        Dim start As New ProcessStartInfo("mono", "WindowsApplication1.Tests.exe " & Me.GetType().FullName & " " & method) With {
-            .UseShellExecute = False, .WorkingDirectory = dir, .RedirectStandardError = True}
-        start.EnvironmentVariables("QSLP_TEST_COPY") = "1"
-        start.EnvironmentVariables("MONO_IOMAP") = "all"
-        Using p = Process.Start(start)
-            Dim err = p.StandardError.ReadToEndAsync()
-            Assert.True(p.WaitForExit(180000) AndAlso p.ExitCode = 0, method & ": " & err.Result)
-        End Using
-    End Sub
-
     <Fact>
     Public Sub SaveSetKeepsTheLayoutForTheNextStart()
         Dim dir = FreshFolder()
-        RunIn(dir, NameOf(ChangeAndSaveSet))
-        RunIn(dir, NameOf(StartAgain))
+        RunCopy(dir, Me.GetType(), NameOf(ChangeAndSaveSet))
+        RunCopy(dir, Me.GetType(), NameOf(StartAgain))
         Directory.Delete(dir, True)
     End Sub
 
@@ -96,7 +70,7 @@ Public Class LayoutTests
             File.WriteAllText(Path.Combine(sent, age & ".jpg"), "")
             File.SetLastWriteTime(Path.Combine(sent, age & ".jpg"), Date.Now.AddDays(-age))
         Next
-        RunIn(dir, NameOf(ChangeAndClose))
+        RunCopy(dir, Me.GetType(), NameOf(ChangeAndClose))
         Assert.Equal({Path.Combine(sent, "10.jpg")}, Directory.GetFiles(sent))
         Assert.Contains("Conf_A=4", File.ReadAllLines(Path.Combine(dir, "1010p.QSLp")))
         Assert.Contains("QSLpSaveMAX=10", File.ReadAllLines(Path.Combine(dir, "0928-1010p.ini")))
