@@ -477,9 +477,10 @@ Partial Public Class Form1
             End If
 
             ' ProcessName carries no extension, hence FileNameA from GetFileNameWithoutExtension.
-            ' The comparison is case-sensitive.
+            ' The comparison is case-sensitive. Mono runs a .exe in a process named mono-sgen;
+            ' only its modules name the exe.
             For Each myProcess In Process.GetProcesses
-                If myProcess.ProcessName = FileNameA Then
+                If myProcess.ProcessName = FileNameA OrElse myProcess.ProcessName Like "mono*" AndAlso myProcess.Modules.Cast(Of ProcessModule).Any(Function(m) m.ModuleName = FileNameB) Then
                     HamlogOnOff = "ON"
                 Else
 

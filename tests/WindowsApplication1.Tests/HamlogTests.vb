@@ -1,0 +1,22 @@
+Imports System.IO
+
+''' <summary>Jobs 15 (receiving half) and 17: the exchange with Turbo HAMLOG/Win.</summary>
+Public Class HamlogTests
+    <Fact>
+    Public Sub StartHamlogStartsItOnceAndThenSaysItRuns()
+        If InOwnFolder(Me) Then Return
+        Dim f = AppHost.Main(), box As TextBox = Member(f, "TextBox25"), before = Process.GetProcesses().Select(Function(p) p.Id).ToList()
+        Click(Member(f, "Button1"))
+        Assert.Contains("アドレスを記入", String.Join("", Shown))
+        Ui(Sub() box.Text = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Hamlogw.exe"))
+        Click(Member(f, "Button1"))
+        Pump(3000)
+        Click(Member(f, "Button1"))
+        Pump(500)
+        ' The stand-in (stubs/Hamlogw) runs under mono, once.
+        Dim started = Process.GetProcesses().Where(Function(p) Not before.Contains(p.Id) AndAlso p.Modules.Cast(Of ProcessModule).Any(Function(m) m.ModuleName = "Hamlogw.exe")).ToList()
+        started.ForEach(Sub(p) p.Kill())
+        Assert.Single(started)
+        Assert.Contains("すでに起動されています", Shown.Last())
+    End Sub
+End Class
