@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' One test at a time: all share the display (StartTests lists its windows) and the clipboard.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs the program's Form1 in this process on one UI thread, as its own Main does (through the
 ''' default instance), so that Form2 and Form3 find it. Modal boxes are closed as they open and
@@ -104,11 +107,10 @@ Public Module Raise
         Ui(Sub() c.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {e.GetType()}, Nothing).Invoke(c, {e}))
     End Sub
 
-    ''' <summary>A left click: MouseDown, Click, MouseClick and MouseUp.</summary>
+    ''' <summary>A left click: MouseDown, Click (a CheckBox's OnClick toggles it), MouseClick and MouseUp.</summary>
     Public Sub Click(c As Control, Optional button As MouseButtons = MouseButtons.Left, Optional x As Integer = 1, Optional y As Integer = 1)
         Dim e As New MouseEventArgs(button, 1, x, y, 0)
         Fire(c, "OnMouseDown", e)
-        If TypeOf c Is CheckBox AndAlso button = MouseButtons.Left Then Ui(Sub() CType(c, CheckBox).Checked = Not CType(c, CheckBox).Checked)
         Fire(c, "OnClick", e)
         Fire(c, "OnMouseClick", e)
         Fire(c, "OnMouseUp", e)
