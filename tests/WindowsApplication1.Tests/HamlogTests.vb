@@ -19,4 +19,15 @@ Public Class HamlogTests
         Assert.Single(started)
         Assert.Contains("すでに起動されています", Shown.Last())
     End Sub
+
+    <Fact>
+    Public Sub CopyDataMessagePutsItsTextInTextBox19()
+        If InOwnFolder(Me) Then Return
+        Dim f = AppHost.Main(), text = "JA1ABC" & vbCrLf & "2024/05/01" & vbCrLf & "東京都港区" & vbCrLf
+        Dim data As New WindowsApplication1.Form1.COPYDATASTRUCT With {.dwData = 118, .lpData = text}
+        Dim p = Runtime.InteropServices.Marshal.AllocHGlobal(64)
+        Runtime.InteropServices.Marshal.StructureToPtr(data, p, False)
+        CallMember(f, "WndProc", Message.Create(Ui(Function() f.Handle), 74, IntPtr.Zero, p))
+        Assert.Equal(text, CType(Member(f, "TextBox19"), TextBox).Text)
+    End Sub
 End Class
