@@ -14,11 +14,19 @@ Public Class HamlogTests
         Click(Member(f, "Button1"))
         Pump(500)
         ' The stand-in (stubs/Hamlogw) runs under mono, once.
-        Dim started = Process.GetProcesses().Where(Function(p) Not before.Contains(p.Id) AndAlso p.Modules.Cast(Of ProcessModule).Any(Function(m) m.ModuleName = "Hamlogw.exe")).ToList()
+        Dim started = Process.GetProcesses().Where(Function(p) Not before.Contains(p.Id) AndAlso StandIn(p)).ToList()
         started.ForEach(Sub(p) p.Kill())
         Assert.Single(started)
         Assert.Contains("すでに起動されています", Shown.Last())
     End Sub
+
+    Private Shared Function StandIn(p As Process) As Boolean
+        Try
+            Return p.Modules.Cast(Of ProcessModule).Any(Function(m) m.ModuleName = "Hamlogw.exe")
+        Catch ex As Exception
+            Return False ' it ended meanwhile
+        End Try
+    End Function
 
     <Fact>
     Public Sub CopyDataMessagePutsItsTextInTextBox19()
