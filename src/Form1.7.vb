@@ -457,8 +457,8 @@ Partial Public Class Form1
                 Or NotifyFilters.LastWrite
 
             ' Path is assigned after events are enabled. Assigning a new Path to a running watcher
-            ' restarts it on that folder.
-            FileWatcher.Path = MyPath_exe & "\QSLpSave"
+            ' restarts it on that folder. Mono's watcher sees nothing under a "\"-joined path.
+            FileWatcher.Path = (MyPath_exe & "\QSLpSave").Replace("\", "/")
 
             '--------------------  listBox スクロールバー 表示
             With ListBox1
