@@ -672,8 +672,8 @@ Partial Public Class Form1
             If btn = DialogResult.OK Then
                 Dim file = OpenFileDialog1.FileName
                 ' This opens the chosen file with its associated program. The filter admits any
-                ' file.
-                System.Diagnostics.Process.Start(file)
+                ' file. Mono starts no program for a document itself: xdg-open does.
+                System.Diagnostics.Process.Start("xdg-open", """" & file.Replace("\", "/") & """")
             End If
         Catch ex As System.Exception
             MessageBox.Show("Error:Button7.MouseClick" & ex.Message)
@@ -692,7 +692,7 @@ Partial Public Class Form1
             Dim btn = OpenFileDialog1.ShowDialog()
             If btn = DialogResult.OK Then
                 Dim file = OpenFileDialog1.FileName
-                System.Diagnostics.Process.Start(file)
+                System.Diagnostics.Process.Start("xdg-open", """" & file.Replace("\", "/") & """")
             End If
         Catch ex As System.Exception
             MessageBox.Show("Error:Button7.MouseClick" & ex.Message)

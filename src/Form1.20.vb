@@ -650,7 +650,7 @@ Partial Public Class Form1
 
         Try
             'ブラウザとかメーラー、ファイルなど関連付けが可能
-            System.Diagnostics.Process.Start("https://www.jarl.com/Page/Email/EmailSearch.aspx")
+            System.Diagnostics.Process.Start("xdg-open", "https://www.jarl.com/Page/Email/EmailSearch.aspx")
 
             '訪問したリンクの色を変える
             LinkLabel1.LinkVisited = True
@@ -667,7 +667,7 @@ Partial Public Class Form1
 
         Try
             'ブラウザとかメーラー、ファイルなど関連付けが可能
-            System.Diagnostics.Process.Start("http://www.qrz.com/")
+            System.Diagnostics.Process.Start("xdg-open", "http://www.qrz.com/")
 
             '訪問したリンクの色を変える
             LinkLabel2.LinkVisited = True
@@ -682,7 +682,7 @@ Partial Public Class Form1
 
         Try
             'ブラウザとかメーラー、ファイルなど関連付けが可能
-            System.Diagnostics.Process.Start("http://www.ham-station.example")
+            System.Diagnostics.Process.Start("xdg-open", "http://www.ham-station.example")
 
             '訪問したリンクの色を変える
             LinkLabel3.LinkVisited = True
@@ -697,7 +697,7 @@ Partial Public Class Form1
 
         Try
             ' A mailto: target opens the system's default mail client.
-            Process.Start("mailto:operator@ham-station.example")
+            Process.Start("xdg-open", "mailto:operator@ham-station.example")
             LinkLabel4.LinkVisited = True
         Catch ex As Exception
             MessageBox.Show("Error: LinkLabel4.LinkClicked" & ex.Message)
@@ -708,7 +708,7 @@ Partial Public Class Form1
 
         Try
             'ブラウザとかメーラー、ファイルなど関連付けが可能
-            System.Diagnostics.Process.Start("http://www.ham-station.example/New0928_1010p.html")
+            System.Diagnostics.Process.Start("xdg-open", "http://www.ham-station.example/New0928_1010p.html")
 
             '訪問したリンクの色を変える
             LinkLabel5.LinkVisited = True
