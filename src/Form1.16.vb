@@ -477,9 +477,10 @@ Partial Public Class Form1
             End If
 
             ' ProcessName carries no extension, hence FileNameA from GetFileNameWithoutExtension.
-            ' The comparison is case-sensitive.
+            ' The comparison is case-sensitive. Mono runs a .exe in a process named mono-sgen;
+            ' only its modules name the exe.
             For Each myProcess In Process.GetProcesses
-                If myProcess.ProcessName = FileNameA Then
+                If myProcess.ProcessName = FileNameA OrElse myProcess.ProcessName Like "mono*" AndAlso myProcess.Modules.Cast(Of ProcessModule).Any(Function(m) m.ModuleName = FileNameB) Then
                     HamlogOnOff = "ON"
                 Else
 
@@ -671,8 +672,8 @@ Partial Public Class Form1
             If btn = DialogResult.OK Then
                 Dim file = OpenFileDialog1.FileName
                 ' This opens the chosen file with its associated program. The filter admits any
-                ' file.
-                System.Diagnostics.Process.Start(file)
+                ' file. Mono starts no program for a document itself: xdg-open does.
+                System.Diagnostics.Process.Start("xdg-open", """" & file.Replace("\", "/") & """")
             End If
         Catch ex As System.Exception
             MessageBox.Show("Error:Button7.MouseClick" & ex.Message)
@@ -691,7 +692,7 @@ Partial Public Class Form1
             Dim btn = OpenFileDialog1.ShowDialog()
             If btn = DialogResult.OK Then
                 Dim file = OpenFileDialog1.FileName
-                System.Diagnostics.Process.Start(file)
+                System.Diagnostics.Process.Start("xdg-open", """" & file.Replace("\", "/") & """")
             End If
         Catch ex As System.Exception
             MessageBox.Show("Error:Button7.MouseClick" & ex.Message)
