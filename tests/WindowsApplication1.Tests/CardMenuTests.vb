@@ -18,19 +18,7 @@ Public Class CardMenuTests
         Using b As New Bitmap(120, 90)
             b.Save(chosen)
         End Using
-        ' Mono's OpenFileDialog is a modal form whose owner holds the file-name box and Open button.
-        ' Open is pressed after 2 s: pressed while Mono still draws the thumbnails, it deadlocks.
-        Dim ticks = 0
-        AppHost.Answer = Function(d)
-                             Const all = BindingFlags.Instance Or BindingFlags.NonPublic
-                             Dim owner = d.GetType().GetField("owner", all)?.GetValue(d)
-                             If TypeOf owner IsNot OpenFileDialog Then Return False
-                             ticks += 1
-                             If ticks < 20 Then Return True
-                             CType(GetType(FileDialog).GetField("fileNameComboBox", all).GetValue(owner), ComboBox).Text = chosen
-                             CType(GetType(FileDialog).GetField("openSaveButton", all).GetValue(owner), Button).PerformClick()
-                             Return True
-                         End Function
+        AppHost.Answer = ChooseFile(chosen)
         Ui(Sub() CardMenu(f)(0).PerformClick())
         Pump(1000)
         Assert.Equal(New Size(120, 90), Ui(Function() CType(Member(f, "PictureBox1"), PictureBox).Image.Size))

@@ -17,10 +17,7 @@ Public Class LayoutTests
                End Function
     End Function
 
-    ''' <summary>
-    ''' Raises the control's own mouse events with the left button held. Unlike Raise.Click it does
-    ''' not toggle a CheckBox itself: Mono's CheckBox.OnClick already does, as a real click does.
-    ''' </summary>
+    ''' <summary>Raises some of the control's own mouse events, with the left button held.</summary>
     Private Shared Sub Mouse(c As Object, x As Integer, y As Integer, ParamArray events() As String)
         For Each ev In events
             CallMember(c, "On" & ev, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
@@ -142,7 +139,7 @@ Public Class LayoutTests
         Dim sizes As New List(Of String)
         For Each o In {"P2_CheckBox1 PictureBox2 RD2 Pic2SizeW", "P3_CheckBox1 PictureBox3 RD3 Pic3SizeW",
                        "Obi1_CheckBox1 PictureBox40 RD40 Pic40W", "Obi2_CheckBox1 PictureBox42 RD42 Pic42W"}.Select(Function(s) s.Split(" "c))
-            Mouse(Member(f, o(0)), 1, 1, "MouseDown", "Click", "MouseClick", "MouseUp")
+            Raise.Click(Member(f, o(0)))
             Dim pic As Control = Member(f, o(1))
             Dim before As Size = Ui(Function() pic.Size)
             Dim handle = Ui(Function() f.Controls(o(2)))
