@@ -45,7 +45,12 @@ Public Module Isolated
             Dim err = p.StandardError.ReadToEndAsync()
             Dim out = p.StandardOutput.ReadToEndAsync()
             Dim ended = p.WaitForExit(180000)
-            If Not ended Then p.Kill()
+            If Not ended Then
+                ' A hung copy first prints its threads' stacks (Mono does on SIGQUIT).
+                Process.Start("kill", "-QUIT " & p.Id).WaitForExit()
+                p.WaitForExit(3000)
+                p.Kill()
+            End If
             Assert.True(ended AndAlso p.ExitCode = 0, name & " failed in " & dir & ":" & vbLf & out.Result & vbLf & err.Result)
         End Using
     End Sub
