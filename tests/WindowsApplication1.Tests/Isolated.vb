@@ -44,7 +44,7 @@ Public Module Isolated
         Using p = Process.Start(start)
             Dim err = p.StandardError.ReadToEndAsync()
             Dim out = p.StandardOutput.ReadToEndAsync()
-            Dim ended = p.WaitForExit(180000)
+            Dim ended = p.WaitForExit(90000)
             If Not ended Then
                 ' A hung copy first prints its threads' stacks (Mono does on SIGQUIT).
                 Process.Start("kill", "-QUIT " & p.Id).WaitForExit()
