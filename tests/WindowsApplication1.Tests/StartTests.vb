@@ -11,20 +11,22 @@ Public Class StartTests
         End Using
     End Function
 
-    ''' <summary>The names of the program's visible top-level windows (the root window left out).</summary>
-    Private Shared Function Windows() As List(Of String)
-        Dim root = Xdo("search --maxdepth 0 --name """"")
-        Return Xdo("search --onlyvisible --maxdepth 1 --name """"").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).
-            Where(Function(w) w <> root).Select(Function(w) Xdo("getwindowname " & w)).ToList()
+    Private Shared Function Search(args As String) As String()
+        Return Xdo("search --onlyvisible " & args).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
     End Function
 
-    Private Shared Function WaitFor(name As String) As String
+    ''' <summary>The names of the visible top-level windows that were not open before.</summary>
+    Private Shared Function Windows(before As String()) As List(Of String)
+        Return Search("--maxdepth 1 --name """"").Except(before).Select(Function(w) Xdo("getwindowname " & w)).ToList()
+    End Function
+
+    Private Shared Function WaitFor(before As String(), name As String) As String
         For i = 1 To 120
-            Dim w = Xdo("search --onlyvisible --name """ & name & """").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
+            Dim w = Search("--name """ & name & """").Except(before).FirstOrDefault()
             If w IsNot Nothing Then Return w
             Threading.Thread.Sleep(500)
         Next
-        Throw New TimeoutException("no window " & name & "; windows: " & String.Join(", ", Windows()))
+        Throw New TimeoutException("no window " & name & "; windows: " & String.Join(", ", Windows(before)))
     End Function
 
     Private Shared Function Start(dir As String) As Process
@@ -36,14 +38,18 @@ Public Class StartTests
     <Fact>
     Public Sub FirstStartCreatesItsFoldersAndTheNextReadsThem()
         Dim dir = FreshFolder()
-        Using first = Start(dir)
+        ' Windows open already (another program's) are told apart from the program's own.
+        Dim before = Search("--name """"")
+        Dim first = Start(dir)
+        Try
             ' The first start asks for the call sign, on purpose, before the window opens.
-            Xdo("key --window " & WaitFor("^WindowsApplication1$") & " Return")
-            WaitFor("QSLpFile = 1010p.QSLp")
+            Xdo("key --window " & WaitFor(before, "^WindowsApplication1$") & " Return")
+            WaitFor(before, "QSLpFile = 1010p.QSLp")
             Threading.Thread.Sleep(3000)
-            Assert.Equal({"0928-1010p                    QSLpFile = 1010p.QSLp"}, Windows())
+            Assert.Equal({"0928-1010p                    QSLpFile = 1010p.QSLp"}, Windows(before))
+        Finally
             first.Kill()
-        End Using
+        End Try
         For Each d In {"QSLp", "QSLpSave", "Email_AD", "MyQSL"}
             Assert.True(Directory.Exists(Path.Combine(dir, d)), d)
         Next
@@ -51,13 +57,16 @@ Public Class StartTests
         Dim ini = Path.Combine(dir, "0928-1010p.ini")
         File.WriteAllText(ini, File.ReadAllText(ini).Replace("Left=10" & vbLf, "Left=200" & vbLf))
 
-        Using second = Start(dir)
-            Dim main = WaitFor("QSLpFile = 1010p.QSLp")
+        before = Search("--name """"")
+        Dim second = Start(dir)
+        Try
+            Dim main = WaitFor(before, "QSLpFile = 1010p.QSLp")
             Threading.Thread.Sleep(3000)
-            Assert.Equal({"0928-1010p                    QSLpFile = 1010p.QSLp"}, Windows())
+            Assert.Equal({"0928-1010p                    QSLpFile = 1010p.QSLp"}, Windows(before))
             Assert.Contains("Position: 200,", Xdo("getwindowgeometry " & main))
+        Finally
             second.Kill()
-        End Using
+        End Try
         Directory.Delete(dir, True)
     End Sub
 End Class
