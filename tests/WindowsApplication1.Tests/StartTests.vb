@@ -22,7 +22,7 @@ Public Class StartTests
 
     Private Shared Function WaitFor(before As String(), name As String) As String
         For i = 1 To 120
-            Dim w = Search("--name """ & name & """").Except(before).FirstOrDefault()
+            Dim w = Search("--maxdepth 1 --name """ & name & """").Except(before).FirstOrDefault()
             If w IsNot Nothing Then Return w
             Threading.Thread.Sleep(500)
         Next
@@ -39,7 +39,7 @@ Public Class StartTests
     Public Sub FirstStartCreatesItsFoldersAndTheNextReadsThem()
         Dim dir = FreshFolder()
         ' Windows open already (another program's) are told apart from the program's own.
-        Dim before = Search("--name """"")
+        Dim before = Search("--maxdepth 1 --name """"")
         Dim first = Start(dir)
         Try
             ' The first start asks for the call sign, on purpose, before the window opens.
@@ -57,7 +57,7 @@ Public Class StartTests
         Dim ini = Path.Combine(dir, "0928-1010p.ini")
         File.WriteAllText(ini, File.ReadAllText(ini).Replace("Left=10" & vbLf, "Left=200" & vbLf))
 
-        before = Search("--name """"")
+        before = Search("--maxdepth 1 --name """"")
         Dim second = Start(dir)
         Try
             Dim main = WaitFor(before, "QSLpFile = 1010p.QSLp")
