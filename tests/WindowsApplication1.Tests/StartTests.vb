@@ -30,7 +30,7 @@ Public Class StartTests
     End Function
 
     Private Shared Function Start(dir As String) As Process
-        Dim s As New ProcessStartInfo("mono", "WindowsApplication1.exe") With {.UseShellExecute = False, .WorkingDirectory = dir, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Dim s As New ProcessStartInfo("mono", "WindowsApplication1.exe") With {.UseShellExecute = False, .WorkingDirectory = dir}
         s.EnvironmentVariables("MONO_IOMAP") = "all"
         Return Process.Start(s)
     End Function
