@@ -2,6 +2,7 @@ Imports System.IO
 
 ''' <summary>Job 1: the program started as a user starts it, in a folder of its own.</summary>
 Public Class StartTests
+    Private Shared ReadOnly log As New Text.StringBuilder
     Private Shared Function Xdo(args As String) As String
         Dim start As New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Using p = Process.Start(start)
@@ -26,14 +27,26 @@ Public Class StartTests
             If w IsNot Nothing Then Return w
             Threading.Thread.Sleep(500)
         Next
-        Throw New TimeoutException("no window " & name & "; windows: " & String.Join(", ", Windows(before)))
+        Throw New TimeoutException("no window " & name & "; windows: " & String.Join(", ", Windows(before)) & vbLf & log.ToString())
     End Function
 
     Private Shared Function Start(dir As String) As Process
-        Dim s As New ProcessStartInfo("mono", "WindowsApplication1.exe") With {.UseShellExecute = False, .WorkingDirectory = dir}
+        Dim s As New ProcessStartInfo("mono", "WindowsApplication1.exe") With {.UseShellExecute = False, .WorkingDirectory = dir, .RedirectStandardOutput = True, .RedirectStandardError = True}
         s.EnvironmentVariables("MONO_IOMAP") = "all"
-        Return Process.Start(s)
+        Dim p = Process.Start(s)
+        ' Its output is read as it comes, so a full pipe never stops it.
+        AddHandler p.OutputDataReceived, AddressOf Collect
+        AddHandler p.ErrorDataReceived, AddressOf Collect
+        p.BeginOutputReadLine()
+        p.BeginErrorReadLine()
+        Return p
     End Function
+
+    Private Shared Sub Collect(sender As Object, e As DataReceivedEventArgs)
+        SyncLock log
+            log.AppendLine(e.Data)
+        End SyncLock
+    End Sub
 
     <Fact>
     Public Sub FirstStartCreatesItsFoldersAndTheNextReadsThem()
@@ -49,6 +62,7 @@ Public Class StartTests
             Assert.Equal({"0928-1010p                    QSLpFile = 1010p.QSLp"}, Windows(before))
         Finally
             first.Kill()
+            first.WaitForExit()
         End Try
         For Each d In {"QSLp", "QSLpSave", "Email_AD", "MyQSL"}
             Assert.True(Directory.Exists(Path.Combine(dir, d)), d)
