@@ -20,7 +20,12 @@ Partial Public Class Form1
 
             ' All working paths derive from MyPath, so these must be set before any folder or file
             ' step below.
-            MyPath_JARL = MyPath & "/JARL_CALL"
+            ' The stamps load from a file:// address, which takes the "\" joins on Mono too, and
+            ' at once: under Mono a LoadAsync while the box's last one still runs throws.
+            MyPath_JARL = "file://" & MyPath & "\JARL_CALL"
+            For Each Stamp As PictureBox In {PictureBox61, PictureBox62, PictureBox63, PictureBox64, PictureBox65, PictureBox66}
+                Stamp.WaitOnLoad = True
+            Next
             MyPath_exe = MyPath        '*.exe, QSLp_Default, Setup
             MyPath_BMP = MyPath & "\QSLpBMP"
 

@@ -28,6 +28,12 @@ Public Class CardTextTests
         Dim stamps = Enumerable.Range(61, 6).Select(Function(i) CType(Member(f, "PictureBox" & i), PictureBox)).ToList()
         Assert.Equal({"Jy.jpg", "Ay.jpg", "1y.jpg", "Ay.jpg", "By.jpg", "Cy.jpg"}, Ui(Function() stamps.Select(Function(p) p.ImageLocation.Substring(p.ImageLocation.Length - 6)).ToArray()))
         Assert.True(Ui(Function() stamps.All(Function(p) p.Visible AndAlso p.Image IsNot Nothing)))
+        ' "Tate" with JARL on draws the stamps twice in a row: each load is done before the next starts.
+        Assert.True(Ui(Function()
+                           Click(Member(f, "CheckBox14"))
+                           Return stamps.All(Function(p) p.Image IsNot p.InitialImage)
+                       End Function))
+        Assert.Single(AppHost.Shown) ' the call-sign question
     End Sub
 End Class
 
