@@ -19,20 +19,26 @@ Public Module AppHost
         If marshal IsNot Nothing Then Exit Sub
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
-                                marshal = New Control()
-                                marshal.CreateControl()
-                                Dim h = marshal.Handle
-                                Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
-                                AddHandler closer.Tick, AddressOf CloseModals
-                                closer.Start()
-                                ' Left alone, Mono closes the form on such an exception, and the
-                                ' program's FormClosing ends the process with exit code 0.
-                                AddHandler Application.ThreadException, Sub(s, e)
-                                                                            Console.Error.WriteLine(e.Exception)
-                                                                            Environment.Exit(1)
-                                                                        End Sub
-                                ready.Set()
-                                Application.Run()
+                                Try
+                                    marshal = New Control()
+                                    marshal.CreateControl()
+                                    Dim h = marshal.Handle
+                                    Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+                                    AddHandler closer.Tick, AddressOf CloseModals
+                                    closer.Start()
+                                    ' Left alone, Mono closes the form on such an exception, and the
+                                    ' program's FormClosing ends the process with exit code 0.
+                                    AddHandler Application.ThreadException, Sub(s, e)
+                                                                                Console.Error.WriteLine(e.Exception)
+                                                                                Environment.Exit(1)
+                                                                            End Sub
+                                    ready.Set()
+                                    Application.Run()
+                                Catch ex As Exception
+                                    ' Else the test would wait its 90 s for a UI thread that is gone.
+                                    Console.Error.WriteLine(ex)
+                                    Environment.Exit(1)
+                                End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True

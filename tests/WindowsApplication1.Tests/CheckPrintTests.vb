@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Jobs 21 and 23: Form3 shows the composed card ("QSL CH / Print") or a sent card, and prints it.</summary>
+''' <summary>Job 21: Form3 shows the composed card ("QSL CH / Print") and prints it.</summary>
 Public Class CheckPrintTests
     ''' <summary>The card menu's "QSL CH / Print", as a right click on the card opens it.</summary>
     Private Shared Function QslCheck(f As Form) As Form
@@ -38,29 +38,6 @@ Public Class CheckPrintTests
         Dim card As Image = Member(form3, "PictureBox1").Image
         Assert.Equal(New Size(583, 398), card.Size)
         Assert.NotEqual(Png(Member(f, "PictureBox1").Image), Png(card))
-    End Sub
-
-    <Fact>
-    Public Sub ClickOnASentCardShowsIt()
-        If InOwnFolder(Me) Then Return
-        Dim f = AppHost.Main()
-        Dim list As ListBox = Member(f, "ListBox1")
-        ' One sent card after another: the open Form3 shows each in turn.
-        For Each c In {Color.Red, Color.Blue}
-            Dim name = c.Name & "_sent.png"
-            Using sent As New Bitmap(120, 80)
-                Graphics.FromImage(sent).Clear(c)
-                sent.Save(Path.Combine("QSLpSave", name), Imaging.ImageFormat.Png)
-            End Using
-            For i = 1 To 50
-                Pump(100)
-                If Ui(Function() list.Items.Contains(name)) Then Exit For
-            Next
-            Ui(Sub() list.SelectedItem = name)
-            Click(list)
-            Dim card As Image = Member(DefaultForm("Form3"), "PictureBox1").Image
-            Assert.Equal(File.ReadAllBytes(Path.Combine("QSLpSave", name)), Png(card))
-        Next
     End Sub
 
     <Fact>

@@ -6,19 +6,24 @@ Public Class SentCardsTests
     Public Sub ASentCardIsListedShownOpenedAndDeleted()
         If InOwnFolder(Me) Then Return
         Dim f = AppHost.Main(), dir = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QSLpSave")
-        For Each name In {"MY CALL_1.jpg", "MY CALL_2.jpg"}
-            Using b As New Bitmap(100, 60)
-                b.Save(Path.Combine(dir, name), Imaging.ImageFormat.Jpeg)
+        Dim sizes = {New Size(100, 60), New Size(120, 80)}
+        For i = 0 To 1
+            Using b As New Bitmap(sizes(i).Width, sizes(i).Height)
+                b.Save(Path.Combine(dir, "MY CALL_" & (i + 1) & ".jpg"), Imaging.ImageFormat.Jpeg)
             End Using
         Next
         Pump(1000)
         Dim list As ListBox = Member(f, "ListBox1")
         Assert.Equal({"MY CALL_1.jpg", "MY CALL_2.jpg"}, Ui(Function() list.Items.Cast(Of String).ToArray()))
-        Ui(Sub() list.SelectedIndex = 1)
-        Click(list)
-        Dim form3 = DefaultForm("Form3")
-        Assert.True(Ui(Function() form3.Visible))
-        Assert.Equal(New Size(100, 60), Ui(Function() CType(Member(form3, "PictureBox1"), PictureBox).Image.Size))
+        ' On the "TX_QSL CH" tab, one sent card after another: the open Form3 shows each in turn.
+        Ui(Sub() CType(list.Parent.Parent, TabControl).SelectedTab = list.Parent)
+        For i = 0 To 1
+            Dim item = Ui(Function() list.GetItemRectangle(i))
+            Click(list, MouseButtons.Left, item.X + 5, item.Y + item.Height \ 2)
+            Dim form3 = DefaultForm("Form3")
+            Assert.True(Ui(Function() form3.Visible))
+            Assert.Equal(sizes(i), Ui(Function() CType(Member(form3, "PictureBox1"), PictureBox).Image.Size))
+        Next
         Dim opened = FakeXdgOpen()
         AppHost.Answer = ChooseFile("MY CALL_2.jpg")
         Click(Member(f, "Button7"))
