@@ -36,7 +36,7 @@ Public Module Isolated
     End Function
 
     ''' <summary>Runs one test method as the program in the folder dir, and fails if it fails there.</summary>
-    Public Sub RunCopy(dir As String, test As Type, name As String)
+    Public Sub RunCopy(dir As String, test As Type, name As String, Optional attempt As Integer = 1)
         Dim start As New ProcessStartInfo("mono", """" & Path.Combine(dir, "WindowsApplication1.Tests.exe") & """ " & test.FullName & " " & name) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = dir}
         start.EnvironmentVariables("QSLP_TEST_COPY") = "1"
@@ -50,6 +50,11 @@ Public Module Isolated
                 Process.Start("kill", "-QUIT " & p.Id).WaitForExit()
                 p.WaitForExit(3000)
                 p.Kill()
+            End If
+            ' Now and then Xvfb refuses a new client before the test begins: that copy runs once more.
+            If attempt = 1 AndAlso err.Result.Contains("Could not open display") Then
+                RunCopy(dir, test, name, 2)
+                Return
             End If
             Assert.True(ended AndAlso p.ExitCode = 0, name & " failed in " & dir & ":" & vbLf & out.Result & vbLf & err.Result)
         End Using
