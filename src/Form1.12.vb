@@ -812,6 +812,9 @@ Partial Public Class Form1
         ' Runs after every visibility, image and label setting above.
         QSLp_Tate_Yoko_SET()
 
+        ' Places the controls from the loaded values before the repaint below reads them back.
+        QSLp_LOAD_Location_SET()
+
         ' Unlike Invalidate, Refresh repaints the form and its child controls right away, before
         ' this method returns.
         Me.Refresh()

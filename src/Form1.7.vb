@@ -326,119 +326,6 @@ Partial Public Class Form1
         QSLp_LOAD_ini()
         QSLp_LOAD_ini_SET()
 
-        '-------------------- (3)-3-1
-        'P2、P3 左スタート位置
-        PictureBox2.Location = New Point(Pic48X, Pic48Y)
-        'P2-43 左スタート位置
-        PictureBox48.Location = New Point(Pic48X, Pic48Y)
-
-        ' The check box sits THW_ALL pixels left of the picture and the spinner 30 pixels right of
-        ' it. For example, Pic48X = 100 and THW_ALL = 20 put them at x = 80 and x = 130. Placement
-        ' stays after the loads above so these coordinates and check states reflect them.
-        P2_CheckBox1.Location = New Point(Pic48X - THW_ALL, Pic48Y)
-        P2_NumericUpDown1.Location = New Point(Pic48X + 30, Pic48Y)
-
-        ' The check state chosen during loading decides which label routine draws this element.
-        If P2_CheckBox1.Checked = True Then
-            LabelPic_2()
-        Else
-            LabelPicX_2()
-        End If
-
-        '-------------------- (3)-3-2
-        PictureBox3.Location = New Point(Pic49X, Pic49Y)
-        'P2-43 左スタート位置
-        PictureBox49.Location = New Point(Pic49X, Pic49Y)
-
-        P3_CheckBox1.Location = New Point(Pic49X - THW_ALL, Pic49Y)
-        P3_NumericUpDown1.Location = New Point(Pic49X + 30, Pic49Y)
-
-        If P3_CheckBox1.Checked = True Then
-            LabelPic_3()
-        Else
-            LabelPicX_3()
-        End If
-
-        '-------------------- (3)-3-2
-
-        PictureBox4.Location = New Point(Pic4X, Pic4Y)
-        PictureBox5.Location = New Point(Pic5X, Pic5Y)
-        PictureBox6.Location = New Point(Pic6X, Pic6Y)
-        PictureBox10.Location = New Point(Pic10X, Pic10Y)
-        PictureBox12.Location = New Point(Pic12X, Pic12Y)
-        PictureBox14.Location = New Point(Pic14X, Pic14Y)
-        PictureBox16.Location = New Point(Pic16X, Pic16Y)
-        PictureBox20.Location = New Point(Pic20X, Pic20Y)
-        PictureBox22.Location = New Point(Pic22X, Pic22Y)
-        PictureBox24.Location = New Point(Pic24X, Pic24Y)
-
-        PictureBox51.Location = New Point(Pic51X, Pic51Y)
-
-        PictureBox26.Location = New Point(Pic51X + THW_ALL, Pic51Y)
-        ' PictureBox27 follows PictureBox26 with an 8 pixel gap, using PictureBox26's current
-        ' width. Pic51X = 50, THW_ALL = 20 and a width of 100 give x = 178.
-        PictureBox27.Location = New Point(Pic51X + THW_ALL + PictureBox26.Width + 8, Pic51Y)
-
-        CheckBox2.Location = New Point(Pic51X - THW_ALL, Pic51Y)
-
-        PictureBox53.Location = New Point(Pic53X, Pic53Y)
-
-        PictureBox28.Location = New Point(Pic53X + THW_ALL, Pic53Y)
-        PictureBox29.Location = New Point(Pic53X + THW_ALL + PictureBox28.Width + 8, Pic53Y)
-
-        CheckBox3.Location = New Point(Pic53X - THW_ALL, Pic53Y)
-
-        'QSLpNo
-        PictureBox33.Location = New Point(Pic33X, Pic33Y)
-        'BottComb
-        PictureBox36.Location = New Point(Pic36X, Pic36Y)
-
-        PictureBox30.Location = New Point(Pic30X, Pic30Y)
-
-        ' PictureBox31 follows PictureBox30 with a 3 pixel gap, so a change to PictureBox30's
-        ' width moves it.
-        PictureBox31.Location = New Point(Pic30X + PictureBox30.Width + 3, Pic30Y)
-
-        PictureBox32.Location = New Point(Pic32X, Pic32Y)
-
-        PictureBox34.Location = New Point(Pic34X, Pic34Y)
-
-        PictureBox35.Location = New Point(Pic34X + PictureBox34.Width + 3, Pic34Y)
-
-        PictureBox37.Location = New Point(Pic37X, Pic37Y)
-
-        PictureBox38.Location = New Point(Pic38X, Pic38Y)
-
-
-        PictureBox50.Location = New Point(Pic50X, Pic50Y)
-        ' PictureBox50 and PictureBox40 share one origin and overlap exactly.
-        PictureBox40.Location = New Point(Pic50X, Pic50Y)
-
-        Obi1_CheckBox1.Location = New Point(Pic50X - THW_ALL, Pic50Y)
-        Obi1_NumericUpDown1.Location = New Point(Pic50X + 30, Pic50Y)
-
-        If Obi1_CheckBox1.Checked = True Then
-            LabelPic_40()
-        Else
-            LabelPicX_40()
-        End If
-
-        'TKDE 2011.07.11 差込み画像２
-        PictureBox52.Location = New Point(Pic52X, Pic52Y)
-        PictureBox42.Location = New Point(Pic52X, Pic52Y)
-
-        Obi2_CheckBox1.Location = New Point(Pic52X - THW_ALL, Pic52Y)
-        Obi2_NumericUpDown1.Location = New Point(Pic52X + 30, Pic52Y)
-
-        If Obi2_CheckBox1.Checked = True Then
-            LabelPic_42()
-        Else
-            LabelPicX_42()
-        End If
-
-        '-------------------- (8)
-        PictureBox47.Location = New Point(Pic47X, Pic47Y)
-
         '-------------------- (9)
         QSLp_LOAD_FreeRigQthTXT_TxtColor()
 
@@ -597,6 +484,127 @@ Partial Public Class Form1
         Catch ex As Exception
             MessageBox.Show("Form1_Load      1_Try_6" & vbNewLine & "     Error:" & ex.Message)
         End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Places the overlays, their check boxes and spinners from the loaded Pic*X/Pic*Y values, before
+    ''' anything paints: each Paint handler copies its control's Location back into those values.
+    ''' </summary>
+    Private Sub QSLp_LOAD_Location_SET()
+
+        '-------------------- (3)-3-1
+        'P2、P3 左スタート位置
+        PictureBox2.Location = New Point(Pic48X, Pic48Y)
+        'P2-43 左スタート位置
+        PictureBox48.Location = New Point(Pic48X, Pic48Y)
+
+        ' The check box sits THW_ALL pixels left of the picture and the spinner 30 pixels right of
+        ' it. For example, Pic48X = 100 and THW_ALL = 20 put them at x = 80 and x = 130. Placement
+        ' stays after the loads above so these coordinates and check states reflect them.
+        P2_CheckBox1.Location = New Point(Pic48X - THW_ALL, Pic48Y)
+        P2_NumericUpDown1.Location = New Point(Pic48X + 30, Pic48Y)
+
+        ' The check state chosen during loading decides which label routine draws this element.
+        If P2_CheckBox1.Checked = True Then
+            LabelPic_2()
+        Else
+            LabelPicX_2()
+        End If
+
+        '-------------------- (3)-3-2
+        PictureBox3.Location = New Point(Pic49X, Pic49Y)
+        'P2-43 左スタート位置
+        PictureBox49.Location = New Point(Pic49X, Pic49Y)
+
+        P3_CheckBox1.Location = New Point(Pic49X - THW_ALL, Pic49Y)
+        P3_NumericUpDown1.Location = New Point(Pic49X + 30, Pic49Y)
+
+        If P3_CheckBox1.Checked = True Then
+            LabelPic_3()
+        Else
+            LabelPicX_3()
+        End If
+
+        '-------------------- (3)-3-2
+
+        PictureBox4.Location = New Point(Pic4X, Pic4Y)
+        PictureBox5.Location = New Point(Pic5X, Pic5Y)
+        PictureBox6.Location = New Point(Pic6X, Pic6Y)
+        PictureBox10.Location = New Point(Pic10X, Pic10Y)
+        PictureBox12.Location = New Point(Pic12X, Pic12Y)
+        PictureBox14.Location = New Point(Pic14X, Pic14Y)
+        PictureBox16.Location = New Point(Pic16X, Pic16Y)
+        PictureBox20.Location = New Point(Pic20X, Pic20Y)
+        PictureBox22.Location = New Point(Pic22X, Pic22Y)
+        PictureBox24.Location = New Point(Pic24X, Pic24Y)
+
+        PictureBox51.Location = New Point(Pic51X, Pic51Y)
+
+        PictureBox26.Location = New Point(Pic51X + THW_ALL, Pic51Y)
+        ' PictureBox27 follows PictureBox26 with an 8 pixel gap, using PictureBox26's current
+        ' width. Pic51X = 50, THW_ALL = 20 and a width of 100 give x = 178.
+        PictureBox27.Location = New Point(Pic51X + THW_ALL + PictureBox26.Width + 8, Pic51Y)
+
+        CheckBox2.Location = New Point(Pic51X - THW_ALL, Pic51Y)
+
+        PictureBox53.Location = New Point(Pic53X, Pic53Y)
+
+        PictureBox28.Location = New Point(Pic53X + THW_ALL, Pic53Y)
+        PictureBox29.Location = New Point(Pic53X + THW_ALL + PictureBox28.Width + 8, Pic53Y)
+
+        CheckBox3.Location = New Point(Pic53X - THW_ALL, Pic53Y)
+
+        'QSLpNo
+        PictureBox33.Location = New Point(Pic33X, Pic33Y)
+        'BottComb
+        PictureBox36.Location = New Point(Pic36X, Pic36Y)
+
+        PictureBox30.Location = New Point(Pic30X, Pic30Y)
+
+        ' PictureBox31 follows PictureBox30 with a 3 pixel gap, so a change to PictureBox30's
+        ' width moves it.
+        PictureBox31.Location = New Point(Pic30X + PictureBox30.Width + 3, Pic30Y)
+
+        PictureBox32.Location = New Point(Pic32X, Pic32Y)
+
+        PictureBox34.Location = New Point(Pic34X, Pic34Y)
+
+        PictureBox35.Location = New Point(Pic34X + PictureBox34.Width + 3, Pic34Y)
+
+        PictureBox37.Location = New Point(Pic37X, Pic37Y)
+
+        PictureBox38.Location = New Point(Pic38X, Pic38Y)
+
+
+        PictureBox50.Location = New Point(Pic50X, Pic50Y)
+        ' PictureBox50 and PictureBox40 share one origin and overlap exactly.
+        PictureBox40.Location = New Point(Pic50X, Pic50Y)
+
+        Obi1_CheckBox1.Location = New Point(Pic50X - THW_ALL, Pic50Y)
+        Obi1_NumericUpDown1.Location = New Point(Pic50X + 30, Pic50Y)
+
+        If Obi1_CheckBox1.Checked = True Then
+            LabelPic_40()
+        Else
+            LabelPicX_40()
+        End If
+
+        'TKDE 2011.07.11 差込み画像２
+        PictureBox52.Location = New Point(Pic52X, Pic52Y)
+        PictureBox42.Location = New Point(Pic52X, Pic52Y)
+
+        Obi2_CheckBox1.Location = New Point(Pic52X - THW_ALL, Pic52Y)
+        Obi2_NumericUpDown1.Location = New Point(Pic52X + 30, Pic52Y)
+
+        If Obi2_CheckBox1.Checked = True Then
+            LabelPic_42()
+        Else
+            LabelPicX_42()
+        End If
+
+        '-------------------- (8)
+        PictureBox47.Location = New Point(Pic47X, Pic47Y)
 
     End Sub
 

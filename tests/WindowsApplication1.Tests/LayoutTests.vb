@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>Jobs 2-5: saving and loading the card layout, deleting layouts, resizing the overlays.</summary>
 Public Class LayoutTests
@@ -22,6 +23,16 @@ Public Class LayoutTests
         For Each ev In events
             CallMember(c, "On" & ev, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
         Next
+    End Sub
+
+    ''' <summary>Leaves a text where a drag leaves it: the box and its Pic*X/Pic*Y.</summary>
+    Private Shared Sub Place(f As Form, pic As Integer, x As Integer, y As Integer)
+        Ui(Sub()
+               Member(f, "PictureBox" & pic).Location = New Point(x, y)
+               For Each xy In {"X", "Y"}
+                   f.GetType().GetField("Pic" & pic & xy, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, If(xy = "X", x, y))
+               Next
+           End Sub)
     End Sub
 
     <Fact>
@@ -99,6 +110,7 @@ Public Class LayoutTests
                Member(f, "TextBoxRig2").Text = "IC-7300" & vbCrLf & "Dipole"
                Member(f, "PictureBox4").Location = New Point(150, 60)
            End Sub)
+        Place(f, 5, 70, 50)
         AppHost.Answer = Answering("MyCard")
         Raise.Click(Member(f, "Button6"))
         For Each part In {".QSLp", "M.bmp", "T.bmp", "H.bmp", "D40.bmp", "D42.bmp"}
@@ -110,14 +122,31 @@ Public Class LayoutTests
                Member(f, "Conf_NumericUpDown1").Value = 2
                Member(f, "TextBoxRig2").Text = ""
            End Sub)
+        Place(f, 5, 170, 60)
         AppHost.Answer = Answering(Path.Combine(Here, "QSLp", "MyCard.QSLp"))
         Raise.Click(Member(f, "Button5"))
         Assert.EndsWith("MyCard.QSLp", Ui(Function() f.Text))
         Assert.Equal(4D, Member(f, "Conf_NumericUpDown1").Value)
         Assert.Equal("IC-7300" & vbCrLf & "Dipole", Member(f, "TextBoxRig2").Text)
         Assert.Equal(150, Member(f, "Pic4X"))
+        Pump(1500)
+        Assert.Equal(New Point(70, 50), Member(f, "PictureBox5").Location)
         Assert.Equal(7, Member(f, "PictureBox2").Image.Width)
         Assert.Equal(File.ReadAllBytes(Path.Combine(Here, "QSLp", "MyCardT.bmp")), File.ReadAllBytes(Path.Combine(Here, "1010pT.bmp")))
+    End Sub
+
+    <Fact>
+    Public Sub YokoAndTatePlaceTheirTextsAndKeepMyCall()
+        If InOwnFolder(Me) Then Return
+        Dim f = AppHost.Main()
+        Ui(Sub() Member(f, "MyT_TextBox1").Text = "JG1TAT")
+        Raise.Click(Member(f, "Button13"))
+        For Each o In {"CheckBox13 40 340", "CheckBox14 27 393"}.Select(Function(s) s.Split(" "c))
+            Raise.Click(Member(f, o(0)))
+            Pump(1500)
+            Assert.Equal(New Point(CInt(o(1)), CInt(o(2))), Member(f, "PictureBox53").Location)
+            Assert.Equal("JG1TAT", Member(f, "MyT_TextBox1").Text)
+        Next
     End Sub
 
     <Fact>
