@@ -943,7 +943,7 @@ Partial Public Class Form1
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1284, 782)
         Me.Controls.Add(Me.PictureBox36)
         Me.Controls.Add(Me.PictureBox33)

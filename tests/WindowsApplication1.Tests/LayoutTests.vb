@@ -150,6 +150,27 @@ Public Class LayoutTests
     End Sub
 
     <Fact>
+    Public Sub SaveSetAndTheOrientationBoxesLieInsideTheWindowAtBothSizes()
+        If InOwnFolder(Me) Then Return
+        Dim f = AppHost.Main()
+        For Each orientation In {"CheckBox14", "CheckBox13"}
+            Raise.Click(Member(f, orientation))
+            For Each name In {"Button13", "CheckBox13", "CheckBox14"}
+                Dim inside = Ui(Function()
+                                    Dim c As Control = Member(f, name)
+                                    Dim r = c.Bounds
+                                    While c.Parent IsNot f
+                                        c = c.Parent
+                                        r.Offset(c.Location)
+                                    End While
+                                    Return f.ClientRectangle.Contains(r)
+                                End Function)
+                Assert.True(inside, orientation & " " & name)
+            Next
+        Next
+    End Sub
+
+    <Fact>
     Public Sub DeletingLayoutsAsksFirstThenEmptiesTheFolder()
         If InOwnFolder(Me) Then Return
         Dim f = AppHost.Main()
