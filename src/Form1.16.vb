@@ -443,7 +443,7 @@ Partial Public Class Form1
             If Not (ListBox1.SelectedItem Is Nothing) Then '選択されていない場合を除外
                 File2 = ListBox1.SelectedItem.ToString '選択された項目を取得
 
-                Dim pic2 As New FileStream(MyPath_exe & "\QSLpSave\" & File2, FileMode.Open)
+                Dim pic2 As New FileStream(MyPath_exe & "\QSLpSave\" & File2, FileMode.Open, FileAccess.Read)
                 PictureBox46.Image = Image.FromStream(pic2)
 
                 pic2.Close()
@@ -478,13 +478,16 @@ Partial Public Class Form1
 
             ' ProcessName carries no extension, hence FileNameA from GetFileNameWithoutExtension.
             ' The comparison is case-sensitive. Mono runs a .exe in a process named mono-sgen;
-            ' only its modules name the exe.
+            ' only its modules name the exe. A process that ends during the check is passed over.
             For Each myProcess In Process.GetProcesses
-                If myProcess.ProcessName = FileNameA OrElse myProcess.ProcessName Like "mono*" AndAlso myProcess.Modules.Cast(Of ProcessModule).Any(Function(m) m.ModuleName = FileNameB) Then
-                    HamlogOnOff = "ON"
-                Else
+                Try
+                    If myProcess.ProcessName = FileNameA OrElse myProcess.ProcessName Like "mono*" AndAlso myProcess.Modules.Cast(Of ProcessModule).Any(Function(m) m.ModuleName = FileNameB) Then
+                        HamlogOnOff = "ON"
+                    Else
 
-                End If
+                    End If
+                Catch ex As InvalidOperationException
+                End Try
             Next
 
             If HamlogOnOff = "ON" Then

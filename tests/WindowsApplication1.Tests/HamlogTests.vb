@@ -9,15 +9,20 @@ Public Class HamlogTests
         Click(Member(f, "Button1"))
         Assert.Contains("アドレスを記入", String.Join("", Shown))
         Ui(Sub() box.Text = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Hamlogw.exe"))
+        ' Short processes come and go during each check, as on a busy machine.
+        Dim churn = Process.Start("sh", "-c ""while :; do sleep 0.001 & sleep 0.001 & sleep 0.001 & wait; done""")
         Click(Member(f, "Button1"))
         Pump(3000)
-        Click(Member(f, "Button1"))
-        Pump(500)
+        For i = 1 To 5
+            Click(Member(f, "Button1"))
+            Pump(300)
+        Next
+        churn.Kill()
         ' The stand-in (stubs/Hamlogw) runs under mono, once.
         Dim started = Process.GetProcesses().Where(Function(p) Not before.Contains(p.Id) AndAlso StandIn(p)).ToList()
         started.ForEach(Sub(p) p.Kill())
         Assert.Single(started)
-        Assert.Contains("すでに起動されています", Shown.Last())
+        Assert.All(Shown.Skip(Shown.Count - 5), Sub(s) Assert.Contains("すでに起動されています", s))
     End Sub
 
     Private Shared Function StandIn(p As Process) As Boolean

@@ -61,7 +61,7 @@ End Class
 ''' <summary>Job 18: "E-Mail" sends the composed card to the address, optionally after a POP3 logon.</summary>
 Public Class MailTests
     ''' <summary>Form1 with the mail settings pointed at the loopback server and a contact to send to.</summary>
-    Private Shared Function Ready(smtp As MailServer) As Form
+    Friend Shared Function Ready(smtp As MailServer) As Form
         Dim f = AppHost.Main()
         Ui(Sub()
                Member(f, "TextBox21").Text = "localhost"

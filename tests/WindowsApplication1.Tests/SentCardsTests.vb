@@ -33,4 +33,23 @@ Public Class SentCardsTests
         Assert.Empty(Directory.GetFiles(dir))
         Assert.DoesNotContain(Shown, Function(s) s.Contains("Error"))
     End Sub
+
+    <Fact>
+    Public Sub ACardJustEMailedOpensFromTheListAfterASendAndAFailedOne()
+        If InOwnFolder(Me) Then Return
+        Dim smtp As New MailServer(False)
+        ' Port 1 on loopback refuses the second send.
+        For Each port In {smtp.Port, 1}
+            Dim f = MailTests.Ready(smtp), list As ListBox = Member(f, "ListBox1")
+            Ui(Sub() Member(f, "ComboBox2").Text = CStr(port))
+            Click(Member(f, "Button50"))
+            Pump(1000)
+            Ui(Sub() CType(list.Parent.Parent, TabControl).SelectedTab = list.Parent)
+            Dim item = Ui(Function() list.GetItemRectangle(list.Items.IndexOf(Member(f, "E_QSLp_Name"))))
+            Click(list, MouseButtons.Left, item.X + 5, item.Y + item.Height \ 2)
+            Assert.True(Ui(Function() DefaultForm("Form3").Visible))
+            Assert.Equal("List1_Click", Ui(Function() Member(f, "TextBox222").Text))
+        Next
+        Assert.Contains(Shown, Function(s) s.Contains("SMTP Mail Error"))
+    End Sub
 End Class
