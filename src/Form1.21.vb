@@ -168,6 +168,8 @@ Partial Public Class Form1
     Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
 
         If CheckBox17.Checked = True Then
+            ' TextBox162 shows the selected type's frame width, which the composed card reads.
+            TextBox162.Text = Choose(ComboBox3.SelectedIndex + 1, A47F, B47F, C47F, D47F, E47F, F47F)
 
             '  OPフォーマット選択
 

@@ -518,6 +518,9 @@ Partial Public Class Form1
                 & "Error:" & ex.Message)
         End Try
     End Sub
+    Private Sub PictureBox48_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox48.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox48_NewSize = New Size(e.X, e.Y)
+    End Sub
     Private Sub PictureBox48_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox48.MouseMove
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then

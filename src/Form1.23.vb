@@ -438,6 +438,9 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub PictureBox49_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox49.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox49_NewSize = New Size(e.X, e.Y)
+    End Sub
     Private Sub PictureBox49_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox49.MouseMove        '  Labelから外れた事と無関係に初期移動する場合
         Try
             If e.Button = Windows.Forms.MouseButtons.Left Then

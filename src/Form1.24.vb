@@ -440,6 +440,9 @@ Partial Public Class Form1
             MessageBox.Show("PictureBox50.MouseUp" & vbCrLf & "Error:" & ex.Message)
         End Try
     End Sub
+    Private Sub PictureBox50_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox50.MouseDown
+        If e.Button = Windows.Forms.MouseButtons.Left Then PictureBox50_NewSize = New Size(e.X, e.Y)
+    End Sub
     Private Sub PictureBox50_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox50.MouseMove
         Try
             'マウスボタンが押されているときだけ処理

@@ -55,9 +55,10 @@ Partial Public Class Form1
             Dim imagefile As System.Drawing.Image = System.Drawing.Image.FromFile((Appstartup + "\1010pD40.bmp").Replace("\", "/"))
             Dim ImageAttAttributes As System.Drawing.Imaging.ImageAttributes = New System.Drawing.Imaging.ImageAttributes()
             Dim ClrMatrix As System.Drawing.Imaging.ColorMatrix = New System.Drawing.Imaging.ColorMatrix()
-            ClrMatrix.Matrix33 = 1 - int100
+            ClrMatrix.Matrix33 = Math.Max(0, 1 - int100) ' 11 (the spinner's top) stays transparent
             ImageAttAttributes.SetColorMatrix(ClrMatrix)
-            g.DrawImage(imagefile, New Rectangle(0, 0, imagefile.Width, imagefile.Height), _
+            ' Drawn from a 32-bit copy: Mono's alpha darkens a 24-bit image instead of fading it.
+            g.DrawImage(New Bitmap(imagefile), New Rectangle(0, 0, imagefile.Width, imagefile.Height), _
                         0, 0, imagefile.Width, imagefile.Height, GraphicsUnit.Pixel, ImageAttAttributes)
             imagefile.Dispose()
             g.Dispose()
@@ -475,13 +476,15 @@ Partial Public Class Form1
             Dim ClrMatrix As System.Drawing.Imaging.ColorMatrix = New System.Drawing.Imaging.ColorMatrix()
             ' Matrix33 scales each pixel's alpha. The spinner counts tenths, so 3 gives 0.3 and
             ' alpha 0.7, and 10 gives alpha 0, which is fully transparent. The decimal part of the
-            ' value is kept, so 2.5 gives alpha 0.75.
-            ClrMatrix.Matrix33 = 1 - int100
+            ' value is kept, so 2.5 gives alpha 0.75. 11 stays at 0 too: Mono's GDI+ would show the
+            ' image again for a negative alpha, which Windows clamps to 0.
+            ClrMatrix.Matrix33 = Math.Max(0, 1 - int100)
             ImageAttAttributes.SetColorMatrix(ClrMatrix)
             ' Draws at the file's own pixel size into a transparent 32-bit bitmap sized like the
             ' box, so a larger file is cropped at the box edge and a smaller one leaves the rest
             ' see-through.
-            g.DrawImage(imagefile, New Rectangle(0, 0, imagefile.Width, imagefile.Height), _
+            ' Drawn from a 32-bit copy: Mono's alpha darkens a 24-bit image instead of fading it.
+            g.DrawImage(New Bitmap(imagefile), New Rectangle(0, 0, imagefile.Width, imagefile.Height), _
                         0, 0, imagefile.Width, imagefile.Height, GraphicsUnit.Pixel, ImageAttAttributes)
             ' Image.FromFile keeps the file locked until the image is disposed. Disposing it here
             ' lets a later load or paste overwrite 1010pD42.bmp.

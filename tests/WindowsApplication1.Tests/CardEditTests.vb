@@ -50,7 +50,7 @@ Public Class CardEditTests
     Public Sub DragKeepsTheGrabPointAndEditOpensTheGroup()
         If InOwnFolder(Me) Then Return
         Dim f = AppHost.Main()
-        For Each name In {"PictureBox5", "PictureBox37"}
+        For Each name In {"PictureBox5", "PictureBox37", "PictureBox48", "PictureBox49", "PictureBox50"}
             Dim box = Ctl(f, name)
             Dim grab As New MouseEventArgs(MouseButtons.Left, 1, 7, 5, 0)
             Ui(Sub() CallMember(box, "OnMouseDown", grab))
@@ -76,5 +76,46 @@ Public Class CardEditTests
         Assert.Equal(corner + New Size(2, 45), Ui(Function() Ctl(f, "PictureBox12").Location))
         Assert.Equal(corner + New Size(85, 45), Ui(Function() Ctl(f, "PictureBox13").Location))
         Assert.True(Ui(Function() CType(Member(f, "CheckBox9"), CheckBox).Checked))
+    End Sub
+
+    <Fact>
+    Public Sub BigWidensTheGridOnTheComposedCardAsInThePreview()
+        If InOwnFolder(Me) Then Return
+        Dim f = AppHost.Main()
+        Ui(Sub() CType(Member(f, "ComboBox3"), ComboBox).SelectedIndex = 0)
+        Pump(1500)
+        For i = 1 To 3
+            Click(Ctl(f, "Button42"))
+        Next
+        Pump(500)
+        Dim card As PictureBox = Member(f, "PictureBox1")
+        Click(card, MouseButtons.Right)
+        Ui(Sub() card.ContextMenuStrip.Items(4).PerformClick())
+        Dim copy As Bitmap = Ui(Function() CType(Member(f, "PictureBox46"), PictureBox).Image)
+        ' The grid's top line, in a column of the card's top row that no text reaches: as thick
+        ' as the preview's pen.
+        Dim top = Ui(Function() Ctl(f, "PictureBox47").Location) + New Size(450, 0)
+        Dim red = Ui(Function() Enumerable.Range(top.Y * 388 \ 398 - 8, 16).Count(Function(y) copy.GetPixel(top.X, y).R > 200 AndAlso copy.GetPixel(top.X, y).G < 100))
+        Assert.Equal(5, Member(f, "A47F"))
+        Assert.InRange(red, 4, 6)
+    End Sub
+
+    <Fact>
+    Public Sub ObiTransparencyFadesTheStripToShowTheCard()
+        If InOwnFolder(Me) Then Return
+        Dim f = AppHost.Main()
+        Using b As New Bitmap(20, 20, Imaging.PixelFormat.Format24bppRgb), g = Graphics.FromImage(b)
+            g.Clear(Color.Lime)
+            b.Save(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "1010pD40.bmp"), Imaging.ImageFormat.Bmp)
+        End Using
+        Dim strip As PictureBox = Member(f, "PictureBox40")
+        ' 11, the spinner's top, stays as transparent as 10.
+        For Each v In {10, 11, 3}
+            Ui(Sub() CType(Member(f, "Obi1_NumericUpDown1"), NumericUpDown).Value = v)
+            Dim c = Ui(Function() CType(strip.Image, Bitmap).GetPixel(5, 5)), alpha = Math.Max(0, 255 - 25.5 * v)
+            Assert.InRange(CInt(c.A), alpha - 2, alpha + 2)
+            If v < 10 Then Assert.InRange(CInt(c.G), 250, 255)
+        Next
+        NoError()
     End Sub
 End Class
