@@ -9,15 +9,32 @@ Public Class CardEditTests
     End Sub
 
     <Fact>
-    Public Sub TateAndYokoLoadTheirSampleLayout()
+    Public Sub TateAndYokoLoadTheirSampleInsideTheWindowAndKeepMyCall()
         If InOwnFolder(Me) Then Return
         Dim f = AppHost.Main()
-        Click(Ctl(f, "CheckBox14"))
-        Assert.Equal(New Size(398, 583), Ui(Function() Ctl(f, "PictureBox1").Size))
-        Assert.EndsWith("Sample_Tate.QSLp", Ui(Function() f.Text))
-        Click(Ctl(f, "CheckBox13"))
-        Assert.Equal(New Size(583, 398), Ui(Function() Ctl(f, "PictureBox1").Size))
-        Assert.EndsWith("Sample_Yoko.QSLp", Ui(Function() f.Text))
+        Ui(Sub() Ctl(f, "MyT_TextBox1").Text = "JG1TAT")
+        Click(Ctl(f, "Button13"))
+        For Each o In {"CheckBox14 Tate 398 583 27 393", "CheckBox13 Yoko 583 398 40 340"}.Select(Function(s) s.Split(" "c))
+            Click(Ctl(f, o(0)))
+            Pump(1500)
+            Assert.Equal(New Size(CInt(o(2)), CInt(o(3))), Ui(Function() Ctl(f, "PictureBox1").Size))
+            Assert.EndsWith("Sample_" & o(1) & ".QSLp", Ui(Function() f.Text))
+            ' The sample places its texts ("Q" here) and carries no call sign of its own.
+            Assert.Equal(New Point(CInt(o(4)), CInt(o(5))), Ui(Function() Ctl(f, "PictureBox53").Location))
+            Assert.Equal("JG1TAT", Ui(Function() Ctl(f, "MyT_TextBox1").Text))
+            ' At the size this orientation gives the window, Save SET and both boxes lie inside it.
+            For Each name In {"Button13", "CheckBox13", "CheckBox14"}
+                Dim inside = Ui(Function()
+                                    Dim c = Ctl(f, name), r = c.Bounds
+                                    While c.Parent IsNot f
+                                        c = c.Parent
+                                        r.Offset(c.Location)
+                                    End While
+                                    Return f.ClientRectangle.Contains(r)
+                                End Function)
+                Assert.True(inside, o(1) & " " & name)
+            Next
+        Next
         NoError()
     End Sub
 

@@ -136,41 +136,6 @@ Public Class LayoutTests
     End Sub
 
     <Fact>
-    Public Sub YokoAndTatePlaceTheirTextsAndKeepMyCall()
-        If InOwnFolder(Me) Then Return
-        Dim f = AppHost.Main()
-        Ui(Sub() Member(f, "MyT_TextBox1").Text = "JG1TAT")
-        Raise.Click(Member(f, "Button13"))
-        For Each o In {"CheckBox13 40 340", "CheckBox14 27 393"}.Select(Function(s) s.Split(" "c))
-            Raise.Click(Member(f, o(0)))
-            Pump(1500)
-            Assert.Equal(New Point(CInt(o(1)), CInt(o(2))), Member(f, "PictureBox53").Location)
-            Assert.Equal("JG1TAT", Member(f, "MyT_TextBox1").Text)
-        Next
-    End Sub
-
-    <Fact>
-    Public Sub SaveSetAndTheOrientationBoxesLieInsideTheWindowAtBothSizes()
-        If InOwnFolder(Me) Then Return
-        Dim f = AppHost.Main()
-        For Each orientation In {"CheckBox14", "CheckBox13"}
-            Raise.Click(Member(f, orientation))
-            For Each name In {"Button13", "CheckBox13", "CheckBox14"}
-                Dim inside = Ui(Function()
-                                    Dim c As Control = Member(f, name)
-                                    Dim r = c.Bounds
-                                    While c.Parent IsNot f
-                                        c = c.Parent
-                                        r.Offset(c.Location)
-                                    End While
-                                    Return f.ClientRectangle.Contains(r)
-                                End Function)
-                Assert.True(inside, orientation & " " & name)
-            Next
-        Next
-    End Sub
-
-    <Fact>
     Public Sub DeletingLayoutsAsksFirstThenEmptiesTheFolder()
         If InOwnFolder(Me) Then Return
         Dim f = AppHost.Main()
