@@ -539,6 +539,19 @@ Partial Public Class Form1
         PictureBox22.Location = New Point(Pic22X, Pic22Y)
         PictureBox24.Location = New Point(Pic24X, Pic24Y)
 
+        ' Each partner goes where its anchor's paint puts it, so whichever of a pair paints first
+        ' keeps the loaded place.
+        If CheckBox17.Checked = False Then
+            PictureBox11.Location = New Point(Pic10X + PictureBox10.Width + 3, Pic10Y)
+            If CheckBox8.Checked = True Then PictureBox13.Location = New Point(Pic12X, Pic12Y + 30)
+            If CheckBox9.Checked = True Then PictureBox13.Location = New Point(Pic12X + PictureBox12.Width + 3, Pic12Y)
+            If CheckBox8.Checked = True Then PictureBox21.Location = New Point(Pic20X, Pic20Y + 30)
+            If CheckBox9.Checked = True Then PictureBox21.Location = New Point(Pic20X + PictureBox20.Width + 3, Pic20Y)
+            If CheckBox8.Checked = True Then PictureBox23.Location = New Point(Pic22X, Pic22Y + 30)
+            If CheckBox9.Checked = True Then PictureBox23.Location = New Point(Pic22X + PictureBox22.Width + 3, Pic22Y)
+        End If
+        If Rem_CheckBox1.Checked Then PictureBox25.Location = New Point(Pic24X + PictureBox24.Width + 3, Pic24Y)
+
         PictureBox51.Location = New Point(Pic51X, Pic51Y)
 
         PictureBox26.Location = New Point(Pic51X + THW_ALL, Pic51Y)

@@ -54,7 +54,11 @@ Public Class LayoutTests
                Member(f, "TextBoxRig2").Text = "IC-7300" & vbCrLf & "Dipole"
                Member(f, "TextBox57").Text = "Tokyo" & vbCrLf & "PM95"
                Member(f, "NumericUpDown15").Value = 20
+               Member(f, "Rem_CheckBox1").Checked = True
+               Member(f, "CheckBox17").Checked = False
            End Sub)
+        Place(f, 24, 130, 310)
+        Place(f, 12, 360, 229)
         Raise.Click(Member(f, "Button13"))
     End Sub
 
@@ -67,6 +71,14 @@ Public Class LayoutTests
         Assert.Equal("IC-7300" & vbCrLf & "Dipole", Member(f, "TextBoxRig2").Text)
         Assert.Equal("Tokyo" & vbCrLf & "PM95", Member(f, "TextBox57").Text)
         Assert.Equal(20D, Member(f, "NumericUpDown15").Value)
+        ' Remarks and DATE stand where the file says, whichever of each pair painted first.
+        Pump(1500)
+        Dim saved = File.ReadAllLines(Path.Combine(Here, "1010p.QSLp"))
+        For Each t In {({24, 130, 310}), ({12, 360, 229})}
+            Assert.Contains("Pic" & t(0) & "X=" & t(1), saved)
+            Assert.Contains("Pic" & t(0) & "Y=" & t(2), saved)
+            Assert.Equal(New Point(t(1), t(2)), Member(f, "PictureBox" & t(0)).Location)
+        Next
     End Sub
 
     <Fact>
