@@ -170,13 +170,13 @@ Partial Public Class Form1
             Dim syyyy As String = s.Replace(" MHz", "")
             If Button14.Text = "M" Then TextBox4.Text = syyyy + " MHz"
             If Button14.Text = "K" Then TextBox4.Text = CStr(CDbl(syyyy) * 1000) + " KHz"
-            ' For the metre display the frequency is first rounded to a whole MHz. For "7.1", CInt
-            ' gives 7, 300 / 7 = 42.86, and the result is "43 m". For 14.2 the result is 300 / 14,
+            ' For the metre display 300 is divided by the frequency in MHz. For "7.1", 300 / 7.1
+            ' = 42.25, and the result is "42 m". For 14.2 the result is 300 / 14.2,
             ' shown as "21 m".
             If Button14.Text = "m" Then
                 ' An empty, non-numeric or zero frequency throws here, and TextBox4 keeps its old
                 ' text. With zero, 300 / 0 is Infinity, and CInt of Infinity overflows.
-                Dim x As Integer = CInt(syyyy)
+                Dim x As Double = CDbl(syyyy)
                 Dim y As Integer = CInt(300 / x)
                 TextBox4.Text = CStr(y) + " m"
             End If
