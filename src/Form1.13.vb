@@ -399,7 +399,7 @@ Partial Public Class Form1
             TextBox8.Text = zMeasg8  '   MEmo dB     = signal レポート
             HamData00 = HamData00.Remove(0, MyTime3 + 2)
             MyTime4 = HamData00.IndexOf(ControlChars.CrLf)
-            Get_RST2 = HamData00.Substring(0, MyTime3)
+            Get_RST2 = HamData00.Substring(0, MyTime4)
             zMeasg9_2 = Get_RST2.Replace("DB", "dB")
             HamData00 = HamData00.Remove(0, MyTime4 + 2)
 
