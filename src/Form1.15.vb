@@ -36,19 +36,15 @@ Partial Public Class Form1
                 ' because the Catch path below reads it too.
                 PictureBox1.Image = New Bitmap(PictureBox1.Image, 583, 398)
                 g = Graphics.FromImage(PictureBox1.Image)
-
-                g = Graphics.FromImage(PictureBox1.Image)
             End If
             If CheckBox14.Checked = True Then
                 PictureBox1.Image = New Bitmap(PictureBox1.Image, 398, 583)
-                g = Graphics.FromImage(PictureBox1.Image)
                 g = Graphics.FromImage(PictureBox1.Image)
             End If
         Catch ex As Exception
             ' Fallback canvas after a failed rescale: 583x397, one pixel shorter than the
             ' CheckBox13 size. An exception thrown here is not caught in this method.
             PictureBox1.Image = New Bitmap(PictureBox1.Image, 583, 397)
-            g = Graphics.FromImage(PictureBox1.Image)
             g = Graphics.FromImage(PictureBox1.Image)
         End Try
 
@@ -536,8 +532,8 @@ Partial Public Class Form1
                     Dim THW_HL As Integer = 2
                     Dim myBrush3 As New SolidBrush(Color.FromName(Ur_TextBox9.Text))
 
-                    THW_XOFF = Convert.ToInt32(Conf_NumericUpDown3.Value)
-                    THW_YOFF = Convert.ToInt32(Conf_NumericUpDown4.Value)
+                    THW_XOFF = Convert.ToInt32(Ur_NumericUpDown3.Value)
+                    THW_YOFF = Convert.ToInt32(Ur_NumericUpDown4.Value)
 
                     g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
 
@@ -3084,19 +3080,19 @@ Partial Public Class Form1
                     THW_WIDTH = TextBox162.Text
                     Dim myPen As New Pen(myBrush, THW_WIDTH)
 
-                    g.DrawEllipse(myPen, Pic47X, Pic47Y, Pic47X + 200, Pic47Y)
+                    g.DrawLine(myPen, Pic47X, Pic47Y, Pic47X + 200, Pic47Y)
 
-                    g.DrawEllipse(myPen, Pic47X + THW_QSL, Pic47Y + 40, Pic47X + THW_Get_CALL, Pic47Y + 40)
-                    g.DrawEllipse(myPen, Pic47X + THW_QSL, Pic47Y + 70, Pic47X + THW_Get_CALL, Pic47Y + 70)
+                    g.DrawLine(myPen, Pic47X + THW_QSL, Pic47Y + 40, Pic47X + THW_Get_CALL, Pic47Y + 40)
+                    g.DrawLine(myPen, Pic47X + THW_QSL, Pic47Y + 70, Pic47X + THW_Get_CALL, Pic47Y + 70)
 
-                    g.DrawEllipse(myPen, Pic47X + THW_Get_QSL, Pic47Y + 40, Pic47X + 195, Pic47Y + 40)
-                    g.DrawEllipse(myPen, Pic47X + THW_Get_QSL, Pic47Y + 70, Pic47X + 195, Pic47Y + 70)
-                    g.DrawEllipse(myPen, Pic47X + 200, Pic47Y + 40, Pic47X + 270, Pic47Y + 40)
-                    g.DrawEllipse(myPen, Pic47X + 200, Pic47Y + 70, Pic47X + 270, Pic47Y + 70)
-                    g.DrawEllipse(myPen, Pic47X + 280, Pic47Y + 40, Pic47X + 380, Pic47Y + 40)
-                    g.DrawEllipse(myPen, Pic47X + 280, Pic47Y + 70, Pic47X + 380, Pic47Y + 70)
-                    g.DrawEllipse(myPen, Pic47X + 390, Pic47Y + 40, Pic47X + 460, Pic47Y + 40)
-                    g.DrawEllipse(myPen, Pic47X + 390, Pic47Y + 70, Pic47X + 460, Pic47Y + 70)
+                    g.DrawLine(myPen, Pic47X + THW_Get_QSL, Pic47Y + 40, Pic47X + 195, Pic47Y + 40)
+                    g.DrawLine(myPen, Pic47X + THW_Get_QSL, Pic47Y + 70, Pic47X + 195, Pic47Y + 70)
+                    g.DrawLine(myPen, Pic47X + 200, Pic47Y + 40, Pic47X + 270, Pic47Y + 40)
+                    g.DrawLine(myPen, Pic47X + 200, Pic47Y + 70, Pic47X + 270, Pic47Y + 70)
+                    g.DrawLine(myPen, Pic47X + 280, Pic47Y + 40, Pic47X + 380, Pic47Y + 40)
+                    g.DrawLine(myPen, Pic47X + 280, Pic47Y + 70, Pic47X + 380, Pic47Y + 70)
+                    g.DrawLine(myPen, Pic47X + 390, Pic47Y + 40, Pic47X + 460, Pic47Y + 40)
+                    g.DrawLine(myPen, Pic47X + 390, Pic47Y + 70, Pic47X + 460, Pic47Y + 70)
 
                     myPen.Dispose()
                 End If
