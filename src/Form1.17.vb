@@ -233,14 +233,14 @@ Partial Public Class Form1
             Dim rc As Integer
             rc = SendMessage(h, WM_COPYDATA, CType(Me.Handle, IntPtr), CopyDataDB)
             If rc > 0 Then
-                SetForegroundWindow(rc)
+                SetForegroundWindow(h)
             End If
             ' SendKeys goes to whichever window has focus at that moment: Alt+S, then Alt+Y. After
             ' a 500 ms pause it sends Escape.
             SendKeys.Send("%(s)")
             SendKeys.Send("%(y)")
             Threading.Thread.Sleep(500)
-            SetForegroundWindow(rc)
+            SetForegroundWindow(h)
             SendKeys.Send("{ESC}")
         Catch ex As Exception
             MessageBox.Show("Error:Button25.MouseClick" + ex.Message)
@@ -279,14 +279,14 @@ Partial Public Class Form1
     Private Sub Button36_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button36.MouseClick
         TextBox6.Text = TextBox166.Text
 
-        ' The source text must be at least 10 characters in a yyyy?MM?dd layout. These Substring
-        ' calls sit outside the Try, so shorter text throws out of the handler unreported.
-        Dim s As String = TextBox6.Text
-        Dim Year As String = s.Substring(0, 4)
-        Dim Month As String = s.Substring(5, 2)
-        Dim Day As String = s.Substring(8, 2)
-
+        ' The source text must be at least 10 characters in a yyyy?MM?dd layout. Shorter text
+        ' makes these Substring calls throw, which the Catch reports.
         Try
+            Dim s As String = TextBox6.Text
+            Dim Year As String = s.Substring(0, 4)
+            Dim Month As String = s.Substring(5, 2)
+            Dim Day As String = s.Substring(8, 2)
+
             '年月日表示変換
             If Button36.Text = "A" Then
                 Button36.Text = "B"
