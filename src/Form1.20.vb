@@ -385,7 +385,7 @@ Partial Public Class Form1
 
 
                 CheckBox47.Checked = False
-
+                CheckBox47.ForeColor = Color.Black
 
                 Button28.Enabled = False
                 Button28.BackColor = Color.LightGray
@@ -428,6 +428,7 @@ Partial Public Class Form1
 
 
                 CheckBox46.Checked = False
+                CheckBox46.ForeColor = Color.Black
 
                 Button23.Enabled = False
                 Button23.BackColor = Color.LightGray
@@ -788,8 +789,8 @@ Partial Public Class Form1
 
             request.Method = WebRequestMethods.Ftp.UploadFile
 
-            Dim requestStream As Stream = request.GetRequestStream()
-            Dim fileStream As FileStream = New FileStream(upfilePath, FileMode.Open, FileAccess.Read)
+            Using requestStream As Stream = request.GetRequestStream()
+            Using fileStream As FileStream = New FileStream(upfilePath, FileMode.Open, FileAccess.Read)
             ' The file is copied in 1024-byte chunks; only readSize bytes are written, so the last
             ' partial chunk is not padded.
             Dim buffer() As Byte = New Byte(1023) {}
@@ -809,6 +810,8 @@ Partial Public Class Form1
             ' The request stream is closed before GetResponse so the upload is finished before the
             ' server's reply is awaited.
             requestStream.Close()
+            End Using
+            End Using
 
             ' The response is fetched only to complete the transfer and release the connection;
             ' its content is not read.
