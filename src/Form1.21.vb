@@ -363,6 +363,7 @@ Partial Public Class Form1
                 If Added_Width = THW_ALL Then e.Graphics.DrawRectangle(p, Pic1X + 7, Pic1Y + 7, PictureBox1.Width - THW_ALL, PictureBox1.Height - THW_ALL)
 
                 p.Dispose()
+                sb.Dispose()
             End If
         Catch ex As Exception
             MessageBox.Show("TOP_Waku  Error:" & ex.Message)
@@ -486,7 +487,6 @@ Partial Public Class Form1
             MessageBox.Show("JARL  Waku   作画Error:" & ex.Message)
         End Try
 
-        e.Dispose()
     End Sub
 
     Private Sub Pic1_Lain1A_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
