@@ -100,12 +100,18 @@ Partial Public Class Form1
             If CheckBox13.Checked = True Then
                 Dim bmp_X As New Bitmap(PictureBox1.Image)
                 Dim bmp_Y As New Bitmap(bmp_X, 583, 388)
+                bmp_X.Dispose()
+                Dim img_Old As Image = PictureBox46.Image
                 PictureBox46.Image = bmp_Y
+                If img_Old IsNot Nothing Then img_Old.Dispose()
             End If
             If CheckBox14.Checked = True Then
                 Dim bmp_X As New Bitmap(PictureBox1.Image)
                 Dim bmp_Y As New Bitmap(bmp_X, 388, 583)
+                bmp_X.Dispose()
+                Dim img_Old As Image = PictureBox46.Image
                 PictureBox46.Image = bmp_Y
+                If img_Old IsNot Nothing Then img_Old.Dispose()
             End If
             ' Copies to a new Bitmap so the clipboard gets its own image. Passing True keeps the
             ' data on the clipboard after the program exits.
@@ -347,6 +353,7 @@ Partial Public Class Form1
             If list_Label_2.Count = 0 Then Exit Sub
             For i As Integer = 0 To list_Label_2.Count - 1
                 Me.Controls.Remove(list_Label_2.Item(i))
+                list_Label_2.Item(i).Dispose()
             Next
             list_Label_2.Clear()
         Catch ex As Exception
@@ -454,6 +461,8 @@ Partial Public Class Form1
                 New System.Drawing.SolidBrush(System.Drawing.Color.FromName("Blue"))
             '座標(1, 1)に文字列を出力する
             e.Graphics.DrawString("P-2", fntAppX2, bshX2, 1.0F, 1.0F)
+            bshX2.Dispose()
+            fntAppX2.Dispose()
             ''''ピクチャーボックスを全面に
             PictureBox48.BringToFront()
         Catch ex As Exception
@@ -473,6 +482,8 @@ Partial Public Class Form1
                 New System.Drawing.SolidBrush(System.Drawing.Color.FromName("Blue"))
             '座標(1, 1)に文字列を出力する
             e.Graphics.DrawString("P-2", fntAppX2, bshX2, 1.0F, 1.0F)
+            bshX2.Dispose()
+            fntAppX2.Dispose()
             ''''ピクチャーボックスを全面に
             PictureBox48.BringToFront()
         Catch ex As Exception
