@@ -32,7 +32,7 @@ Partial Public Class Form1
                 If TextBox212.Text = "ff008040" Then TextBox212.Text = "Teal"
                 If TextBox212.Text = "ff004040" Then TextBox212.Text = "Black"
                 If TextBox212.Text = "ff80ffff" Then TextBox212.Text = "Skyblue"
-                If TextBox212.Text = "ff004080" Then TextBox212.Text = "DarkGreen"
+                If TextBox212.Text = "ff004080" Then TextBox212.Text = "Navy"
                 If TextBox212.Text = "ff408080" Then TextBox212.Text = "DarkOliveGreen"
                 If TextBox212.Text = "ff0080ff" Then TextBox212.Text = "Blue"
                 If TextBox212.Text = "ff0080c0" Then TextBox212.Text = "DeepSkyBlue"
@@ -282,6 +282,7 @@ Partial Public Class Form1
             If list_Label_40.Count = 0 Then Exit Sub
             For ix As Integer = 0 To list_Label_40.Count - 1 Step 1
                 Me.Controls.Remove(list_Label_40(ix))
+                list_Label_40(ix).Dispose()
             Next ix
             list_Label_40.Clear()
         Catch ex As Exception
@@ -384,6 +385,8 @@ Partial Public Class Form1
             '    http://msdn.microsoft.com/ja-jp/library/vstudio/ms534287%28v=vs.90%29.aspx
             '高さ・幅 https://msdn.microsoft.com/ja-jp/library/cc749892(v=ws.10).aspx
             e.Graphics.DrawString("O-1", fnt, sb, 1, 1)
+            fnt.Dispose()
+            sb.Dispose()
             ' Every repaint of PictureBox40 lifts PictureBox50 above it.
             PictureBox50.BringToFront()
         Catch ex As System.Exception
@@ -402,6 +405,8 @@ Partial Public Class Form1
             '    http://msdn.microsoft.com/ja-jp/library/vstudio/ms534287%28v=vs.90%29.aspx
             '高さ・幅 https://msdn.microsoft.com/ja-jp/library/cc749892(v=ws.10).aspx
             e.Graphics.DrawString("O-1", fnt, sb, 1, 1)
+            fnt.Dispose()
+            sb.Dispose()
             PictureBox50.BringToFront()
         Catch ex As System.Exception
             MessageBox.Show("PictureBox50.Paint" & vbCrLf & "Error:" & ex.Message)
