@@ -63,7 +63,9 @@ Partial Public Class Form1
             imagefile.Dispose()
             g.Dispose()
 
+            Dim oldImage As Image = PictureBox40.Image
             PictureBox40.Image = newbitmap
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox41.Image Then oldImage.Dispose()
             PictureBox40.Invalidate() '引發Paint事件。
             PictureBox1.Invalidate()
         Catch ex As Exception
@@ -159,6 +161,7 @@ Partial Public Class Form1
             If list_Label_42.Count = 0 Then Exit Sub
             For i As Integer = 0 To list_Label_42.Count - 1
                 Me.Controls.Remove(list_Label_42(i))
+                list_Label_42(i).Dispose()
             Next
             list_Label_42.Clear()
         Catch ex As Exception
@@ -256,6 +259,8 @@ Partial Public Class Form1
             Dim objFont As New Font("Arial", 9.75, objSytle)
             Dim fontBrush As New SolidBrush(Color.FromName("Black"))
             e.Graphics.DrawString("O-2", objFont, fontBrush, 1, 1)
+            objFont.Dispose()
+            fontBrush.Dispose()
             PictureBox52.BringToFront()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox42.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -490,7 +495,9 @@ Partial Public Class Form1
             ' lets a later load or paste overwrite 1010pD42.bmp.
             imagefile.Dispose()
             g.Dispose()
+            Dim oldImage As Image = PictureBox42.Image
             PictureBox42.Image = newbitmap
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox43.Image Then oldImage.Dispose()
             PictureBox1.Invalidate()
         Catch ex As Exception
             MessageBox.Show("Private Sub Pic42T2_Scroll()" & vbCrLf & "Error:" & ex.Message)
@@ -524,9 +531,9 @@ Partial Public Class Form1
             End If
 
             Dim StrFont As String = Conf_TextBox1.Text
-            ' Text that is not a number throws here, and the Catch below handles it on every
-            ' repaint.
-            Dim SingleSize As Single = Convert.ToSingle(Conf_TextBox2.Text)
+            ' Text that is not a number leaves the box unpainted until it is corrected.
+            Dim SingleSize As Single
+            If Not Single.TryParse(Conf_TextBox2.Text, SingleSize) OrElse SingleSize <= 0 Then Exit Sub
             Dim objFont As New Font(StrFont, SingleSize, objSytle)
             ' Color.FromName returns a zero ARGB, which is transparent, for a name it does not
             ' know, so that text copy is not seen.
@@ -558,6 +565,7 @@ Partial Public Class Form1
                     ' Spinner 4 shifts the main text equally on both axes.
                     e.Graphics.DrawString(TextBox1.Text, aFont, fontBrush, intXX01 + intSY01, intYY01 + intSY01)
                 End Using
+                fontBrushER.Dispose()
             End If
             ' The text is measured with the plain font, without bold, italic or underline, and
             ' wraps at 580 px. The box gets 15 px of extra width and 3 px of extra height.
@@ -568,6 +576,13 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(photo)
             g.DrawString(TextBox1.Text, font, Brushes.Black, 0, 0, strF)
             Dim stringSize As SizeF = g.MeasureString(TextBox1.Text, font, fWidth, strF)
+            g.Dispose()
+            photo.Dispose()
+            strF.Dispose()
+            font.Dispose()
+            objFont.Dispose()
+            fontBrush.Dispose()
+            fontBrushOpp.Dispose()
             PictureBox4.Width = stringSize.Width + 15 '加上頭尾空白部份
             PictureBox4.Height = stringSize.Height + 3
             PictureBox4.BringToFront()
