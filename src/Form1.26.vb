@@ -92,8 +92,9 @@ Partial Public Class Form1
             f.Color = Color.FromName(fcolor)
             f.ShowColor = True
             ' Cancel leaves every Conf field as it was.
-            If f.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            If f.ShowDialog = Windows.Forms.DialogResult.Cancel Then fontt.Dispose() : f.Dispose() : Exit Sub
 
+            fontt.Dispose()
             fontt = f.Font
 
             Conf_TextBox1.Text = fontt.Name
@@ -151,6 +152,12 @@ Partial Public Class Form1
             ' the text lies over its shadow.
             G.DrawString(TextBox1.Text, font1, Brush2, 0, 0)
             G.DrawString(TextBox1.Text, font1, Brush1, NewX, NewY)
+            G.Dispose()
+            font1.Dispose()
+            Brush1.Dispose()
+            Brush2.Dispose()
+            fontt.Dispose()
+            f.Dispose()
         Catch ex As Exception
             MessageBox.Show("Handles Button8.MouseClick" & vbCrLf & "Error:" & ex.Message)
         End Try
@@ -351,7 +358,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Paints the preview in shadow or outline mode, then resizes the box to fit the text. A
-    ''' non-numeric or non-positive size in My_TextBox2 throws and is reported by the Catch.
+    ''' non-numeric or non-positive size in My_TextBox2 leaves it unpainted.
     ''' </summary>
     Private Sub PictureBox5_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox5.Paint
         Try
@@ -389,7 +396,7 @@ Partial Public Class Form1
             End If
 
             fname = My_TextBox1.Text
-            fontsize = Convert.ToSingle(My_TextBox2.Text)
+            If Not Single.TryParse(My_TextBox2.Text, fontsize) OrElse fontsize <= 0 Then Exit Sub
             font1 = New Font(fname, fontsize, Style)
             Brush1 = New System.Drawing.SolidBrush(System.Drawing.Color.FromName(My_TextBox3.Text))
             Brush2 = New System.Drawing.SolidBrush(System.Drawing.Color.FromName(My_TextBox8.Text))
@@ -456,6 +463,7 @@ Partial Public Class Form1
                     End If
 
                 End Using
+                Brush2_txt.Dispose()
             End If
 
 
@@ -488,6 +496,13 @@ Partial Public Class Form1
             End If
             ' Keeps the preview above sibling controls once it has grown.
             PictureBox5.BringToFront()
+            obrazek.Dispose()
+            bitmapowy.Dispose()
+            columna.Dispose()
+            font.Dispose()
+            font1.Dispose()
+            Brush1.Dispose()
+            Brush2.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox5.Paint" & vbCrLf & "Error:" & ex.Message)
