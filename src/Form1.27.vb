@@ -86,6 +86,8 @@ Partial Public Class Form1
             dialog.Color = System.Drawing.Color.FromName(FntClr)
             dialog.ShowColor = True
             If dialog.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+                dialog.Dispose()
+                fnt2.Dispose()
                 Exit Sub
             End If
             fnt2 = dialog.Font
@@ -146,6 +148,12 @@ Partial Public Class Form1
                 Fng.DrawString(MyT_TextBox1.Text, Fnt, BC, 0, 0)  '1=old
                 Fng.DrawString(MyT_TextBox1.Text, Fnt, BC2, Pic5_NewSizeX, Pic5_NewSizeY)  '2=new background
             End If
+            Fng.Dispose()
+            Fnt.Dispose()
+            fnt2.Dispose()
+            BC.Dispose()
+            BC2.Dispose()
+            dialog.Dispose()
         Catch ex As Exception
             MessageBox.Show("Handles My_Button1.MouseClick" & vbCrLf & "Error:" & ex.Message)
         End Try
@@ -265,6 +273,7 @@ Partial Public Class Form1
                     My_TextBox8.Text = "Purple"
                 End If
                 PictureBox5.Invalidate()
+                PictureBox32.Invalidate()
 
             End If
         Catch ex As Exception
@@ -382,6 +391,7 @@ Partial Public Class Form1
                     My_TextBox9.Text = "Purple"
                 End If
                 PictureBox5.Invalidate()
+                PictureBox32.Invalidate()
 
             End If
         Catch ex As Exception
@@ -575,7 +585,8 @@ Partial Public Class Form1
 
 
             Dim FntStr As String = My_TextBox1.Text
-            Dim FntSz As Single = Convert.ToSingle(My_TextBox2.Text)
+            Dim FntSz As Single
+            If Not Single.TryParse(My_TextBox2.Text, FntSz) OrElse FntSz <= 0 Then Exit Sub
             Dim Fnt As New Font(FntStr, FntSz, FntStyl)
 
             'Create a solid brush.
@@ -619,6 +630,7 @@ Partial Public Class Form1
                     ' text sits centred on its outline.
                     e.Graphics.DrawString(MyT_TextBox2.Text, f, ForeGr_Brush, DiffuseX_1 + Pic5_NewSizeY, DiffuseY_1 + Pic5_NewSizeY)
                 End Using
+                backGr_Solidbrush.Dispose()
             End If
 
 
@@ -645,6 +657,13 @@ Partial Public Class Form1
                 PictureBox32.Width = CInt(sz.Width + 10)
                 PictureBox32.Height = CInt(sz.Height + 5)
             End If
+            G.Dispose()
+            bmp.Dispose()
+            SF.Dispose()
+            Fnt2.Dispose()
+            Fnt.Dispose()
+            ForeGr_Brush.Dispose()
+            backGr_Brush.Dispose()
 
             ' Keeps PictureBox32 above sibling controls, including PictureBox5, after each paint.
             PictureBox32.BringToFront()
