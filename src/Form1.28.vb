@@ -41,9 +41,10 @@ Partial Public Class Form1
                 textStyle = textStyle And Not (FontStyle.Underline)
             End If
             Dim upperfont As String = Ur_TextBox1.Text
-            ' A size text that is empty or not numeric throws here. The Catch below shows a
-            ' message box for it.
-            Dim uppersize As Single = Convert.ToSingle(Ur_TextBox2.Text)
+            ' A size text that is empty, not numeric, or zero or less leaves the box unpainted
+            ' until it is corrected, rather than opening a message box on every repaint.
+            Dim uppersize As Single
+            If Not Single.TryParse(Ur_TextBox2.Text, uppersize) OrElse uppersize <= 0 Then Exit Sub
             upparafon = New Font(upperfont, uppersize, textStyle)
             ' Color.FromName gives a fully transparent colour for a name it does not know, so that
             ' brush draws nothing visible.
@@ -96,6 +97,7 @@ Partial Public Class Form1
                         e.Graphics.DrawString(TextBox5.Text, upparafon2, myBrush, xx + y, yy + y)
                     End If
                 End Using
+                myBrushB.Dispose()
             End If
             ' The box size is measured on a scratch 580x580 bitmap, using the font without Bold,
             ' Italic or Underline and without the "To " prefix.
@@ -108,6 +110,13 @@ Partial Public Class Form1
             G.DrawString(TextBox5.Text, upparafon3, Brushes.Black, 0, 0, U_DrawFormat)
             Dim textSize As SizeF					'===重新定 Size
             textSize = G.MeasureString(TextBox5.Text, upparafon3, myWidth, U_DrawFormat) '計算整串字 loing
+            G.Dispose()
+            DefineBitmap.Dispose()
+            U_DrawFormat.Dispose()
+            upparafon3.Dispose()
+            upparafon.Dispose()
+            myBrush.Dispose()
+            myBrushShadow.Dispose()
             ' The "To " prefix is not part of the measured text, so this branch adds 50 pixels of
             ' width instead of 10. A measured 123.6 wide becomes a box 174 wide.
             If Ur_CheckBox3.Checked = True Then			'"To
@@ -215,6 +224,7 @@ Partial Public Class Form1
             fd.Color = Color.FromName(uppercolor)
             fd.ShowColor = True
             If fd.ShowDialog() = DialogResult.Cancel Then
+                fd.Dispose()
                 Exit Sub
             Else
                 upparafon = fd.Font
@@ -269,7 +279,12 @@ Partial Public Class Form1
                     graphicsObj.DrawString(TextBox5.Text, SVupparafon, SVmyBrushShadow, 0.0F, 0.0F)
                     graphicsObj.DrawString(TextBox5.Text, SVupparafon, SVmyBrush, CType(x, Single), CType(y, Single))
                 End If
+                graphicsObj.Dispose()
+                SVupparafon.Dispose()
+                SVmyBrush.Dispose()
+                SVmyBrushShadow.Dispose()
             End If
+            fd.Dispose()
         Catch ex As Exception
             MessageBox.Show("Handles Button15.MouseClick" & Chr(13) & Chr(10) & "Error:" & ex.Message)
         End Try
