@@ -85,9 +85,9 @@ Partial Public Class Form1
             Dim Name_ As String
             Name_ = ALL_TextBox1.Text
             Dim Size_ As Single
-            ' Non-numeric or empty text makes Convert.ToSingle throw. The Catch then reports it,
-            ' and nothing more is drawn on this pass.
-            Size_ = Convert.ToSingle(ALL_TextBox2.Text)
+            ' Non-numeric, empty, zero or negative text ends this pass, and nothing more is
+            ' drawn until it is corrected.
+            If Not Single.TryParse(ALL_TextBox2.Text, Size_) OrElse Size_ <= 0 Then Exit Sub
             Dim NewFONT As Font
             NewFONT = New Font(Name_, Size_, Style_)
             Dim ForeColor_ As SolidBrush
@@ -133,6 +133,7 @@ Partial Public Class Form1
                     ' both axes. With Y_ = 0 it sits at (2, 2), centred in the outline.
                     e.Graphics.DrawString(TextBox100.Text, t, ForeColor_, Offset1 + Y_, Offset2 + Y_)
                 End Using
+                BackColorII.Dispose()
             End If
 
             ' The fit size is measured with the plain style of the same face and size. Bold,
@@ -146,6 +147,13 @@ Partial Public Class Form1
             myGraphics = Graphics.FromImage(bmp)
             myGraphics.DrawString(TextBox100.Text, objFont, Brushes.Black, 0, 0, sfmt)
             Dim myDrawSize As SizeF = myGraphics.MeasureString(TextBox100.Text, objFont, PictureBox10_IMG_Width, sfmt)
+            myGraphics.Dispose()
+            bmp.Dispose()
+            sfmt.Dispose()
+            objFont.Dispose()
+            NewFONT.Dispose()
+            ForeColor_.Dispose()
+            BackColor_.Dispose()
             ' MeasureString returns Singles, and the assignment rounds them to whole pixels. A
             ' 120.4 x 18.6 measure gives a 123 x 22 box after the 3 px pad.
             PictureBox10.Width = myDrawSize.Width + 3
@@ -189,7 +197,7 @@ Partial Public Class Form1
             Dim Name_ As String
             Name_ = ALL_TextBox1.Text
             Dim Size_ As Single
-            Size_ = Convert.ToSingle(ALL_TextBox2.Text)
+            If Not Single.TryParse(ALL_TextBox2.Text, Size_) OrElse Size_ <= 0 Then Exit Sub
             Dim NewFONT As Font
             NewFONT = New Font(Name_, Size_, Style_)
             Dim ForeColor_ As SolidBrush
@@ -222,6 +230,7 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox5.Text, t, ForeColor_, Offset1 + Y_, Offset2 + Y_)
                 End Using
+                BackColorII.Dispose()
             End If
 
             Dim objFont As New Font(Name_, Size_)
@@ -234,6 +243,13 @@ Partial Public Class Form1
             myGraphics = Graphics.FromImage(bmp)
             myGraphics.DrawString(TextBox5.Text, objFont, Brushes.Black, 0, 0, sfmt)
             Dim myDrawSize As SizeF = myGraphics.MeasureString(TextBox5.Text, objFont, PictureBox11_IMG_Width, sfmt)
+            myGraphics.Dispose()
+            bmp.Dispose()
+            sfmt.Dispose()
+            objFont.Dispose()
+            NewFONT.Dispose()
+            ForeColor_.Dispose()
+            BackColor_.Dispose()
             PictureBox11.Width = myDrawSize.Width + 3
             PictureBox11.Height = myDrawSize.Height + 3
             PictureBox11.BringToFront()
@@ -523,6 +539,10 @@ Partial Public Class Form1
             g_XX.DrawString(TextBox27.Text, NewFONT_XX, ForeColor_XX, X_XX, Y_XX)
             g_XX.DrawString(TextBox26.Text, NewFONT_XX, BackColor_XX, 0, 0)
             g_XX.DrawString(TextBox26.Text, NewFONT_XX, ForeColor_XX, X_XX, Y_XX)
+            g_XX.Dispose()
+            NewFONT_XX.Dispose()
+            ForeColor_XX.Dispose()
+            BackColor_XX.Dispose()
         Catch ex As Exception
             MessageBox.Show("Handles Button27.MouseClick" & vbCrLf & "Error:" + ex.Message)
         End Try
