@@ -363,10 +363,10 @@ Partial Public Class Form1
                 fntStyle = fntStyle And (Not FontStyle.Underline)
             End If
             Dim fntName As String = ALL_TextBox1.Text
-            ' Convert.ToSingle parses with the current culture. Empty or non-numeric text throws
-            ' FormatException, and a size of zero or less makes the Font constructor throw. Both
-            ' end in the message box below.
-            Dim fntSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            ' TryParse reads with the current culture. Empty or non-numeric text, or a size of
+            ' zero or less, ends this paint without a message box.
+            Dim fntSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, fntSize) OrElse fntSize <= 0 Then Exit Sub
             Dim N12_Font As Font = New Font(fntName, fntSize, fntStyle)
             ' Color.FromName resolves only known colour names, so hex text left in ALL_TextBox3 or
             ' ALL_TextBox8 does not draw the picked colour.
@@ -408,7 +408,11 @@ Partial Public Class Form1
                     ' shifts it by the same amount on x and y.
                     e.Graphics.DrawString(TextBox102.Text, fnt, ForeColorBrush, xi + oy, yi + oy)
                 End Using
+                MycolorBrush.Dispose()
             End If
+            N12_Font.Dispose()
+            ForeColorBrush.Dispose()
+            BackcolorBrush.Dispose()
             ' Measuring uses a font with no style flags, so the extra width of bold or italic and
             ' the shadow or outline offsets are not counted in the size.
             MyFont = New Font(fntName, fntSize)
@@ -420,6 +424,10 @@ Partial Public Class Form1
             MyG = Graphics.FromImage(MyBitmap)
             MyG.DrawString(TextBox102.Text, MyFont, Brushes.Black, 0, 0, stringFormat)
             Dim tSize As SizeF = MyG.MeasureString(TextBox102.Text, MyFont, MinWidth, stringFormat)
+            MyG.Dispose()
+            MyBitmap.Dispose()
+            MyFont.Dispose()
+            stringFormat.Dispose()
             ' Three pixels are added to each measured side and CInt rounds the result. For
             ' example, a 120.4 x 18.6 measurement gives a 123 x 22 box.
             PictureBox12.Width = CInt(tSize.Width + 3)
