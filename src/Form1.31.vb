@@ -50,9 +50,10 @@ Partial Public Class Form1
             Else : TextStyle = TextStyle And Not FontStyle.Underline
             End If
             Dim FontName As String = ALL_TextBox1.Text
-            ' Convert.ToSingle parses with the current culture. An empty or non-numeric size
-            ' throws into the Catch, so this paint draws nothing and the box keeps its old size.
-            Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            ' TryParse reads with the current culture. An empty, non-numeric, zero or negative
+            ' size ends this paint, so it draws nothing and the box keeps its old size.
+            Dim FontSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
 
             ' A size of zero or less makes the Font constructor throw, with the same result as a
             ' bad number.
@@ -63,6 +64,7 @@ Partial Public Class Form1
 
 
             Dim TextBorderBrush As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             ' Without an outline, the border colour is drawn at (0, 0) and the text colour over it
             ' at the chosen offset, which gives a shadow. An offset of (3, 2) shows the shadow 3
             ' px left of and 2 px above the text. An offset of (0, 0) hides it completely.
@@ -72,6 +74,7 @@ Partial Public Class Form1
                 Dim pos_x As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim pos_y As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
+                PadX = Max(0, pos_x) : PadY = Max(0, pos_y)
                 e.Graphics.DrawString(TextBox6.Text, TextFont, TextBorderBrush, 0, 0)
                 e.Graphics.DrawString(TextBox6.Text, TextFont, TextBrush, pos_x, pos_y)
 
@@ -99,10 +102,13 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox6.Text, f, _
                      TextBrush, WidthAROUND + HeightBB, HeightAROUND + HeightBB)
                 End Using
+                TextBorderBrush1.Dispose()
+                PadX = WidthAROUND + Max(0, Max(WidthBB, HeightBB))
+                PadY = HeightAROUND + Max(0, Max(WidthBB, HeightBB))
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize)
+            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
             ' This bitmap only supplies a Graphics for measuring. Its 580 × 580 size does not cap
             ' the measured height.
             Dim img As New Bitmap(580, 580)
@@ -116,8 +122,10 @@ Partial Public Class Form1
             Dim size As SizeF = g.MeasureString(TextBox6.Text, TextBitmap, MaxWidth, Text_string)
             ' A 3 px margin is added to the measured size. The Single result is rounded to an
             ' Integer, e.g. 120.4 + 3 = 123.4 gives a width of 123.
-            PictureBox13.Width = size.Width + 3
-            PictureBox13.Height = size.Height + 3
+            PictureBox13.Width = size.Width + 3 + PadX
+            PictureBox13.Height = size.Height + 3 + PadY
+            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             ' Every repaint raises the box being painted above its siblings, so whichever box
             ' painted last ends up on top.
@@ -229,14 +237,17 @@ Partial Public Class Form1
             Else : TextStyle = TextStyle And Not FontStyle.Underline
             End If
             Dim FontName As String = ALL_TextBox1.Text
-            Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim FontSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
 
             Dim TextFont As New Font(FontName, FontSize, TextStyle)
             Dim TextBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim TextBorderBrush As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             If Not ALL_CheckBox2.Checked Then
                 Dim pos_x As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim pos_y As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
+                PadX = Max(0, pos_x) : PadY = Max(0, pos_y)
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox104.Text, TextFont, TextBorderBrush, 0, 0)
                 e.Graphics.DrawString(TextBox104.Text, TextFont, TextBrush, pos_x, pos_y)
@@ -261,10 +272,13 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox104.Text, f, _
                      TextBrush, WidthAROUND + HeightBB, HeightAROUND + HeightBB)
                 End Using
+                TextBorderBrush1.Dispose()
+                PadX = WidthAROUND + Max(0, Max(WidthBB, HeightBB))
+                PadY = HeightAROUND + Max(0, Max(WidthBB, HeightBB))
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize)
+            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
             Dim img As New Bitmap(580, 580)
 
             Dim Text_string As New StringFormat()
@@ -272,8 +286,10 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(img)
             g.DrawString(TextBox104.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
             Dim size As SizeF = g.MeasureString(TextBox104.Text, TextBitmap, MaxWidth, Text_string)
-            PictureBox14.Width = size.Width + 3
-            PictureBox14.Height = size.Height + 3
+            PictureBox14.Width = size.Width + 3 + PadX
+            PictureBox14.Height = size.Height + 3 + PadY
+            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             PictureBox14.BringToFront()
 
@@ -318,14 +334,17 @@ Partial Public Class Form1
             Else : TextStyle = TextStyle And Not FontStyle.Underline
             End If
             Dim FontName As String = ALL_TextBox1.Text
-            Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim FontSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
 
             Dim TextFont As New Font(FontName, FontSize, TextStyle)
             Dim TextBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim TextBorderBrush As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             If Not ALL_CheckBox2.Checked Then
                 Dim pos_x As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim pos_y As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
+                PadX = Max(0, pos_x) : PadY = Max(0, pos_y)
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox7.Text, TextFont, TextBorderBrush, 0, 0)
                 e.Graphics.DrawString(TextBox7.Text, TextFont, TextBrush, pos_x, pos_y)
@@ -350,10 +369,13 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox7.Text, f, _
                      TextBrush, WidthAROUND + HeightBB, HeightAROUND + HeightBB)
                 End Using
+                TextBorderBrush1.Dispose()
+                PadX = WidthAROUND + Max(0, Max(WidthBB, HeightBB))
+                PadY = HeightAROUND + Max(0, Max(WidthBB, HeightBB))
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize)
+            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
             Dim img As New Bitmap(580, 580)
 
             Dim Text_string As New StringFormat()
@@ -361,8 +383,10 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(img)
             g.DrawString(TextBox7.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
             Dim size As SizeF = g.MeasureString(TextBox7.Text, TextBitmap, MaxWidth, Text_string)
-            PictureBox15.Width = size.Width + 3
-            PictureBox15.Height = size.Height + 3
+            PictureBox15.Width = size.Width + 3 + PadX
+            PictureBox15.Height = size.Height + 3 + PadY
+            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             PictureBox15.BringToFront()
 
@@ -462,13 +486,16 @@ Partial Public Class Form1
             Else : TextStyle = TextStyle And Not FontStyle.Underline
             End If
             Dim FontName As String = ALL_TextBox1.Text
-            Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim FontSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
             Dim TextFont As New Font(FontName, FontSize, TextStyle)
             Dim TextBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim TextBorderBrush As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             If Not ALL_CheckBox2.Checked Then
                 Dim pos_x As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim pos_y As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
+                PadX = Max(0, pos_x) : PadY = Max(0, pos_y)
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox106.Text, TextFont, TextBorderBrush, 0, 0)
                 e.Graphics.DrawString(TextBox106.Text, TextFont, TextBrush, pos_x, pos_y)
@@ -493,10 +520,13 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox106.Text, f, _
                      TextBrush, WidthAROUND + HeightBB, HeightAROUND + HeightBB)
                 End Using
+                TextBorderBrush1.Dispose()
+                PadX = WidthAROUND + Max(0, Max(WidthBB, HeightBB))
+                PadY = HeightAROUND + Max(0, Max(WidthBB, HeightBB))
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize)
+            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
             Dim img As New Bitmap(580, 580)
 
             Dim Text_string As New StringFormat()
@@ -504,8 +534,10 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(img)
             g.DrawString(TextBox106.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
             Dim size As SizeF = g.MeasureString(TextBox106.Text, TextBitmap, MaxWidth, Text_string)
-            PictureBox16.Width = size.Width + 3
-            PictureBox16.Height = size.Height + 3
+            PictureBox16.Width = size.Width + 3 + PadX
+            PictureBox16.Height = size.Height + 3 + PadY
+            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             PictureBox16.BringToFront()
         Catch ex As Exception
@@ -546,13 +578,16 @@ Partial Public Class Form1
             Else : TextStyle = TextStyle And Not FontStyle.Underline
             End If
             Dim FontName As String = ALL_TextBox1.Text
-            Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+            Dim FontSize As Single
+            If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
             Dim TextFont As New Font(FontName, FontSize, TextStyle)
             Dim TextBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim TextBorderBrush As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             If Not ALL_CheckBox2.Checked Then
                 Dim pos_x As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 Dim pos_y As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
+                PadX = Max(0, pos_x) : PadY = Max(0, pos_y)
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox8.Text, TextFont, TextBorderBrush, 0, 0)
                 e.Graphics.DrawString(TextBox8.Text, TextFont, TextBrush, pos_x, pos_y)
@@ -577,10 +612,13 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox8.Text, f, _
                      TextBrush, WidthAROUND + HeightBB, HeightAROUND + HeightBB)
                 End Using
+                TextBorderBrush1.Dispose()
+                PadX = WidthAROUND + Max(0, Max(WidthBB, HeightBB))
+                PadY = HeightAROUND + Max(0, Max(WidthBB, HeightBB))
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize)
+            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
             Dim img As New Bitmap(580, 580)
 
             Dim Text_string As New StringFormat()
@@ -588,8 +626,10 @@ Partial Public Class Form1
             Dim g As Graphics = Graphics.FromImage(img)
             g.DrawString(TextBox8.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
             Dim size As SizeF = g.MeasureString(TextBox8.Text, TextBitmap, MaxWidth, Text_string)
-            PictureBox17.Width = size.Width + 3
-            PictureBox17.Height = size.Height + 3
+            PictureBox17.Width = size.Width + 3 + PadX
+            PictureBox17.Height = size.Height + 3 + PadY
+            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             PictureBox17.BringToFront()
 
