@@ -36,9 +36,9 @@ Partial Public Class Form1
                 End If
                 'Textbox Sound Font
                 Dim dFName As String = Rem_TextBox1.Text                                '"Font Name"
-                ' Convert.ToSingle throws on empty or non-numeric text. The Catch below then shows
-                ' a message box, and the caption is left undrawn.
-                Dim dFSize As Single = Convert.ToSingle(Rem_TextBox2.Text)              '12
+                ' Empty or non-numeric text leaves the caption undrawn.
+                Dim dFSize As Single                                                    '12
+                If Not Single.TryParse(Rem_TextBox2.Text, dFSize) OrElse dFSize <= 0 Then Exit Sub
                 Dim f As New Font(dFName, dFSize, FStyle)
                 'Textbox FColor
                 Dim FColor As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
@@ -79,6 +79,7 @@ Partial Public Class Form1
                         ' Rem_NumericUpDown4 on both axes, so 3 puts the text at (5,5).
                         e.Graphics.DrawString(TextBox118.Text, f1, FColor, dX1 + dY2, dY1 + dY2)    'Make a Shadow
                     End Using
+                    Bo1Color.Dispose()
                 End If
                 'Arrange and Size Picture Box 24
                 Dim drFont As New Font(dFName, dFSize)
@@ -99,6 +100,13 @@ Partial Public Class Form1
                 PictureBox24.Height = CInt(sz.Height + 3)
                 ' Keeps this box above the other controls it may now overlap after the resize.
                 PictureBox24.BringToFront()
+                g2.Dispose()
+                bmp.Dispose()
+                sf.Dispose()
+                drFont.Dispose()
+                f.Dispose()
+                FColor.Dispose()
+                BColor.Dispose()
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox24.Paint" & vbCrLf & "Error:" & ex.Message)
             End Try
@@ -135,7 +143,8 @@ Partial Public Class Form1
                 End If
                 'Textbox Sound Font
                 Dim dFName As String = Rem_TextBox1.Text                                '"Font Name"
-                Dim dFSize As Single = Convert.ToSingle(Rem_TextBox2.Text)              '12
+                Dim dFSize As Single              '12
+                If Not Single.TryParse(Rem_TextBox2.Text, dFSize) OrElse dFSize <= 0 Then Exit Sub
                 Dim f As New Font(dFName, dFSize, FStyle)
                 'Textbox FColor
                 Dim FColor As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
@@ -166,6 +175,7 @@ Partial Public Class Form1
                         Next iX
                         e.Graphics.DrawString(TextBox15.Text, f1, FColor, dX1 + dY2, dY1 + dY2)    'Make a Shadow
                     End Using
+                    Bo1Color.Dispose()
                 End If
                 'Arrange and Size Picture Box 25
                 Dim drFont As New Font(dFName, dFSize)
@@ -183,6 +193,13 @@ Partial Public Class Form1
                 PictureBox25.Width = CInt(sz.Width + 10)
                 PictureBox25.Height = CInt(sz.Height + 3)
                 PictureBox25.BringToFront()
+                g2.Dispose()
+                bmp.Dispose()
+                sf.Dispose()
+                drFont.Dispose()
+                f.Dispose()
+                FColor.Dispose()
+                BColor.Dispose()
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox25.Paint" & vbCrLf & "Error:" & ex.Message)
             End Try
@@ -298,8 +315,11 @@ Partial Public Class Form1
             FD.ShowColor = True                                         'Setup Display will show Colors
             If FD.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                 ' Cancel leaves every text box and both pictures untouched.
+                FD.Dispose()
+                Fnt.Dispose()
                 Exit Sub
             End If
+            Dim FntSeed As Font = Fnt
             'Return Font Selected
             Fnt = FD.Font                                                               'Set font to the font selected              
             'Set-up Text Font
@@ -354,8 +374,17 @@ Partial Public Class Form1
             Dim g1 As Graphics = PictureBox24.CreateGraphics()                                              'Draw the Text 
             g1.DrawString(TextBox118.Text, f1, BC, 0, 0)
             g1.DrawString(TextBox118.Text, f1, FC, dX1, dY1)
-            g1.DrawString(TextBox15.Text, f1, BC, 0, 0)
-            g1.DrawString(TextBox15.Text, f1, FC, dX1, dY1)
+            g1.Dispose()
+            Dim g2 As Graphics = PictureBox25.CreateGraphics()
+            g2.DrawString(TextBox15.Text, f1, BC, 0, 0)
+            g2.DrawString(TextBox15.Text, f1, FC, dX1, dY1)
+            g2.Dispose()
+            f1.Dispose()
+            FC.Dispose()
+            BC.Dispose()
+            If FntSeed IsNot Fnt Then FntSeed.Dispose()
+            Fnt.Dispose()
+            FD.Dispose()
             'Finish
         Catch ex As Exception
             MessageBox.Show("Handles Button56.MouseClick" & vbCrLf & "Error:" & ex.Message)
