@@ -34,7 +34,7 @@ Partial Public Class Form1
                 If Rem_TextBox9.Text = "ff008040" Then Rem_TextBox9.Text = "Teal"
                 If Rem_TextBox9.Text = "ff004040" Then Rem_TextBox9.Text = "Black"
                 If Rem_TextBox9.Text = "ff80ffff" Then Rem_TextBox9.Text = "Skyblue"
-                If Rem_TextBox9.Text = "ff004080" Then Rem_TextBox9.Text = "DarkGreen"
+                If Rem_TextBox9.Text = "ff004080" Then Rem_TextBox9.Text = "Navy"
                 If Rem_TextBox9.Text = "ff408080" Then Rem_TextBox9.Text = "DarkOliveGreen"
                 If Rem_TextBox9.Text = "ff0080ff" Then Rem_TextBox9.Text = "Blue"
                 If Rem_TextBox9.Text = "ff0080c0" Then Rem_TextBox9.Text = "DeepSkyBlue"
@@ -193,9 +193,9 @@ Partial Public Class Form1
 
                 'Create a font
                 Dim Rig_FontName As String = Rig_TextBox1.Text
-                ' Empty or non-numeric size text throws here, and the Catch below shows it as a
-                ' message box
-                Dim Rig_FontSize As Single = Convert.ToSingle(Rig_TextBox2.Text)
+                ' Empty or non-numeric size text paints nothing until a number is entered
+                Dim Rig_FontSize As Single
+                If Not Single.TryParse(Rig_TextBox2.Text, Rig_FontSize) OrElse Rig_FontSize <= 0 Then Exit Sub
                 Dim Rig_Ant_Font As Font = New Font(Rig_FontName, Rig_FontSize, FS)
                 Dim drawBrush As SolidBrush = New SolidBrush(Color.FromName(Rig_TextBox3.Text))
                 Dim drawbrush_shadow As SolidBrush = New SolidBrush(Color.FromName(Rig_TextBox8.Text))
@@ -234,6 +234,7 @@ Partial Public Class Form1
                         ' it at (3,3) on top of the outline
                         e.Graphics.DrawString(TextBox114.Text, Rig_Ant_Font_Shadow, drawBrush, X + Ys, Y + Ys)           'Draw the Text
                     End Using
+                    drawbrush_shadowtext.Dispose()
                 End If
                 'Make the bitmap image
                 Dim fnt As New Font(Rig_FontName, Rig_FontSize)
@@ -249,6 +250,8 @@ Partial Public Class Form1
                 PictureBox26.Width = size.Width + 3
                 PictureBox26.Height = size.Height + 3
                 PictureBox26.BringToFront()
+                g.Dispose() : bmp.Dispose() : fnt.Dispose() : fmt.Dispose()
+                Rig_Ant_Font.Dispose() : drawBrush.Dispose() : drawbrush_shadow.Dispose()
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox26.Paint" & vbCrLf & "Error:" & ex.Message)
             End Try
@@ -283,7 +286,8 @@ Partial Public Class Form1
 
                 'Create a font
                 Dim Rig_FontName As String = Rig_TextBox1.Text
-                Dim Rig_FontSize As Single = Convert.ToSingle(Rig_TextBox2.Text)
+                Dim Rig_FontSize As Single
+                If Not Single.TryParse(Rig_TextBox2.Text, Rig_FontSize) OrElse Rig_FontSize <= 0 Then Exit Sub
                 Dim Rig_Ant_Font As Font = New Font(Rig_FontName, Rig_FontSize, FS)
                 Dim drawBrush As SolidBrush = New SolidBrush(Color.FromName(Rig_TextBox3.Text))
                 Dim drawbrush_shadow As SolidBrush = New SolidBrush(Color.FromName(Rig_TextBox8.Text))
@@ -327,6 +331,7 @@ Partial Public Class Form1
                         Next
                         e.Graphics.DrawString(TextBox9.Text, Rig_Ant_Font_Shadow, drawBrush, X + Ys, Y + Ys)           'Draw the Text
                     End Using
+                    drawbrush_shadowtext.Dispose()
                 End If
                 'Make the bitmap image
                 Dim fnt As New Font(Rig_FontName, Rig_FontSize)
@@ -340,6 +345,8 @@ Partial Public Class Form1
                 PictureBox27.Width = size.Width + 6
                 PictureBox27.Height = size.Height + 3
                 PictureBox27.BringToFront()
+                g.Dispose() : bmp.Dispose() : fnt.Dispose() : fmt.Dispose()
+                Rig_Ant_Font.Dispose() : drawBrush.Dispose() : drawbrush_shadow.Dispose()
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox27.Paint" & vbCrLf & "Error:" & ex.Message)
             End Try
@@ -371,6 +378,7 @@ Partial Public Class Form1
             Dim Rsign_Font As Font = New Font("Arial", 9.75, FS)
             Dim drawBrush As SolidBrush = New SolidBrush(Color.FromName("Red"))
             e.Graphics.DrawString("R", Rsign_Font, drawBrush, 0, 1)
+            Rsign_Font.Dispose() : drawBrush.Dispose()
             PictureBox51.BringToFront()
             ' The card is repainted each time the marker repaints
             PictureBox1.Invalidate()
