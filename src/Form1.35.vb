@@ -51,8 +51,11 @@ Partial Public Class Form1
             fontdialog1.ShowColor = True
             ' Cancel leaves every box and both previews exactly as they were.
             If fontdialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+                font1.Dispose()
+                fontdialog1.Dispose()
                 Exit Sub
             End If
+            font1.Dispose()
             font1 = fontdialog1.Font
             Rig_TextBox1.Text = font1.Name
             Rig_TextBox2.Text = font1.Size.ToString
@@ -84,6 +87,8 @@ Partial Public Class Form1
             Rig_TextBox7.Text = fontstyle1.ToString
             Rig_TextBox3.Text = fontdialog1.Color.Name
             Rig_TextBox3.BackColor = fontdialog1.Color
+            font1.Dispose()
+            fontdialog1.Dispose()
             ' Clearing both images first keeps an earlier preview image from showing under the new
             ' text.
             PictureBox26.Image = Nothing
@@ -154,6 +159,10 @@ Partial Public Class Form1
                 g.DrawString(TextBoxRig10.Text, ufont, solidbrush1, 0, 0)
                 g.DrawString(TextBoxRig10.Text, ufont, exitbtn, positionx, positiony)
             End If
+            g.Dispose()
+            ufont.Dispose()
+            exitbtn.Dispose()
+            solidbrush1.Dispose()
 
         Catch ex As Exception
             ' The method name is included in the message so the error can be traced to this
