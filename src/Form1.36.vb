@@ -594,10 +594,10 @@ Partial Public Class Form1
                 End If
                 Dim Fonty As String = Qth_TextBox1.Text
                 ' Convert.ToSingle parses with the current culture, so "12.5" and "12,5" are read
-                ' differently depending on regional settings. Empty or non-numeric text throws,
-                ' and a size of zero or less makes the Font constructor throw. Either way the
-                ' Catch shows a message and nothing more is drawn in this pass.
-                Dim FontSize As Single = Convert.ToSingle(Qth_TextBox2.Text)
+                ' differently depending on regional settings. Empty or non-numeric text, or a
+                ' size of zero or less, ends this pass and nothing more is drawn.
+                Dim FontSize As Single
+                If Not Single.TryParse(Qth_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
                 Dim herFontx As New Font(Fonty, FontSize, style)
                 ' Color.FromName gives a colour with zero alpha for a name it does not know. A
                 ' misspelt colour therefore draws nothing instead of raising an error.
@@ -646,7 +646,11 @@ Partial Public Class Form1
                         ' Both of its coordinates come from Ypos, so Ypos = 3 places it at (5, 5).
                         e.Graphics.DrawString(TextBox116.Text, Font, MyBrushMiddle, offsetX + Ypos, offsetY + Ypos)
                     End Using
+                    MyBrushAround.Dispose()
                 End If
+                herFontx.Dispose()
+                MyBrushMiddle.Dispose()
+                MyBrushBack.Dispose()
                 ' The bitmap exists only to supply a Graphics for measuring. The string drawn into
                 ' it never reaches the screen.
                 Dim font1 As Font = New Font(Fonty, FontSize)
@@ -663,6 +667,10 @@ Partial Public Class Form1
                 ' of height. A measured 120.4 × 18.2 becomes 126 × 21 after the implicit Single to
                 ' Integer conversion.
                 Dim size As SizeF = grafix.MeasureString(TextBox116.Text, font1, width, SF)
+                grafix.Dispose()
+                Bmp.Dispose()
+                SF.Dispose()
+                font1.Dispose()
                 ' Changing the size inside this control's own Paint only affects later paints.
                 ' Everything drawn above was already clipped to the old size.
                 PictureBox28.Width = size.Width + 6
