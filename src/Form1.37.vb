@@ -37,10 +37,10 @@ Partial Public Class Form1
                 End If
 
                 Dim familyname As String = Qth_TextBox1.Text
-                ' A non-numeric size throws here, and a size of zero or less makes the Font
-                ' constructor throw. Both are caught below and shown in a message box, again on
-                ' each repaint.
-                Dim fontsize As Single = Convert.ToSingle(Qth_TextBox2.Text)
+                ' A non-numeric size, or one of zero or less, ends this paint without a message
+                ' box.
+                Dim fontsize As Single
+                If Not Single.TryParse(Qth_TextBox2.Text, fontsize) OrElse fontsize <= 0 Then Exit Sub
 
                 Dim aFont As New Font(familyname, fontsize, style)
 
@@ -142,6 +142,14 @@ Partial Public Class Form1
                 PictureBox29.Height = SzF.Height + 3
                 PictureBox29.BringToFront()
 
+                g.Dispose()
+                bmp.Dispose()
+                sf.Dispose()
+                aFont2b.Dispose()
+                aFont.Dispose()
+                ForeColorBrush.Dispose()
+                BackColorBrush.Dispose()
+
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox29.Paint" & vbCrLf & "Error:" & ex.Message)
             End Try
@@ -181,6 +189,8 @@ Partial Public Class Form1
             Dim aBrush As SolidBrush = New SolidBrush(Color.FromName("Red"))
 
             e.Graphics.DrawString("Q", aFont, aBrush, 0, 1)
+            aFont.Dispose()
+            aBrush.Dispose()
 
             PictureBox53.BringToFront()
             PictureBox1.Invalidate()
@@ -294,8 +304,13 @@ Partial Public Class Form1
             fontDialog.ShowColor = True
 
             ' Cancel leaves every stored setting and the preview unchanged.
-            If fontDialog.ShowDialog = DialogResult.Cancel Then Exit Sub
+            If fontDialog.ShowDialog = DialogResult.Cancel Then
+                aFont.Dispose()
+                fontDialog.Dispose()
+                Exit Sub
+            End If
 
+            aFont.Dispose()
             aFont = fontDialog.Font
 
             Qth_TextBox1.Text = aFont.Name
@@ -389,6 +404,13 @@ Partial Public Class Form1
                 gf.DrawString(TextBox57.Text, aFont3, ForeColorBrush, x, y)
             End If
 
+            gf.Dispose()
+            aFont3.Dispose()
+            ForeColorBrush.Dispose()
+            BackColorBrush.Dispose()
+            aFont.Dispose()
+            fontDialog.Dispose()
+
 
         Catch ex As Exception
             MessageBox.Show("Handles Button58.MouseClick" & vbCrLf & "Error:" & ex.Message)
@@ -457,7 +479,7 @@ Partial Public Class Form1
                     Qth_TextBox8.Text = "Skyblue"
                 End If
                 If Qth_TextBox8.Text = "ff004080" Then
-                    Qth_TextBox8.Text = "DarkGreen"
+                    Qth_TextBox8.Text = "Navy"
                 End If
                 If Qth_TextBox8.Text = "ff408080" Then
                     Qth_TextBox8.Text = "DarkOliveGreen"
@@ -573,7 +595,7 @@ Partial Public Class Form1
                     Qth_TextBox9.Text = "Skyblue"
                 End If
                 If Qth_TextBox9.Text = "ff004080" Then
-                    Qth_TextBox9.Text = "DarkGreen"
+                    Qth_TextBox9.Text = "Navy"
                 End If
                 If Qth_TextBox9.Text = "ff408080" Then
                     Qth_TextBox9.Text = "DarkOliveGreen"
