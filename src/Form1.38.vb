@@ -161,18 +161,17 @@ Partial Public Class Form1
                 If Qth_TextBox6.Text = "True" Then fntFontStyle = fntFontStyle Or FontStyle.Underline Else fntFontStyle = fntFontStyle And Not FontStyle.Underline
 
                 str4 = Qth_TextBox1.Text
-                ' Convert.ToSingle reads the size with the current culture, so the decimal
-                ' separator depends on Windows settings. Empty or non-numeric text throws, and the
-                ' catch below then shows a message box for that paint.
-                sngEmSize = Convert.ToSingle(Qth_TextBox2.Text)
+                ' TryParse reads the size with the current culture, so the decimal separator
+                ' depends on Windows settings. Empty, non-numeric, zero or negative text ends
+                ' that paint.
+                If Not Single.TryParse(Qth_TextBox2.Text, sngEmSize) OrElse sngEmSize <= 0 Then Exit Sub
 
-                Dim fntInstance As Font
-                fntInstance = New Font(str4, sngEmSize, fntFontStyle)
+                Using fntInstance As Font = New Font(str4, sngEmSize, fntFontStyle)
 
                 ' Color.FromName accepts known colour names. An unknown name gives a colour with
                 ' ARGB 0, which draws nothing.
-                Dim brushColor4 As Brush = New System.Drawing.SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim brushColor3 As Brush = New System.Drawing.SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Using brushColor4 As Brush = New System.Drawing.SolidBrush(Color.FromName(Qth_TextBox3.Text))
+                Using brushColor3 As Brush = New System.Drawing.SolidBrush(Color.FromName(Qth_TextBox8.Text))
 
                 If Qth_CheckBox2.Checked = False Then 'Не обводка
 
@@ -218,16 +217,18 @@ Partial Public Class Form1
                         End If
                     End Try
                 End If
+                End Using
+                End Using
+                End Using
 
                 ' Sizing uses only the font family and size, on a 580 by 580 scratch bitmap. Bold,
                 ' italic, underline, shadow offset and outline are not counted.
-                Dim myFont As Font = New Font(str4, sngEmSize)
-                Dim cleanImage As Bitmap = New Bitmap(580, 580)
-                Dim stringFormat As StringFormat = New StringFormat()
+                Using myFont As Font = New Font(str4, sngEmSize)
+                Using cleanImage As Bitmap = New Bitmap(580, 580)
+                Using stringFormat As StringFormat = New StringFormat()
                 Dim maxWidth As Integer = 580
 
-                Dim g As Graphics
-                g = Graphics.FromImage(cleanImage)
+                Using g As Graphics = Graphics.FromImage(cleanImage)
                 g.DrawString(TextBox12.Text, myFont, Brushes.Black, 0, 0, stringFormat)
 
                 ' Text wider than 580 pixels wraps, so the height grows line by line. The +3
@@ -238,6 +239,10 @@ Partial Public Class Form1
                 PictureBox33.Height = stringSize.Height + 3
                 ' Puts the label in front of its sibling controls after every repaint.
                 PictureBox33.BringToFront()
+                End Using
+                End Using
+                End Using
+                End Using
 
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox33.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -265,13 +270,12 @@ Partial Public Class Form1
                 If Qth_TextBox6.Text = "True" Then fntFontStyle = fntFontStyle Or FontStyle.Underline Else fntFontStyle = fntFontStyle And Not FontStyle.Underline
 
                 str4 = Qth_TextBox1.Text
-                sngEmSize = Convert.ToSingle(Qth_TextBox2.Text)
+                If Not Single.TryParse(Qth_TextBox2.Text, sngEmSize) OrElse sngEmSize <= 0 Then Exit Sub
 
-                Dim fntInstance As Font
-                fntInstance = New Font(str4, sngEmSize, fntFontStyle)
+                Using fntInstance As Font = New Font(str4, sngEmSize, fntFontStyle)
 
-                Dim brushColor4 As Brush = New System.Drawing.SolidBrush(Color.FromName(Qth_TextBox3.Text))
-                Dim brushColor3 As Brush = New System.Drawing.SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Using brushColor4 As Brush = New System.Drawing.SolidBrush(Color.FromName(Qth_TextBox3.Text))
+                Using brushColor3 As Brush = New System.Drawing.SolidBrush(Color.FromName(Qth_TextBox8.Text))
 
                 If Qth_CheckBox2.Checked = False Then 'Не обводка
 
@@ -304,20 +308,26 @@ Partial Public Class Form1
                         End If
                     End Try
                 End If
+                End Using
+                End Using
+                End Using
 
-                Dim myFont As Font = New Font(str4, sngEmSize)
-                Dim cleanImage As Bitmap = New Bitmap(580, 580)
-                Dim stringFormat As StringFormat = New StringFormat()
+                Using myFont As Font = New Font(str4, sngEmSize)
+                Using cleanImage As Bitmap = New Bitmap(580, 580)
+                Using stringFormat As StringFormat = New StringFormat()
                 Dim maxWidth As Integer = 580
 
-                Dim g As Graphics
-                g = Graphics.FromImage(cleanImage)
+                Using g As Graphics = Graphics.FromImage(cleanImage)
                 g.DrawString(TextBox116.Text, myFont, Brushes.Black, 0, 0, stringFormat)
 
                 Dim stringSize As SizeF = g.MeasureString(TextBox13.Text, myFont, maxWidth, stringFormat)
                 PictureBox36.Width = stringSize.Width + 3
                 PictureBox36.Height = stringSize.Height + 3
                 PictureBox36.BringToFront()
+                End Using
+                End Using
+                End Using
+                End Using
 
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox36.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -482,13 +492,12 @@ Partial Public Class Form1
                 If ALL_TextBox6.Text = "True" Then fntFontStyle = fntFontStyle Or FontStyle.Underline Else fntFontStyle = fntFontStyle And Not FontStyle.Underline
 
                 str4 = ALL_TextBox1.Text
-                sngEmSize = Convert.ToSingle(ALL_TextBox2.Text)
+                If Not Single.TryParse(ALL_TextBox2.Text, sngEmSize) OrElse sngEmSize <= 0 Then Exit Sub
 
-                Dim fntInstance As Font
-                fntInstance = New Font(str4, sngEmSize, fntFontStyle)
+                Using fntInstance As Font = New Font(str4, sngEmSize, fntFontStyle)
 
-                Dim brushColor4 As Brush = New System.Drawing.SolidBrush(Color.FromName(ALL_TextBox3.Text))
-                Dim brushColor3 As Brush = New System.Drawing.SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Using brushColor4 As Brush = New System.Drawing.SolidBrush(Color.FromName(ALL_TextBox3.Text))
+                Using brushColor3 As Brush = New System.Drawing.SolidBrush(Color.FromName(ALL_TextBox8.Text))
 
                 If ALL_CheckBox2.Checked = False Then 'Не обводка
                     Dim inty1 As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
@@ -519,14 +528,16 @@ Partial Public Class Form1
                         End If
                     End Try
                 End If
+                End Using
+                End Using
+                End Using
 
-                Dim myFont As Font = New Font(str4, sngEmSize)
-                Dim cleanImage As Bitmap = New Bitmap(580, 580)
-                Dim stringFormat As StringFormat = New StringFormat()
+                Using myFont As Font = New Font(str4, sngEmSize)
+                Using cleanImage As Bitmap = New Bitmap(580, 580)
+                Using stringFormat As StringFormat = New StringFormat()
                 Dim maxWidth As Integer = 580
 
-                Dim g As Graphics
-                g = Graphics.FromImage(cleanImage)
+                Using g As Graphics = Graphics.FromImage(cleanImage)
                 g.DrawString(TextBox122.Text, myFont, Brushes.Black, 0, 0, stringFormat)
 
 
@@ -534,6 +545,10 @@ Partial Public Class Form1
                 PictureBox30.Width = stringSize.Width + 3
                 PictureBox30.Height = stringSize.Height + 3
                 PictureBox30.BringToFront()
+                End Using
+                End Using
+                End Using
+                End Using
             End If
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox30.Paint" & vbCrLf & "Error:" & ex.Message)
