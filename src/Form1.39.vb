@@ -35,10 +35,10 @@ Partial Public Class Form1
                 End If
 
                 Dim FontName As String = ALL_TextBox1.Text
-                ' The size is parsed with the current culture. Empty or non-numeric text throws
-                ' here, and a size of zero or less makes the Font constructor throw, so nothing is
-                ' drawn.
-                Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+                ' The size is parsed with the current culture. Empty or non-numeric text, or a
+                ' size of zero or less, ends this paint, so nothing is drawn.
+                Dim FontSize As Single
+                If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
                 Dim Fnt As New Font(FontName, FontSize, fStyle)
                 ' Color.FromName gives a colour with all ARGB parts zero for an unknown name, so a
                 ' mistyped colour draws invisible text instead of failing.
@@ -75,9 +75,12 @@ Partial Public Class Form1
                         Next
                         ' The fill colour is drawn after the outline passes so it sits on top of
                         ' them.
-                        e.Graphics.DrawString(TextBox123.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox31BorderOffsetY, PictureOffsetY + PictureBox31BorderOffsetY) '윤곽선.
+                        e.Graphics.DrawString(TextBox123.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox31BorderOffsetX, PictureOffsetY + PictureBox31BorderOffsetY) '윤곽선.
                     End Using
                 End If
+                Fnt.Dispose()
+                SdBrush6.Dispose()
+                SdBrush7.Dispose()
                 '픽쳐박스 사이즈 조절
                 Dim MyFnt As New Font(FontName, FontSize)
                 ' Measurement uses a font without the bold, italic or underline style and leaves
@@ -90,6 +93,10 @@ Partial Public Class Form1
                 Dim MyGr As Graphics = System.Drawing.Graphics.FromImage(MyBmp)
                 MyGr.DrawString(TextBox123.Text, MyFnt, Brushes.Black, 0, 0, StrFrmt)
                 Dim StrSz As SizeF = MyGr.MeasureString(TextBox123.Text, MyFnt, MaxW, StrFrmt)
+                MyGr.Dispose()
+                MyBmp.Dispose()
+                StrFrmt.Dispose()
+                MyFnt.Dispose()
                 ' CInt rounds the padded size; a measured width of 120.4 gives 123.
                 PictureBox31.Width = CInt(StrSz.Width + 3)
                 PictureBox31.Height = CInt(StrSz.Height + 3)
@@ -215,7 +222,8 @@ Partial Public Class Form1
                 End If
 
                 Dim FontName As String = ALL_TextBox1.Text
-                Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+                Dim FontSize As Single
+                If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
                 Dim Fnt As New Font(FontName, FontSize, fStyle)
                 Dim SdBrush6 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
                 Dim SdBrush7 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
@@ -238,9 +246,12 @@ Partial Public Class Form1
                                 e.Graphics.DrawString(TextBox33.Text, Fnt2, SdBrush8, PictureOffsetX + X, PictureOffsetY + Y) '윤곽선.
                             Next
                         Next
-                        e.Graphics.DrawString(TextBox33.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox34BorderOffsetY, PictureOffsetY + PictureBox34BorderOffsetY) '윤곽선.
+                        e.Graphics.DrawString(TextBox33.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox34BorderOffsetX, PictureOffsetY + PictureBox34BorderOffsetY) '윤곽선.
                     End Using
                 End If
+                Fnt.Dispose()
+                SdBrush6.Dispose()
+                SdBrush7.Dispose()
                 '픽쳐박스 사이즈 조절
                 Dim MyFnt As New Font(FontName, FontSize)
                 Dim MyBmp As New Bitmap(580, 580)
@@ -249,10 +260,14 @@ Partial Public Class Form1
                 Dim MyGr As Graphics = System.Drawing.Graphics.FromImage(MyBmp)
                 MyGr.DrawString(TextBox33.Text, MyFnt, Brushes.Black, 0, 0, StrFrmt)
                 Dim StrSz As SizeF = MyGr.MeasureString(TextBox33.Text, MyFnt, MaxW, StrFrmt)
+                MyGr.Dispose()
+                MyBmp.Dispose()
+                StrFrmt.Dispose()
+                MyFnt.Dispose()
                 ' Width and height get 3 px of padding over the measured text size.
                 PictureBox34.Width = CInt(StrSz.Width + 3)
                 PictureBox34.Height = CInt(StrSz.Height + 3)
-                PictureBox14.BringToFront()
+                PictureBox34.BringToFront()
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox34.Paint" & vbCrLf & "Error:" & ex.Message)
             End Try
@@ -285,7 +300,8 @@ Partial Public Class Form1
                 End If
 
                 Dim FontName As String = ALL_TextBox1.Text '각 픽쳐박스의 폰트 네임
-                Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text) '각 픽쳐박스의 폰트 크기
+                Dim FontSize As Single '각 픽쳐박스의 폰트 크기
+                If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
                 Dim Fnt As New Font(FontName, FontSize, fStyle) '픽쳐박스에 입력될 문자를 위한 변수 준비.
                 Dim SdBrush6 As New SolidBrush(Color.FromName(ALL_TextBox3.Text)) '각 픽쳐박스의 폰트 브러시
                 Dim SdBrush7 As New SolidBrush(Color.FromName(ALL_TextBox8.Text)) ''각 픽쳐박스의 폰트 테두리 색
@@ -308,9 +324,12 @@ Partial Public Class Form1
                                 e.Graphics.DrawString(TextBox26.Text, Fnt2, SdBrush8, PictureOffsetX + X, PictureOffsetY + Y) '윤곽선.
                             Next
                         Next
-                        e.Graphics.DrawString(TextBox26.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox35BorderOffsetY, PictureOffsetY + PictureBox35BorderOffsetY) '윤곽선.
+                        e.Graphics.DrawString(TextBox26.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox35BorderOffsetX, PictureOffsetY + PictureBox35BorderOffsetY) '윤곽선.
                     End Using
                 End If
+                Fnt.Dispose()
+                SdBrush6.Dispose()
+                SdBrush7.Dispose()
                 '픽쳐박스 사이즈 조절
                 Dim MyFnt As New Font(FontName, FontSize)
                 Dim MyBmp As New Bitmap(580, 580)
@@ -319,6 +338,10 @@ Partial Public Class Form1
                 Dim MyGr As Graphics = System.Drawing.Graphics.FromImage(MyBmp)
                 MyGr.DrawString(TextBox26.Text, MyFnt, Brushes.Black, 0, 0, StrFrmt)
                 Dim StrSz As SizeF = MyGr.MeasureString(TextBox26.Text, MyFnt, MaxW, StrFrmt)
+                MyGr.Dispose()
+                MyBmp.Dispose()
+                StrFrmt.Dispose()
+                MyFnt.Dispose()
 
                 ' Only this box is resized here; PictureBox34 sizes itself in its own Paint
                 ' handler.
@@ -452,7 +475,8 @@ Partial Public Class Form1
                 End If
 
                 Dim FontName As String = ALL_TextBox1.Text
-                Dim FontSize As Single = Convert.ToSingle(ALL_TextBox2.Text)
+                Dim FontSize As Single
+                If Not Single.TryParse(ALL_TextBox2.Text, FontSize) OrElse FontSize <= 0 Then Exit Sub
                 Dim Fnt As New Font(FontName, FontSize, fStyle)
                 Dim SdBrush6 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
                 Dim SdBrush7 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
@@ -477,9 +501,12 @@ Partial Public Class Form1
                                 e.Graphics.DrawString("GL: " & TextBox27.Text, Fnt2, SdBrush8, PictureOffsetX + X, PictureOffsetY + Y) '윤곽선.
                             Next
                         Next
-                        e.Graphics.DrawString("GL: " & TextBox27.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox37BorderOffsetY, PictureOffsetY + PictureBox37BorderOffsetY) '윤곽선.
+                        e.Graphics.DrawString("GL: " & TextBox27.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox37BorderOffsetX, PictureOffsetY + PictureBox37BorderOffsetY) '윤곽선.
                     End Using
                 End If
+                Fnt.Dispose()
+                SdBrush6.Dispose()
+                SdBrush7.Dispose()
                 '픽쳐박스 사이즈 조절
                 Dim MyFnt As New Font(FontName, FontSize)
                 ' The grid label measures on a larger scratch area, with text wrapping only past
@@ -490,6 +517,10 @@ Partial Public Class Form1
                 Dim MyGr As Graphics = System.Drawing.Graphics.FromImage(MyBmp)
                 MyGr.DrawString("GL: " & TextBox27.Text, MyFnt, Brushes.Black, 0, 0, StrFrmt)
                 Dim StrSz As SizeF = MyGr.MeasureString("GL: " & TextBox27.Text, MyFnt, MaxW, StrFrmt)
+                MyGr.Dispose()
+                MyBmp.Dispose()
+                StrFrmt.Dispose()
+                MyFnt.Dispose()
                 ' This label gets 15 px of extra width against 3 px of height; a measured width of
                 ' 90 gives a box 105 px wide.
                 PictureBox37.Width = CInt(StrSz.Width + 15)
