@@ -21,9 +21,10 @@ Partial Public Class Form1
                 If F1_TextBox5.Text = "True" Then MYfontstyle = MYfontstyle Or FontStyle.Italic Else MYfontstyle = MYfontstyle And Not FontStyle.Italic
                 If F1_TextBox6.Text = "True" Then MYfontstyle = MYfontstyle Or FontStyle.Underline Else MYfontstyle = MYfontstyle And Not FontStyle.Underline
                 Dim cfont_FontFamily As String = F1_TextBox1.Text
-                ' Parsed with the current culture. Text that is not a number throws, and the Catch
-                ' below handles it.
-                Dim cfont_Size As Single = Convert.ToSingle(F1_TextBox2.Text)
+                ' Parsed with the current culture. Text that is not a positive number ends this
+                ' paint.
+                Dim cfont_Size As Single
+                If Not Single.TryParse(F1_TextBox2.Text, cfont_Size) OrElse cfont_Size <= 0 Then Exit Sub
                 Dim ofont As Font
                 ofont = New Font(cfont_FontFamily, cfont_Size, MYfontstyle)
                 Dim obrush As New SolidBrush(Color.FromName(F1_TextBox3.Text))
@@ -61,6 +62,9 @@ Partial Public Class Form1
                     End Using
 
                 End If
+                ofont.Dispose()
+                obrush.Dispose()
+                osbrush.Dispose()
 
 
                 ' The size is measured with the plain regular font and ignores shadow and outline
@@ -74,6 +78,10 @@ Partial Public Class Form1
                 ' Measures the whole string at a particular font and size.
                 oGraphic.DrawString(Free_TextBox1.Text, ofont_m, Brushes.Black, 0, 0, ostrFormat)
                 Dim oSizeF As SizeF = oGraphic.MeasureString(Free_TextBox1.Text, ofont_m, rWidth, ostrFormat)
+                oGraphic.Dispose()
+                oBitmap.Dispose()
+                ostrFormat.Dispose()
+                ofont_m.Dispose()
                 ' Adds a 3-pixel margin, and CType rounds to the nearest integer: a width of 120.6
                 ' gives 124. Setting the size inside Paint causes another paint when it changes.
                 ' This settles because the same text measures the same.
@@ -159,7 +167,7 @@ Partial Public Class Form1
             oFontDialog.ShowColor = True    '顯示字型顏色
 
             ' Cancel leaves every field and the preview unchanged.
-            If oFontDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub    '選擇Cancel不作用
+            If oFontDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then oFontDialog.Dispose() : Exit Sub    '選擇Cancel不作用
             drawFont = oFontDialog.Font
             F1_TextBox1.Text = drawFont.Name
             ' Written with the current culture and read back with Convert.ToSingle in the same
@@ -209,6 +217,11 @@ Partial Public Class Form1
             Dim g As Graphics = PictureBox38.CreateGraphics()
             g.DrawString(Free_TextBox1.Text, ofont, osbrush, 0, 0)
             g.DrawString(Free_TextBox1.Text, ofont, obrush, H, V)
+            g.Dispose()
+            ofont.Dispose()
+            obrush.Dispose()
+            osbrush.Dispose()
+            oFontDialog.Dispose()
 
         Catch ex As Exception
             MessageBox.Show("Handles Button30.MouseClick" & vbCrLf & "Error:" & ex.Message)
@@ -388,5 +401,6 @@ Partial Public Class Form1
     End Sub
     Private Sub Free_TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Free_TextBox1.KeyUp
         PictureBox1.Invalidate()
+        PictureBox38.Invalidate()
     End Sub
 End Class
