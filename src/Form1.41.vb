@@ -33,11 +33,11 @@ Partial Public Class Form1
                 If ComboBox3.Text = "Type_F" Then
                     TextBox215.Text = "F"
                 End If
-                Dim font As New Font("Arial", 11.25, FontStyle.Regular)
-                Dim Here1 As New System.Drawing.SolidBrush(Color.FromName("White"))
-                ' Draws the letter in white at (2, -1), close to the top-left corner of the
-                ' marker.
-                e.Graphics.DrawString(TextBox215.Text, font, Here1, 2, -1)
+                Using font As New Font("Arial", 11.25, FontStyle.Regular), Here1 As New System.Drawing.SolidBrush(Color.FromName("White"))
+                    ' Draws the letter in white at (2, -1), close to the top-left corner of the
+                    ' marker.
+                    e.Graphics.DrawString(TextBox215.Text, font, Here1, 2, -1)
+                End Using
                 ' This queues a repaint of PictureBox1 every time PictureBox47 paints.
                 PictureBox1.Invalidate()
             Else
@@ -59,9 +59,9 @@ Partial Public Class Form1
                 If ComboBox3.Text = "Type_F" Then
                     TextBox215.Text = "F"
                 End If
-                Dim font As New Font("Arial", 11.25, FontStyle.Regular)
-                Dim Here1 As New System.Drawing.SolidBrush(Color.FromName("White"))
-                e.Graphics.DrawString(TextBox215.Text, font, Here1, 2, -1)
+                Using font As New Font("Arial", 11.25, FontStyle.Regular), Here1 As New System.Drawing.SolidBrush(Color.FromName("White"))
+                    e.Graphics.DrawString(TextBox215.Text, font, Here1, 2, -1)
+                End Using
                 PictureBox1.Invalidate()
             End If
         Catch ex As Exception
@@ -379,7 +379,7 @@ Partial Public Class Form1
             Dim MmHz As String
 
             MmHz = TextBox10.Text
-            ' Only the " MHz" suffix is removed. Any other text makes CDbl or CInt throw, and that
+            ' Only the " MHz" suffix is removed. Any other text makes CDbl throw, and that
             ' ends in the message box below.
             Dim Nd_MmHz As String = MmHz.Replace(" MHz", "")
 
@@ -393,10 +393,9 @@ Partial Public Class Form1
                 TextBox4.Text = CDbl(Nd_MmHz) * 1000 & " KHz"
             End If
             If Button14.Text = "m" Then
-                ' CInt rounds to a whole MHz before the division, so 7.05 becomes 7 and 300 / 7 =
-                ' 42.86 is shown as 43 m. A value below 0.5 MHz rounds to 0, the division gives
-                ' infinity, and the Integer conversion throws.
-                Dim mMhzVal As Integer = CInt(Nd_MmHz)
+                ' CDbl keeps the fraction, so 300 / 7.05 = 42.55 is shown as 43 m. A value of 0
+                ' makes the division give infinity, and the Integer conversion throws.
+                Dim mMhzVal As Double = CDbl(Nd_MmHz)
                 Dim m_mMHz As Integer = Math.Round(300 / mMhzVal)
                 TextBox4.Text = m_mMHz & " m"
             End If
