@@ -15,12 +15,11 @@ Partial Public Class Form1
 #Region "一般関数"
 
     ''' <summary>
-    ''' MouseClick fires only for mouse clicks. Toggling the box from the keyboard or from code does
-    ''' not switch help on or off.
+    ''' Runs whenever the box changes, whether by mouse, keyboard or code, so help always follows
+    ''' the box.
     ''' </summary>
-    Private Sub CheckBox12_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles CheckBox12.MouseClick
-        ' Checked is read after the click has already toggled it, so True here means help was just
-        ' turned on.
+    Private Sub CheckBox12_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckBox12.CheckedChanged
+        ' Checked is read after the change, so True here means help was just turned on.
         If CheckBox12.Checked Then
 
             ToolTip1.Active = True
@@ -158,7 +157,7 @@ Partial Public Class Form1
             ToolTip1.SetToolTip(TextBox15, "Remarks メッセージ")
             ToolTip1.SetToolTip(RadioButton1, "Hamlog = Remarks1 GET")
             ToolTip1.SetToolTip(RadioButton2, "Hamlog = Remarks2 GET")
-            ToolTip1.SetToolTip(RadioButton2, "Hamlog = Remarks GET 無し")
+            ToolTip1.SetToolTip(RadioButton3, "Hamlog = Remarks GET 無し")
 
             ToolTip1.SetToolTip(F1_CheckBox1, "Free Text  ON/OFF")
             ToolTip1.SetToolTip(F1_CheckBox2, "Free Text  フォント形式変更")
@@ -184,9 +183,9 @@ Partial Public Class Form1
             ToolTip1.SetToolTip(Rig_NumericUpDown2, "フォントズレ変更")
             ToolTip1.SetToolTip(Rig_NumericUpDown3, "フォント縁取り幅変更")
             ToolTip1.SetToolTip(Rig_NumericUpDown4, "フォント縁取りズレ変更")
-            ToolTip1.SetToolTip(Button57, "Free Text のフォント変更/色")
-            ToolTip1.SetToolTip(Button59, "Free Text のフォントバック色変更")
-            ToolTip1.SetToolTip(Button69, "Free Text のフォントバック色変更")
+            ToolTip1.SetToolTip(Button57, "RIG/ANT のフォント変更/色")
+            ToolTip1.SetToolTip(Button59, "RIG/ANT のフォントバック色変更")
+            ToolTip1.SetToolTip(Button69, "RIG/ANT のフォントバック色変更")
 
             ToolTip1.SetToolTip(TabControl4, "QSL発行時にEmail に２個のメッセージが添付できます。")
             ToolTip1.SetToolTip(TextBoxRig1A, "RIG/ANT-1 自動登録周波数記入(記入例ー3.5#7.0#7.1#144#)")
