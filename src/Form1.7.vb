@@ -241,8 +241,8 @@ Partial Public Class Form1
                                 & ex.Message)
 
             ' This repeats the folder and file setup after the error message. An exception thrown
-            ' here is not caught and leaves Form1_Load, so the layout, watcher and timer setup
-            ' below never runs.
+            ' here is caught and shown, so the layout, watcher and timer setup below still runs.
+            Try
             Dim QSLp_Exists As Boolean = System.IO.Directory.Exists(MyPath_exe & "\QSLp")
             If QSLp_Exists = False Then
                 My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\QSLp")
@@ -261,9 +261,9 @@ Partial Public Class Form1
                 My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\Email_AD")
             End If
 
-            Dim MyAD_Exists2 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\QSL")
+            Dim MyAD_Exists2 As Boolean = System.IO.Directory.Exists(MyPath_exe & "\MyQSL")
             If MyAD_Exists2 = False Then
-                My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\QSL")
+                My.Computer.FileSystem.CreateDirectory(MyPath_exe & "\MyQSL")
             End If
 
             Dim QSLp1010p_Exists1 As Boolean = System.IO.File.Exists(MyPath_exe & "\1010p.QSLp")
@@ -295,6 +295,9 @@ Partial Public Class Form1
             If QSLpD42_Exists4 = False Then
                 My.Computer.FileSystem.CopyFile(MyPath_BMP & "\1010pD42.bmp", MyPath_exe & "\1010pD42.bmp", True)
             End If
+            Catch ex2 As Exception
+                MessageBox.Show("Form1_Load      1_Try_2" & vbNewLine & "     Error:" & ex2.Message)
+            End Try
 
         End Try
         '----------    コンボボックスにデータをセット(Form1_Load)-------- QSLp規格  
