@@ -28,8 +28,8 @@ Partial Public Class Form1
                 ' with "[", so it is added to the template buffer.
                 If Mid(lline, 1, 1) <> "[" Then
                     ' A line with no "=" gives a one-element array. Such a line can only reach
-                    ' Case Else, which reads element 0 alone.
-                    aryString = lline.Split(Sp)
+                    ' Case Else, which joins the elements again.
+                    aryString = lline.Split(Sp.ToCharArray(), 2)
 
 
                     'ｉｎｉファイルを読む
@@ -293,9 +293,9 @@ Partial Public Class Form1
                         ' is where FreeText5 and the lines after it end up.
                         Case Else
                             TextBox49.Text = Amoji
-                            ' Only the text before the first "=" is kept, so a template line that
-                            ' contains "=" loses the rest of that line.
-                            lline = aryString(0)
+                            ' The line is rebuilt whole, so a template line that contains "="
+                            ' keeps its text after the "=".
+                            lline = String.Join(Sp, aryString)
                             Amoji = Amoji & lline & vbNewLine
                     End Select
                 End If
