@@ -527,7 +527,7 @@ Partial Public Class Form1
                 lline = r.ReadLine()
                 ' Block headers and "[EOF]" lines are skipped.
                 If Mid(lline, 1, 1) <> "[" Then
-                    aryString = lline.Split(Sp)
+                    aryString = lline.Split(Sp.ToCharArray(), 2)
 
                     Select Case aryString(0)
                         Case "VersionQSLp"
@@ -1096,7 +1096,7 @@ Partial Public Class Form1
                         ' TextBox3 is this reader's scratch box, as TextBox49 is LOAD_ini_File's.
                         Case Else
                             TextBox3.Text = Bmoji
-                            lline = aryString(0)
+                            lline = String.Join(Sp, aryString)
                             Bmoji = Bmoji & lline & vbNewLine
                     End Select
                 End If
