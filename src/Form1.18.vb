@@ -27,7 +27,7 @@ Partial Public Class Form1
                 If TextBox213.Text = "ff008040" Then TextBox213.Text = "Teal"
                 If TextBox213.Text = "ff004040" Then TextBox213.Text = "Black"
                 If TextBox213.Text = "ff80ffff" Then TextBox213.Text = "Skyblue"
-                If TextBox213.Text = "ff004080" Then TextBox213.Text = "DarkGreen"
+                If TextBox213.Text = "ff004080" Then TextBox213.Text = "Navy"
                 If TextBox213.Text = "ff408080" Then TextBox213.Text = "DarkOliveGreen"
                 If TextBox213.Text = "ff0080ff" Then TextBox213.Text = "Blue"
                 If TextBox213.Text = "ff0080c0" Then TextBox213.Text = "DeepSkyBlue"

@@ -140,7 +140,7 @@ Partial Public Class Form1
                 If TextBox211.Text = "ff008040" Then TextBox211.Text = "Teal"
                 If TextBox211.Text = "ff004040" Then TextBox211.Text = "Black"
                 If TextBox211.Text = "ff80ffff" Then TextBox211.Text = "Skyblue"
-                If TextBox211.Text = "ff004080" Then TextBox211.Text = "DarkGreen"
+                If TextBox211.Text = "ff004080" Then TextBox211.Text = "Navy"
                 If TextBox211.Text = "ff408080" Then TextBox211.Text = "DarkOliveGreen"
                 If TextBox211.Text = "ff0080ff" Then TextBox211.Text = "Blue"
                 If TextBox211.Text = "ff0080c0" Then TextBox211.Text = "DeepSkyBlue"

@@ -225,7 +225,7 @@ Partial Public Class Form1
                     My_TextBox8.Text = "Skyblue"
                 End If
                 If My_TextBox8.Text = "ff004080" Then
-                    My_TextBox8.Text = "DarkGreen"
+                    My_TextBox8.Text = "Navy"
                 End If
                 If My_TextBox8.Text = "ff408080" Then
                     My_TextBox8.Text = "DarkOliveGreen"
@@ -343,7 +343,7 @@ Partial Public Class Form1
                     My_TextBox9.Text = "Skyblue"
                 End If
                 If My_TextBox9.Text = "ff004080" Then
-                    My_TextBox9.Text = "DarkGreen"
+                    My_TextBox9.Text = "Navy"
                 End If
                 If My_TextBox9.Text = "ff408080" Then
                     My_TextBox9.Text = "DarkOliveGreen"

@@ -350,7 +350,7 @@ Partial Public Class Form1
                     Ur_TextBox8.Text = "Skyblue"
                 End If
                 If Ur_TextBox8.Text = "ff004080" Then
-                    Ur_TextBox8.Text = "DarkGreen"
+                    Ur_TextBox8.Text = "Navy"
                 End If
                 If Ur_TextBox8.Text = "ff408080" Then
                     Ur_TextBox8.Text = "DarkOliveGreen"
@@ -459,7 +459,7 @@ Partial Public Class Form1
                     Ur_TextBox9.Text = "Skyblue"
                 End If
                 If Ur_TextBox9.Text = "ff004080" Then
-                    Ur_TextBox9.Text = "DarkGreen"
+                    Ur_TextBox9.Text = "Navy"
                 End If
                 If Ur_TextBox9.Text = "ff408080" Then
                     Ur_TextBox9.Text = "DarkOliveGreen"

@@ -419,7 +419,7 @@ Partial Public Class Form1
                 If Rem_TextBox8.Text = "ff008040" Then Rem_TextBox8.Text = "Teal"
                 If Rem_TextBox8.Text = "ff004040" Then Rem_TextBox8.Text = "Black"
                 If Rem_TextBox8.Text = "ff80ffff" Then Rem_TextBox8.Text = "Skyblue"
-                If Rem_TextBox8.Text = "ff004080" Then Rem_TextBox8.Text = "DarkGreen"
+                If Rem_TextBox8.Text = "ff004080" Then Rem_TextBox8.Text = "Navy"
                 If Rem_TextBox8.Text = "ff408080" Then Rem_TextBox8.Text = "DarkOliveGreen"
                 If Rem_TextBox8.Text = "ff0080ff" Then Rem_TextBox8.Text = "Blue"
                 If Rem_TextBox8.Text = "ff0080c0" Then Rem_TextBox8.Text = "DeepSkyBlue"
