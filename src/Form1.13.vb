@@ -425,17 +425,16 @@ Partial Public Class Form1
             End If
 
             '  MHzから mに変換
-            Dim CD_disp_Mhz_Int As Integer
+            Dim CD_disp_Mhz_Int As Double
             Dim CD_disp_Mhz_Int3 As Integer
             If Button14.Text = "m" Then
-                ' Assigning the text to an Integer parses it and rounds to the nearest whole MHz.
-                ' Non-numeric text throws here and goes to the Catch.
+                ' Assigning the text to a Double parses it. Non-numeric text throws here and goes
+                ' to the Catch.
                 CD_disp_Mhz_Int = Mhz1
-                ' Integer assignments round, so the wavelength is 300 divided by the rounded MHz
-                ' and then rounded again. For example, 1.8 becomes 2, giving 150 m, and 7.025
-                ' becomes 7, giving 43 m. A frequency of 0.5 MHz or less rounds to 0, 300 / 0
-                ' gives infinity, and storing that in an Integer throws OverflowException, which
-                ' lands in the Catch below.
+                ' The wavelength is 300 divided by the MHz, rounded to a whole metre. For example,
+                ' 1.8 gives 167 m and 7.025 gives 43 m. A frequency of 0 gives infinity, and
+                ' storing that in an Integer throws OverflowException, which lands in the Catch
+                ' below.
                 CD_disp_Mhz_Int3 = 300 / CD_disp_Mhz_Int
                 TextBox4.Text = CStr(CD_disp_Mhz_Int3) + " m"
             End If

@@ -170,7 +170,7 @@ Partial Public Class Form1
             vSendData.lpData = TextBox19.Text
             So = Me.Handle
             iRtn = SendMessage(wH, WM_COPYDATA, So, vSendData)
-            SetForegroundWindow(iRtn)
+            SetForegroundWindow(wH)
             SendKeys.Send("{ESC}")
             HamlogEditON = "ON"
         Catch ex As Exception
