@@ -103,11 +103,10 @@ Partial Public Class Form1
             End If
             Dim myFontfamily As String, myFontsize As Single
             myFontfamily = ALL_TextBox1.Text
-            ' Convert.ToSingle parses with the current culture. Empty or non-numeric text throws,
-            ' and a size of zero or less makes the Font constructor throw. Either way the Catch
-            ' below reports it in a message box and the resize at the end is skipped, so the box
-            ' keeps its previous size.
-            myFontsize = Convert.ToSingle(ALL_TextBox2.Text)
+            ' TryParse reads with the current culture. Empty or non-numeric text, or a size of
+            ' zero or less, ends this paint before the resize at the end, so the box keeps its
+            ' previous size.
+            If Not Single.TryParse(ALL_TextBox2.Text, myFontsize) OrElse myFontsize <= 0 Then Exit Sub
             Dim myFont As New Font(myFontfamily, myFontsize, myFontstyle)
             ' Color.FromName returns a colour with all ARGB components zero for an unrecognised
             ' name, so that layer draws nothing visible.
@@ -223,7 +222,7 @@ Partial Public Class Form1
             End If
             Dim myFontfamily As String, myFontsize As Single
             myFontfamily = ALL_TextBox1.Text
-            myFontsize = Convert.ToSingle(ALL_TextBox2.Text)
+            If Not Single.TryParse(ALL_TextBox2.Text, myFontsize) OrElse myFontsize <= 0 Then Exit Sub
             Dim myFont As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim myBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim myBrush2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
@@ -352,7 +351,7 @@ Partial Public Class Form1
             End If
             Dim myFontfamily As String, myFontsize As Single
             myFontfamily = ALL_TextBox1.Text
-            myFontsize = Convert.ToSingle(ALL_TextBox2.Text)
+            If Not Single.TryParse(ALL_TextBox2.Text, myFontsize) OrElse myFontsize <= 0 Then Exit Sub
             Dim myFont As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim myBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim myBrush2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
@@ -440,7 +439,7 @@ Partial Public Class Form1
             End If
             Dim myFontfamily As String, myFontsize As Single
             myFontfamily = ALL_TextBox1.Text
-            myFontsize = Convert.ToSingle(ALL_TextBox2.Text)
+            If Not Single.TryParse(ALL_TextBox2.Text, myFontsize) OrElse myFontsize <= 0 Then Exit Sub
             Dim myFont As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim myBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim myBrush2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
