@@ -58,6 +58,14 @@ Public Class CardEditTests
         Assert.Equal("7025 KHz", Ui(Function() Ctl(f, "TextBox4").Text))
         Click(Ctl(f, "Button14"))
         Assert.Equal("43 m", Ui(Function() Ctl(f, "TextBox4").Text))
+        ' Metres come from the frequency itself, not from it rounded to a whole MHz (75 m).
+        Ui(Sub() Ctl(f, "TextBox10").Text = "3.5 MHz")
+        For i = 1 To 3 : Click(Ctl(f, "Button14")) : Next
+        Assert.Equal("86 m", Ui(Function() Ctl(f, "TextBox4").Text))
+        ' A size being typed (empty for now) leaves the texts unpainted, with no message box on each repaint.
+        Ui(Sub() Ctl(f, "ALL_TextBox2").Text = "")
+        Ui(Sub() f.Refresh())
+        Pump(500)
         Click(Ctl(f, "Rem_CheckBox2"))
         Assert.True(Ui(Function() Ctl(f, "Rem_NumericUpDown3").Visible AndAlso Not Ctl(f, "Rem_NumericUpDown1").Visible))
         NoError()

@@ -10,6 +10,10 @@ Public Class SmallHelperTests
         Dim tips As ToolTip = Member(f, "ToolTip1")
         Assert.True(Ui(Function() tips.Active AndAlso tips.IsBalloon))
         Assert.Equal("Email アドレス記入" & vbCrLf & "FTPアップ時は不要", Ui(Function() tips.GetToolTip(ctl("TextBox16"))))
+        Assert.Equal({"Hamlog = Remarks2 GET", "Hamlog = Remarks GET 無し", "RIG/ANT のフォント変更/色"}, Ui(Function() {"RadioButton2", "RadioButton3", "Button57"}.Select(Function(n) tips.GetToolTip(ctl(n))).ToArray()))
+        ' Help follows the box however it changes, here set from code.
+        Ui(Sub() CType(ctl("CheckBox12"), CheckBox).Checked = False)
+        Assert.False(Ui(Function() tips.Active))
 
         Dim opened = FakeXdgOpen(), links = Enumerable.Range(1, 5).Select(Function(i) CType(ctl("LinkLabel" & i), LinkLabel)).ToList()
         links.ForEach(Sub(l) CallMember(l, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Ui(Function() l.Links(0)))))
