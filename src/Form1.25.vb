@@ -539,9 +539,11 @@ Partial Public Class Form1
             ' know, so that text copy is not seen.
             Dim fontBrush As New SolidBrush(Color.FromName(Conf_TextBox3.Text))
             Dim fontBrushOpp As New SolidBrush(Color.FromName(Conf_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             If Not Conf_CheckBox2.Checked Then
                 Dim intX01 As Integer = Convert.ToInt32(Conf_NumericUpDown1.Value) '誤差值為零時
                 Dim intY01 As Integer = Convert.ToInt32(Conf_NumericUpDown2.Value)
+                PadX = Max(0, intX01) : PadY = Max(0, intY01)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 ' The Conf_TextBox8 copy at 0,0 shows as a shadow behind the main text offset by
                 ' spinners 1 and 2. With both offsets at 0 it is hidden.
@@ -566,10 +568,12 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox1.Text, aFont, fontBrush, intXX01 + intSY01, intYY01 + intSY01)
                 End Using
                 fontBrushER.Dispose()
+                PadX = intXX01 + Max(0, Max(intSX01, intSY01))
+                PadY = intYY01 + Max(0, Max(intSX01, intSY01))
             End If
-            ' The text is measured with the plain font, without bold, italic or underline, and
-            ' wraps at 580 px. The box gets 15 px of extra width and 3 px of extra height.
-            Dim font As New Font(StrFont, SingleSize)
+            ' The text is measured with the drawing style and wraps at 580 px. The box gets 15 px
+            ' of extra width and 3 px of extra height, plus the shadow or outline offsets.
+            Dim font As New Font(StrFont, SingleSize, objSytle)
             Dim photo As New Bitmap(580, 580)
             Dim strF As New StringFormat()
             Dim fWidth As Integer = 580
@@ -583,8 +587,8 @@ Partial Public Class Form1
             objFont.Dispose()
             fontBrush.Dispose()
             fontBrushOpp.Dispose()
-            PictureBox4.Width = stringSize.Width + 15 '加上頭尾空白部份
-            PictureBox4.Height = stringSize.Height + 3
+            PictureBox4.Width = stringSize.Width + 15 + PadX '加上頭尾空白部份
+            PictureBox4.Height = stringSize.Height + 3 + PadY
             PictureBox4.BringToFront()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox4.Paint" & vbCrLf & "Error:" & ex.Message)

@@ -376,6 +376,7 @@ Partial Public Class Form1
 
             Dim font1 As Font
             Dim Brush1, Brush2 As System.Drawing.SolidBrush
+            Dim PadX As Integer = 0, PadY As Integer = 0
 
             If My_TextBox4.Text = "True" Then
                 Style = Style Or FontStyle.Bold
@@ -409,6 +410,7 @@ Partial Public Class Form1
                 ' X, Y for Brush1
                 Dim NewX As Integer = Convert.ToInt32(My_NumericUpDown1.Value)
                 Dim NewY As Integer = Convert.ToInt32(My_NumericUpDown2.Value)
+                PadX = Math.Max(0, NewX) : PadY = Math.Max(0, NewY)
 
                 ' AntiAlias is set before the first DrawString so both layers are smoothed alike.
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
@@ -464,10 +466,12 @@ Partial Public Class Form1
 
                 End Using
                 Brush2_txt.Dispose()
+                PadX = NewX + Math.Max(0, Math.Max(NewX_2, NewY_2))
+                PadY = NewY + Math.Max(0, Math.Max(NewX_2, NewY_2))
             End If
 
 
-            Dim font As New Font(fname, fontsize)
+            Dim font As New Font(fname, fontsize, Style)
             ' The 580×580 scratch bitmap only supplies a Graphics for measuring. 580 is also the
             ' wrap width, so text wider than 580 px wraps and the box grows taller instead of
             ' wider.
@@ -477,8 +481,8 @@ Partial Public Class Form1
             obrazek = Graphics.FromImage(bitmapowy)
 
             obrazek.DrawString(MyT_TextBox1.Text, font, Brushes.Black, 0, 0, columna)
-            ' Measurement uses the regular style, without the "de " prefix and without the
-            ' offsets.
+            ' Measurement uses the drawing style, without the "de " prefix. The offsets are added
+            ' to the box size below.
             Dim sizeF1 As SizeF = obrazek.MeasureString(MyT_TextBox1.Text, font, irozmiar, columna)
 
             ' The size is set after drawing. This pass was clipped to the old bounds, so a larger
@@ -486,13 +490,13 @@ Partial Public Class Form1
             If My_CheckBox3.Checked = True Then
                 ' The +80 leaves room for the "de " prefix, which the measured string lacks. Text
                 ' measuring 200×30 gives a 280×33 box, or 210×33 without the prefix.
-                PictureBox5.Width = CInt(sizeF1.Width + 80) ' You can play with this number to have a better fit
+                PictureBox5.Width = CInt(sizeF1.Width + 80 + PadX) ' You can play with this number to have a better fit
 
-                PictureBox5.Height = CInt(sizeF1.Height + 3)
+                PictureBox5.Height = CInt(sizeF1.Height + 3 + PadY)
             Else
-                PictureBox5.Width = CInt(sizeF1.Width + 10) ' You can play with this number to have a better fit
+                PictureBox5.Width = CInt(sizeF1.Width + 10 + PadX) ' You can play with this number to have a better fit
 
-                PictureBox5.Height = CInt(sizeF1.Height + 3)
+                PictureBox5.Height = CInt(sizeF1.Height + 3 + PadY)
             End If
             ' Keeps the preview above sibling controls once it has grown.
             PictureBox5.BringToFront()

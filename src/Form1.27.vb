@@ -592,6 +592,7 @@ Partial Public Class Form1
             'Create a solid brush.
             Dim ForeGr_Brush As New SolidBrush(System.Drawing.Color.FromName(My_TextBox3.Text))
             Dim backGr_Brush As New SolidBrush(System.Drawing.Color.FromName(My_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
 
 
             ' Shadow mode. The background colour goes at 0,0 and the text colour at the offset,
@@ -600,6 +601,7 @@ Partial Public Class Form1
                 Dim Pic5_NewSizeX, Pic5_NewSizeY As Integer '(1-4)x(1-4)y
                 Pic5_NewSizeX = Convert.ToInt32(My_NumericUpDown1.Value)
                 Pic5_NewSizeY = Convert.ToInt32(My_NumericUpDown2.Value)
+                PadX = Math.Max(0, Pic5_NewSizeX) : PadY = Math.Max(0, Pic5_NewSizeY)
 
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 If My_CheckBox4.Checked = True Then
@@ -631,11 +633,13 @@ Partial Public Class Form1
                     e.Graphics.DrawString(MyT_TextBox2.Text, f, ForeGr_Brush, DiffuseX_1 + Pic5_NewSizeY, DiffuseY_1 + Pic5_NewSizeY)
                 End Using
                 backGr_Solidbrush.Dispose()
+                PadX = DiffuseX_1 + Math.Max(0, Math.Max(Pic5_NewSizeX, Pic5_NewSizeY))
+                PadY = DiffuseY_1 + Math.Max(0, Math.Max(Pic5_NewSizeX, Pic5_NewSizeY))
             End If
 
 
             '***************************************************************************************************
-            Dim Fnt2 As New Font(FntStr, FntSz)
+            Dim Fnt2 As New Font(FntStr, FntSz, FntStyl)
             'Bitmap with our text
             Dim bmp As New Bitmap(580, 580)
 
@@ -644,8 +648,8 @@ Partial Public Class Form1
             Dim Height As Integer
             'Set for rough estimates first 
             Height = 580
-            ' The text is measured with the family and size only. Bold, italic, the shadow offset
-            ' and the outline spread do not enter the size.
+            ' The text is measured with the drawing style. The shadow offset or the outline spread
+            ' is added to the box size below.
             G = Graphics.FromImage(bmp)
             G.DrawString(MyT_TextBox2.Text, Fnt2, Brushes.Black, 0, 0, SF)
             ' The 580 px width limit makes longer text wrap, so the measured height grows instead
@@ -654,8 +658,8 @@ Partial Public Class Form1
             If My_CheckBox4.Checked = True Then
                 ' Changing the size inside Paint causes another paint. This settles once the
                 ' measured size stays the same.
-                PictureBox32.Width = CInt(sz.Width + 10)
-                PictureBox32.Height = CInt(sz.Height + 5)
+                PictureBox32.Width = CInt(sz.Width + 10 + PadX)
+                PictureBox32.Height = CInt(sz.Height + 5 + PadY)
             End If
             G.Dispose()
             bmp.Dispose()

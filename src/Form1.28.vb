@@ -50,6 +50,7 @@ Partial Public Class Form1
             ' brush draws nothing visible.
             Dim myBrush As New SolidBrush(Color.FromName(Ur_TextBox3.Text))
             Dim myBrushShadow As New SolidBrush(Color.FromName(Ur_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             ' Unchecked means drop-shadow mode. Checked means outline mode, which is drawn in the
             ' Else branch.
             If Ur_CheckBox2.Checked = False Then
@@ -57,6 +58,7 @@ Partial Public Class Form1
                 ' becomes 4.
                 Dim x As Integer = Convert.ToInt32(Ur_NumericUpDown1.Value)
                 Dim y As Integer = Convert.ToInt32(Ur_NumericUpDown2.Value)
+                PadX = Math.Max(0, x) : PadY = Math.Max(0, y)
                 e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
                 If Ur_CheckBox3.Checked = True Then			'-To
                     ' The shadow is drawn first at the origin and the text second at (x, y), so
@@ -98,10 +100,12 @@ Partial Public Class Form1
                     End If
                 End Using
                 myBrushB.Dispose()
+                PadX = xx + Math.Max(0, Math.Max(x, y))
+                PadY = yy + Math.Max(0, Math.Max(x, y))
             End If
-            ' The box size is measured on a scratch 580x580 bitmap, using the font without Bold,
-            ' Italic or Underline and without the "To " prefix.
-            Dim upparafon3 As New Font(upperfont, uppersize)
+            ' The box size is measured on a scratch 580x580 bitmap, using the drawing style but
+            ' without the "To " prefix. The offsets are added to the box size below.
+            Dim upparafon3 As New Font(upperfont, uppersize, textStyle)
             Dim DefineBitmap As Bitmap = New Bitmap(580, 580)
             Dim U_DrawFormat As New StringFormat
             ' Text wider than 580 pixels wraps in MeasureString, so Height grows instead of Width.
@@ -120,11 +124,11 @@ Partial Public Class Form1
             ' The "To " prefix is not part of the measured text, so this branch adds 50 pixels of
             ' width instead of 10. A measured 123.6 wide becomes a box 174 wide.
             If Ur_CheckBox3.Checked = True Then			'"To
-                PictureBox6.Width = textSize.Width + 50
-                PictureBox6.Height = textSize.Height + 3
+                PictureBox6.Width = textSize.Width + 50 + PadX
+                PictureBox6.Height = textSize.Height + 3 + PadY
             Else
-                PictureBox6.Width = textSize.Width + 10
-                PictureBox6.Height = textSize.Height + 3
+                PictureBox6.Width = textSize.Width + 10 + PadX
+                PictureBox6.Height = textSize.Height + 3 + PadY
             End If
             ' Brings the caption above its sibling controls again on every repaint.
             PictureBox6.BringToFront()

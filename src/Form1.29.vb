@@ -96,6 +96,7 @@ Partial Public Class Form1
             ForeColor_ = New SolidBrush(Drawing.Color.FromName(ALL_TextBox3.Text))
             Dim BackColor_ As SolidBrush
             BackColor_ = New SolidBrush(Drawing.Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             ' In shadow mode the background-colour copy goes down first at (0, 0) and the
             ' foreground over it at the offset. An offset of (2, 3) leaves the shadow showing 2 px
             ' to the left and 3 px above.
@@ -104,6 +105,7 @@ Partial Public Class Form1
                 Dim Y_ As Integer
                 X_ = CType(ALL_NumericUpDown1.Value, Integer)
                 Y_ = CType(ALL_NumericUpDown2.Value, Integer)
+                PadX = Math.Max(0, X_) : PadY = Math.Max(0, Y_)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox100.Text, NewFONT, BackColor_, 0, 0)
                 e.Graphics.DrawString(TextBox100.Text, NewFONT, ForeColor_, X_, Y_)
@@ -134,11 +136,13 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox100.Text, t, ForeColor_, Offset1 + Y_, Offset2 + Y_)
                 End Using
                 BackColorII.Dispose()
+                PadX = Offset1 + Math.Max(0, Math.Max(X_, Y_))
+                PadY = Offset2 + Math.Max(0, Math.Max(X_, Y_))
             End If
 
-            ' The fit size is measured with the plain style of the same face and size. Bold,
-            ' italic, underline and the shadow or outline offsets do not change it.
-            Dim objFont As New Font(Name_, Size_)
+            ' The fit size is measured with the same face, size and style. The shadow or outline
+            ' offsets are added to the box size below.
+            Dim objFont As New Font(Name_, Size_, Style_)
 
             Dim bmp As New Bitmap(580, 580)
             Dim sfmt As New StringFormat
@@ -156,8 +160,8 @@ Partial Public Class Form1
             BackColor_.Dispose()
             ' MeasureString returns Singles, and the assignment rounds them to whole pixels. A
             ' 120.4 x 18.6 measure gives a 123 x 22 box after the 3 px pad.
-            PictureBox10.Width = myDrawSize.Width + 3
-            PictureBox10.Height = myDrawSize.Height + 3
+            PictureBox10.Width = myDrawSize.Width + 3 + PadX
+            PictureBox10.Height = myDrawSize.Height + 3 + PadY
             ' BringToFront keeps the preview above overlapping controls after each repaint.
             PictureBox10.BringToFront()
 
@@ -204,11 +208,13 @@ Partial Public Class Form1
             ForeColor_ = New SolidBrush(Drawing.Color.FromName(ALL_TextBox3.Text))
             Dim BackColor_ As SolidBrush
             BackColor_ = New SolidBrush(Drawing.Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             If ALL_CheckBox2.Checked = False Then
                 Dim X_ As Integer
                 Dim Y_ As Integer
                 X_ = CType(ALL_NumericUpDown1.Value, Integer)
                 Y_ = CType(ALL_NumericUpDown2.Value, Integer)
+                PadX = Math.Max(0, X_) : PadY = Math.Max(0, Y_)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 e.Graphics.DrawString(TextBox5.Text, NewFONT, BackColor_, 0, 0)
                 e.Graphics.DrawString(TextBox5.Text, NewFONT, ForeColor_, X_, Y_)
@@ -231,9 +237,11 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox5.Text, t, ForeColor_, Offset1 + Y_, Offset2 + Y_)
                 End Using
                 BackColorII.Dispose()
+                PadX = Offset1 + Math.Max(0, Math.Max(X_, Y_))
+                PadY = Offset2 + Math.Max(0, Math.Max(X_, Y_))
             End If
 
-            Dim objFont As New Font(Name_, Size_)
+            Dim objFont As New Font(Name_, Size_, Style_)
 
             Dim bmp As New Bitmap(580, 580)
 
@@ -250,8 +258,8 @@ Partial Public Class Form1
             NewFONT.Dispose()
             ForeColor_.Dispose()
             BackColor_.Dispose()
-            PictureBox11.Width = myDrawSize.Width + 3
-            PictureBox11.Height = myDrawSize.Height + 3
+            PictureBox11.Width = myDrawSize.Width + 3 + PadX
+            PictureBox11.Height = myDrawSize.Height + 3 + PadY
             PictureBox11.BringToFront()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox11.Paint" & vbCrLf & "Error:" + ex.Message)

@@ -372,12 +372,14 @@ Partial Public Class Form1
             ' ALL_TextBox8 does not draw the picked colour.
             Dim ForeColorBrush As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim BackcolorBrush As SolidBrush = New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
             If ALL_CheckBox2.Checked = False Then
                 Dim tx, ty As Integer
                 ' Convert.ToInt32 rounds a fractional Decimal to the nearest integer, with ties
                 ' going to even.
                 tx = Convert.ToInt32(ALL_NumericUpDown1.Value)
                 ty = Convert.ToInt32(ALL_NumericUpDown2.Value)
+                PadX = Math.Max(0, tx) : PadY = Math.Max(0, ty)
                 e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                 ' The shadow is drawn first at the origin, and the foreground is drawn over it at
                 ' the offset. For example, offsets 2 and 3 put the shadow at (0,0) and the text at
@@ -409,13 +411,15 @@ Partial Public Class Form1
                     e.Graphics.DrawString(TextBox102.Text, fnt, ForeColorBrush, xi + oy, yi + oy)
                 End Using
                 MycolorBrush.Dispose()
+                PadX = xi + Math.Max(0, Math.Max(ox, oy))
+                PadY = yi + Math.Max(0, Math.Max(ox, oy))
             End If
             N12_Font.Dispose()
             ForeColorBrush.Dispose()
             BackcolorBrush.Dispose()
-            ' Measuring uses a font with no style flags, so the extra width of bold or italic and
-            ' the shadow or outline offsets are not counted in the size.
-            MyFont = New Font(fntName, fntSize)
+            ' Measuring uses the same style flags as the drawing font, and PadX/PadY add the
+            ' shadow or outline offsets to the size.
+            MyFont = New Font(fntName, fntSize, fntStyle)
             MyBitmap = New Bitmap(580, 580)
             Dim stringFormat As New StringFormat
             ' Text is measured against a 580 px layout width, so longer text wraps and the box
@@ -430,8 +434,8 @@ Partial Public Class Form1
             stringFormat.Dispose()
             ' Three pixels are added to each measured side and CInt rounds the result. For
             ' example, a 120.4 x 18.6 measurement gives a 123 x 22 box.
-            PictureBox12.Width = CInt(tSize.Width + 3)
-            PictureBox12.Height = CInt(tSize.Height + 3)
+            PictureBox12.Width = CInt(tSize.Width + 3 + PadX)
+            PictureBox12.Height = CInt(tSize.Height + 3 + PadY)
             ' Keeps this box above PictureBox13 and any other control it overlaps after resizing.
             PictureBox12.BringToFront()
         Catch ex As System.Exception

@@ -112,6 +112,7 @@ Partial Public Class Form1
             ' name, so that layer draws nothing visible.
             Dim myBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim myBrush2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
 
             If ALL_CheckBox2.Checked = False Then
                 Dim myOffsetX As Integer, myOffsetY As Integer
@@ -119,6 +120,7 @@ Partial Public Class Form1
                 ' offsets are lost.
                 myOffsetX = ALL_NumericUpDown1.Value
                 myOffsetY = ALL_NumericUpDown2.Value
+                PadX = Math.Max(0, myOffsetX) : PadY = Math.Max(0, myOffsetY)
                 e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
 
                 ' Order matters: the TextBox8 colour is painted first at 0,0 and the main colour
@@ -155,12 +157,14 @@ Partial Public Class Form1
                     ' shifted by the NumericUpDown4 value, so with 1 the text starts at 3,3.
                     e.Graphics.DrawString(TextBox110.Text, myFont2, myBrush, myOffsetX + myOffsetY2, myOffsetY + myOffsetY2)
                 End Using
+                PadX = myOffsetX + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
+                PadY = myOffsetY + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
 
             End If
 
-            ' The box is sized from family and size only, without the style flags, measured on a
-            ' scratch 580 by 580 bitmap.
-            Dim FF As New Font(myFontfamily, myFontsize)
+            ' The box is sized from the styled font, measured on a scratch 580 by 580 bitmap, plus
+            ' PadX/PadY for the shadow or outline offsets.
+            Dim FF As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim bitmap As New Bitmap(580, 580)
             Dim format As StringFormat = New StringFormat()
             Dim W = 580
@@ -171,8 +175,8 @@ Partial Public Class Form1
             Dim size As SizeF = gg.MeasureString(TextBox110.Text, FF, W, format)
             ' Single to Integer rounds, so a measured 96.4 by 18.2 gives a 99 by 21 box once the 3
             ' px pad is added.
-            PictureBox20.Width = size.Width + 3
-            PictureBox20.Height = size.Height + 3
+            PictureBox20.Width = size.Width + 3 + PadX
+            PictureBox20.Height = size.Height + 3 + PadY
             ' Keeps this caption above overlapping controls after it is redrawn.
             PictureBox20.BringToFront()
 
@@ -226,11 +230,13 @@ Partial Public Class Form1
             Dim myFont As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim myBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim myBrush2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
 
             If ALL_CheckBox2.Checked = False Then
                 Dim myOffsetX As Integer, myOffsetY As Integer
                 myOffsetX = ALL_NumericUpDown1.Value
                 myOffsetY = ALL_NumericUpDown2.Value
+                PadX = Math.Max(0, myOffsetX) : PadY = Math.Max(0, myOffsetY)
                 e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
 
                 e.Graphics.DrawString(TextBox4.Text, myFont, myBrush2, 0, 0)
@@ -254,10 +260,12 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox4.Text, myFont2, myBrush, myOffsetX + myOffsetY2, myOffsetY + myOffsetY2)
                 End Using
+                PadX = myOffsetX + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
+                PadY = myOffsetY + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
 
             End If
 
-            Dim FF As New Font(myFontfamily, myFontsize)
+            Dim FF As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim bitmap As New Bitmap(580, 580)
             Dim format As StringFormat = New StringFormat()
             Dim W = 580
@@ -265,8 +273,8 @@ Partial Public Class Form1
             gg.DrawString(TextBox4.Text, FF, Brushes.Black, 0, 0, format)
             Dim size As SizeF = gg.MeasureString(TextBox4.Text, FF, W, format)
             ' This box pads its width by 10 instead of 3.
-            PictureBox21.Width = size.Width + 10
-            PictureBox21.Height = size.Height + 3
+            PictureBox21.Width = size.Width + 10 + PadX
+            PictureBox21.Height = size.Height + 3 + PadY
             PictureBox21.BringToFront()
 
         Catch ex As Exception
@@ -355,11 +363,13 @@ Partial Public Class Form1
             Dim myFont As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim myBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim myBrush2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
 
             If ALL_CheckBox2.Checked = False Then
                 Dim myOffsetX As Integer, myOffsetY As Integer
                 myOffsetX = ALL_NumericUpDown1.Value
                 myOffsetY = ALL_NumericUpDown2.Value
+                PadX = Math.Max(0, myOffsetX) : PadY = Math.Max(0, myOffsetY)
                 e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
 
                 e.Graphics.DrawString(TextBox112.Text, myFont, myBrush2, 0, 0)
@@ -383,18 +393,20 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox112.Text, myFont2, myBrush, myOffsetX + myOffsetY2, myOffsetY + myOffsetY2)
                 End Using
+                PadX = myOffsetX + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
+                PadY = myOffsetY + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
 
             End If
 
-            Dim FF As New Font(myFontfamily, myFontsize)
+            Dim FF As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim bitmap As New Bitmap(580, 580)
             Dim format As StringFormat = New StringFormat()
             Dim W = 580
             Dim gg As Graphics = Graphics.FromImage(bitmap)
             gg.DrawString(TextBox112.Text, FF, Brushes.Black, 0, 0, format)
             Dim size As SizeF = gg.MeasureString(TextBox112.Text, FF, W, format)
-            PictureBox22.Width = size.Width + 3
-            PictureBox22.Height = size.Height + 3
+            PictureBox22.Width = size.Width + 3 + PadX
+            PictureBox22.Height = size.Height + 3 + PadY
             PictureBox22.BringToFront()
 
         Catch ex As Exception
@@ -443,11 +455,13 @@ Partial Public Class Form1
             Dim myFont As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim myBrush As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
             Dim myBrush2 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+            Dim PadX As Integer = 0, PadY As Integer = 0
 
             If ALL_CheckBox2.Checked = False Then
                 Dim myOffsetX As Integer, myOffsetY As Integer
                 myOffsetX = ALL_NumericUpDown1.Value
                 myOffsetY = ALL_NumericUpDown2.Value
+                PadX = Math.Max(0, myOffsetX) : PadY = Math.Max(0, myOffsetY)
                 e.Graphics.TextRenderingHint = TextRenderingHint.AntiAlias
 
                 e.Graphics.DrawString(TextBox11.Text, myFont, myBrush2, 0, 0)
@@ -471,18 +485,20 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox11.Text, myFont2, myBrush, myOffsetX + myOffsetY2, myOffsetY + myOffsetY2)
                 End Using
+                PadX = myOffsetX + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
+                PadY = myOffsetY + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
 
             End If
 
-            Dim FF As New Font(myFontfamily, myFontsize)
+            Dim FF As New Font(myFontfamily, myFontsize, myFontstyle)
             Dim bitmap As New Bitmap(580, 580)
             Dim format As StringFormat = New StringFormat()
             Dim W = 580
             Dim gg As Graphics = Graphics.FromImage(bitmap)
             gg.DrawString(TextBox11.Text, FF, Brushes.Black, 0, 0, format)
             Dim size As SizeF = gg.MeasureString(TextBox11.Text, FF, W, format)
-            PictureBox23.Width = size.Width + 3
-            PictureBox23.Height = size.Height + 3
+            PictureBox23.Width = size.Width + 3 + PadX
+            PictureBox23.Height = size.Height + 3 + PadY
             PictureBox23.BringToFront()
 
         Catch ex As Exception

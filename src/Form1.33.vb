@@ -45,11 +45,13 @@ Partial Public Class Form1
                 ' Color.FromName needs a known colour name or the text Color.Name gives. Button55
                 ' maps some dialog colours to names for this.
                 Dim BColor As New SolidBrush(Color.FromName(Rem_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
                 'Do not Draw the Outside Text Border for Dipict Note Page
                 If Rem_CheckBox2.Checked = False Then
                     'Text Down from the top left corner of the picture box
                     Dim dX As Integer = CInt(Rem_NumericUpDown1.Value)
                     Dim dY As Integer = CInt(Rem_NumericUpDown2.Value)
+                    PadX = Math.Max(0, dX) : PadY = Math.Max(0, dY)
                     'Display followed by Remarks
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                     ' The background brush is drawn first at 0,0 and the text colour is then drawn
@@ -80,10 +82,12 @@ Partial Public Class Form1
                         e.Graphics.DrawString(TextBox118.Text, f1, FColor, dX1 + dY2, dY1 + dY2)    'Make a Shadow
                     End Using
                     Bo1Color.Dispose()
+                    PadX = dX1 + Math.Max(0, Math.Max(dX2, dY2))
+                    PadY = dY1 + Math.Max(0, Math.Max(dX2, dY2))
                 End If
                 'Arrange and Size Picture Box 24
-                Dim drFont As New Font(dFName, dFSize)
-                ' Measuring uses a regular-style font at the same name and size, wrapped at 580
+                Dim drFont As New Font(dFName, dFSize, FStyle)
+                ' Measuring uses the drawing font's name, size and style, wrapped at 580
                 ' pixels. Text wider than that wraps and grows the height instead of the width.
                 Dim bmp As New Bitmap(580, 580)
                 Dim sf As New StringFormat
@@ -96,8 +100,8 @@ Partial Public Class Form1
                 Dim sz As SizeF
                 sz = g2.MeasureString(TextBox118.Text, drFont, boxWidth, sf)
                 'and change the size of the pic box
-                PictureBox24.Width = CInt(sz.Width + 3)
-                PictureBox24.Height = CInt(sz.Height + 3)
+                PictureBox24.Width = CInt(sz.Width + 3 + PadX)
+                PictureBox24.Height = CInt(sz.Height + 3 + PadY)
                 ' Keeps this box above the other controls it may now overlap after the resize.
                 PictureBox24.BringToFront()
                 g2.Dispose()
@@ -149,11 +153,13 @@ Partial Public Class Form1
                 'Textbox FColor
                 Dim FColor As New SolidBrush(Color.FromName(Rem_TextBox3.Text))
                 Dim BColor As New SolidBrush(Color.FromName(Rem_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
                 'Do not Draw the Outside Text Border for Dipict Note Page
                 If Rem_CheckBox2.Checked = False Then
                     'Text Down from the top left corner of the picture box
                     Dim dX As Integer = CInt(Rem_NumericUpDown1.Value)
                     Dim dY As Integer = CInt(Rem_NumericUpDown2.Value)
+                    PadX = Math.Max(0, dX) : PadY = Math.Max(0, dY)
                     'Display followed by Remarks
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                     e.Graphics.DrawString(TextBox15.Text, f, BColor, 0, 0)
@@ -176,9 +182,11 @@ Partial Public Class Form1
                         e.Graphics.DrawString(TextBox15.Text, f1, FColor, dX1 + dY2, dY1 + dY2)    'Make a Shadow
                     End Using
                     Bo1Color.Dispose()
+                    PadX = dX1 + Math.Max(0, Math.Max(dX2, dY2))
+                    PadY = dY1 + Math.Max(0, Math.Max(dX2, dY2))
                 End If
                 'Arrange and Size Picture Box 25
-                Dim drFont As New Font(dFName, dFSize)
+                Dim drFont As New Font(dFName, dFSize, FStyle)
                 Dim bmp As New Bitmap(580, 580)
                 Dim sf As New StringFormat
                 Dim boxWidth As Integer = 580
@@ -190,8 +198,8 @@ Partial Public Class Form1
                 Dim sz As SizeF
                 sz = g2.MeasureString(TextBox15.Text, drFont, boxWidth, sf)
                 'and change the size of the pic box
-                PictureBox25.Width = CInt(sz.Width + 10)
-                PictureBox25.Height = CInt(sz.Height + 3)
+                PictureBox25.Width = CInt(sz.Width + 10 + PadX)
+                PictureBox25.Height = CInt(sz.Height + 3 + PadY)
                 PictureBox25.BringToFront()
                 g2.Dispose()
                 bmp.Dispose()

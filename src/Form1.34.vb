@@ -199,11 +199,13 @@ Partial Public Class Form1
                 Dim Rig_Ant_Font As Font = New Font(Rig_FontName, Rig_FontSize, FS)
                 Dim drawBrush As SolidBrush = New SolidBrush(Color.FromName(Rig_TextBox3.Text))
                 Dim drawbrush_shadow As SolidBrush = New SolidBrush(Color.FromName(Rig_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
 
                 'To draw the Model/Rig/Antenna Text
                 If Rig_CheckBox2.Checked = False Then            'No Shadow 
                     Dim X As Integer = Convert.ToInt32(Rig_NumericUpDown1.Value)
                     Dim Y As Integer = Convert.ToInt32(Rig_NumericUpDown2.Value)
+                    PadX = Math.Max(0, X) : PadY = Math.Max(0, Y)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                     ' This pass draws the text in the Rig_TextBox8 colour at the origin, then the
                     ' next line draws it in the main colour at the spinner offset. With offset 0,0
@@ -235,20 +237,21 @@ Partial Public Class Form1
                         e.Graphics.DrawString(TextBox114.Text, Rig_Ant_Font_Shadow, drawBrush, X + Ys, Y + Ys)           'Draw the Text
                     End Using
                     drawbrush_shadowtext.Dispose()
+                    PadX = X + Math.Max(0, Math.Max(Xs, Ys)) : PadY = Y + Math.Max(0, Math.Max(Xs, Ys))
                 End If
                 'Make the bitmap image
-                Dim fnt As New Font(Rig_FontName, Rig_FontSize)
+                Dim fnt As New Font(Rig_FontName, Rig_FontSize, FS)
                 Dim bmp As New Bitmap(580, 580)
                 Dim fmt As New StringFormat
                 Dim width As Integer = 580
                 Dim g As Graphics = Graphics.FromImage(bmp)
                 g.DrawString(TextBox114.Text, fnt, Brushes.Black, 0, 0, fmt)
-                ' Measured with the plain font and a 580 pixel wrap width, so longer captions wrap
+                ' Measured with the styled font and a 580 pixel wrap width, so longer captions wrap
                 ' before the box is sized
                 Dim size As SizeF = g.MeasureString(TextBox114.Text, fnt, width, fmt)
                 ' The Single sum is rounded to a whole pixel, e.g. 57.4 + 3 gives 60
-                PictureBox26.Width = size.Width + 3
-                PictureBox26.Height = size.Height + 3
+                PictureBox26.Width = size.Width + 3 + PadX
+                PictureBox26.Height = size.Height + 3 + PadY
                 PictureBox26.BringToFront()
                 g.Dispose() : bmp.Dispose() : fnt.Dispose() : fmt.Dispose()
                 Rig_Ant_Font.Dispose() : drawBrush.Dispose() : drawbrush_shadow.Dispose()
@@ -291,6 +294,7 @@ Partial Public Class Form1
                 Dim Rig_Ant_Font As Font = New Font(Rig_FontName, Rig_FontSize, FS)
                 Dim drawBrush As SolidBrush = New SolidBrush(Color.FromName(Rig_TextBox3.Text))
                 Dim drawbrush_shadow As SolidBrush = New SolidBrush(Color.FromName(Rig_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
 
                 ' Tabs 0 to 9 select TextBoxRig1 to TextBoxRig10. Any other index leaves TextBox9
                 ' as it was
@@ -311,6 +315,7 @@ Partial Public Class Form1
                 If Rig_CheckBox2.Checked = False Then            'No Shadow 
                     Dim X As Integer = Convert.ToInt32(Rig_NumericUpDown1.Value)
                     Dim Y As Integer = Convert.ToInt32(Rig_NumericUpDown2.Value)
+                    PadX = Math.Max(0, X) : PadY = Math.Max(0, Y)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                     e.Graphics.DrawString(TextBox9.Text, Rig_Ant_Font, drawbrush_shadow, 0, 0)           'Draw Shadow
 
@@ -332,9 +337,10 @@ Partial Public Class Form1
                         e.Graphics.DrawString(TextBox9.Text, Rig_Ant_Font_Shadow, drawBrush, X + Ys, Y + Ys)           'Draw the Text
                     End Using
                     drawbrush_shadowtext.Dispose()
+                    PadX = X + Math.Max(0, Math.Max(Xs, Ys)) : PadY = Y + Math.Max(0, Math.Max(Xs, Ys))
                 End If
                 'Make the bitmap image
-                Dim fnt As New Font(Rig_FontName, Rig_FontSize)
+                Dim fnt As New Font(Rig_FontName, Rig_FontSize, FS)
                 Dim bmp As New Bitmap(580, 580)
                 Dim fmt As New StringFormat
                 Dim width As Integer = 580
@@ -342,8 +348,8 @@ Partial Public Class Form1
                 g.DrawString(TextBox9.Text, fnt, Brushes.Black, 0, 0, fmt)
                 Dim size As SizeF = g.MeasureString(TextBox9.Text, fnt, width, fmt)
                 ' The width gets 6 pixels of padding here against 3 for PictureBox26
-                PictureBox27.Width = size.Width + 6
-                PictureBox27.Height = size.Height + 3
+                PictureBox27.Width = size.Width + 6 + PadX
+                PictureBox27.Height = size.Height + 3 + PadY
                 PictureBox27.BringToFront()
                 g.Dispose() : bmp.Dispose() : fnt.Dispose() : fmt.Dispose()
                 Rig_Ant_Font.Dispose() : drawBrush.Dispose() : drawbrush_shadow.Dispose()

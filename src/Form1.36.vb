@@ -593,7 +593,7 @@ Partial Public Class Form1
                     style = style And Not FontStyle.Underline
                 End If
                 Dim Fonty As String = Qth_TextBox1.Text
-                ' Convert.ToSingle parses with the current culture, so "12.5" and "12,5" are read
+                ' TryParse reads with the current culture, so "12.5" and "12,5" are read
                 ' differently depending on regional settings. Empty or non-numeric text, or a
                 ' size of zero or less, ends this pass and nothing more is drawn.
                 Dim FontSize As Single
@@ -603,6 +603,7 @@ Partial Public Class Form1
                 ' misspelt colour therefore draws nothing instead of raising an error.
                 Dim MyBrushMiddle = New SolidBrush(Color.FromName(Qth_TextBox3.Text))
                 Dim MyBrushBack = New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
 
                 If Qth_CheckBox2.Checked = False Then
 
@@ -610,6 +611,7 @@ Partial Public Class Form1
                     ' becomes 4.
                     Dim Xpos As Integer = Convert.ToInt32(Qth_NumericUpDown1.Value)
                     Dim Ypos As Integer = Convert.ToInt32(Qth_NumericUpDown2.Value)
+                    PadX = Math.Max(0, Xpos) : PadY = Math.Max(0, Ypos)
 
                     ' Anti-aliasing applies to the shadow copy as well as the front text.
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias 'Smooth fonts and string.
@@ -647,13 +649,15 @@ Partial Public Class Form1
                         e.Graphics.DrawString(TextBox116.Text, Font, MyBrushMiddle, offsetX + Ypos, offsetY + Ypos)
                     End Using
                     MyBrushAround.Dispose()
+                    PadX = offsetX + Math.Max(0, Math.Max(Xpos, Ypos))
+                    PadY = offsetY + Math.Max(0, Math.Max(Xpos, Ypos))
                 End If
                 herFontx.Dispose()
                 MyBrushMiddle.Dispose()
                 MyBrushBack.Dispose()
                 ' The bitmap exists only to supply a Graphics for measuring. The string drawn into
                 ' it never reaches the screen.
-                Dim font1 As Font = New Font(Fonty, FontSize)
+                Dim font1 As Font = New Font(Fonty, FontSize, style)
                 Dim Bmp As New Bitmap(580, 580)
 
                 Dim SF = New StringFormat()
@@ -673,8 +677,8 @@ Partial Public Class Form1
                 font1.Dispose()
                 ' Changing the size inside this control's own Paint only affects later paints.
                 ' Everything drawn above was already clipped to the old size.
-                PictureBox28.Width = size.Width + 6
-                PictureBox28.Height = size.Height + 3
+                PictureBox28.Width = size.Width + 6 + PadX
+                PictureBox28.Height = size.Height + 3 + PadY
                 PictureBox28.BringToFront()
             End If
 

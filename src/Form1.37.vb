@@ -49,6 +49,7 @@ Partial Public Class Form1
                 Dim ForeColorBrush As SolidBrush = New SolidBrush(Color.FromName(Qth_TextBox3.Text))
 
                 Dim BackColorBrush As SolidBrush = New SolidBrush(Color.FromName(Qth_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
 
                 ' Copies the selected tab's text into Qth_TextBox10, which every draw below uses.
                 ' An index outside 0 to 3 leaves its previous text.
@@ -72,6 +73,7 @@ Partial Public Class Form1
                     ' 2.5 becomes 2.
                     Dim x As Integer = Convert.ToInt32(Qth_NumericUpDown1.Value)
                     Dim y As Integer = Convert.ToInt32(Qth_NumericUpDown2.Value)
+                    PadX = Math.Max(0, x) : PadY = Math.Max(0, y)
 
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
@@ -116,10 +118,12 @@ Partial Public Class Form1
                         e.Graphics.DrawString(Qth_TextBox10.Text, aFont2, ForeColorBrush, x + fy, y + fy)
 
                     End Using
+                    PadX = x + Math.Max(0, Math.Max(fx, fy))
+                    PadY = y + Math.Max(0, Math.Max(fx, fy))
 
                 End If
 
-                Dim aFont2b As New Font(familyname, fontsize)
+                Dim aFont2b As New Font(familyname, fontsize, style)
 
                 Dim bmp As New Bitmap(580, 580)
 
@@ -132,14 +136,14 @@ Partial Public Class Form1
                 g.DrawString(Qth_TextBox10.Text, aFont2b, Brushes.Black, 0, 0, sf)
 
                 ' The Integer argument is the maximum layout width, so text wider than 580 px
-                ' wraps and the measured height grows. The measurement uses a font without the
-                ' chosen style.
+                ' wraps and the measured height grows. The measurement uses the chosen style, and
+                ' the shadow or outline reach is added to the box below.
                 Dim SzF As SizeF = g.MeasureString(Qth_TextBox10.Text, aFont2b, height, sf)
 
                 ' Fits the preview box to the text plus a small margin. Assigning the Single to
                 ' the Integer property rounds it, e.g. 101.4 + 6 becomes 107.
-                PictureBox29.Width = SzF.Width + 6
-                PictureBox29.Height = SzF.Height + 3
+                PictureBox29.Width = SzF.Width + 6 + PadX
+                PictureBox29.Height = SzF.Height + 3 + PadY
                 PictureBox29.BringToFront()
 
                 g.Dispose()

@@ -165,6 +165,7 @@ Partial Public Class Form1
                 ' depends on Windows settings. Empty, non-numeric, zero or negative text ends
                 ' that paint.
                 If Not Single.TryParse(Qth_TextBox2.Text, sngEmSize) OrElse sngEmSize <= 0 Then Exit Sub
+                Dim PadX As Integer = 0, PadY As Integer = 0
 
                 Using fntInstance As Font = New Font(str4, sngEmSize, fntFontStyle)
 
@@ -177,6 +178,7 @@ Partial Public Class Form1
 
                     Dim inty1 As Integer = Convert.ToInt32(Qth_NumericUpDown1.Value)
                     Dim inty2 As Integer = Convert.ToInt32(Qth_NumericUpDown2.Value)
+                    PadX = Math.Max(0, inty1) : PadY = Math.Max(0, inty2)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
                     ' The shadow is drawn first at 0,0, then the main text at the spinner offset,
@@ -211,6 +213,8 @@ Partial Public Class Form1
                         ' outline. Qth_NumericUpDown4 moves it diagonally: a value of 1 puts it at
                         ' 3,3.
                         e.Graphics.DrawString(TextBox12.Text, f, brushColor4, CSng(inty3 + inty9), CSng(inty4 + inty9))
+                        PadX = inty3 + Math.Max(0, Math.Max(thickness, inty9))
+                        PadY = inty4 + Math.Max(0, Math.Max(thickness, inty9))
                     Finally
                         If Not f Is Nothing Then
                             f.Dispose()
@@ -221,9 +225,9 @@ Partial Public Class Form1
                 End Using
                 End Using
 
-                ' Sizing uses only the font family and size, on a 580 by 580 scratch bitmap. Bold,
-                ' italic, underline, shadow offset and outline are not counted.
-                Using myFont As Font = New Font(str4, sngEmSize)
+                ' Sizing uses the drawing font's family, size and style on a 580 by 580 scratch
+                ' bitmap, and the shadow offset or outline reach is added to the box.
+                Using myFont As Font = New Font(str4, sngEmSize, fntFontStyle)
                 Using cleanImage As Bitmap = New Bitmap(580, 580)
                 Using stringFormat As StringFormat = New StringFormat()
                 Dim maxWidth As Integer = 580
@@ -235,8 +239,8 @@ Partial Public Class Form1
                 ' margin is converted to Integer on assignment: a measured 120.4 by 18.2 gives a
                 ' box of 123 by 21.
                 Dim stringSize As SizeF = g.MeasureString(TextBox12.Text, myFont, maxWidth, stringFormat)
-                PictureBox33.Width = stringSize.Width + 3
-                PictureBox33.Height = stringSize.Height + 3
+                PictureBox33.Width = stringSize.Width + 3 + PadX
+                PictureBox33.Height = stringSize.Height + 3 + PadY
                 ' Puts the label in front of its sibling controls after every repaint.
                 PictureBox33.BringToFront()
                 End Using
@@ -271,6 +275,7 @@ Partial Public Class Form1
 
                 str4 = Qth_TextBox1.Text
                 If Not Single.TryParse(Qth_TextBox2.Text, sngEmSize) OrElse sngEmSize <= 0 Then Exit Sub
+                Dim PadX As Integer = 0, PadY As Integer = 0
 
                 Using fntInstance As Font = New Font(str4, sngEmSize, fntFontStyle)
 
@@ -281,6 +286,7 @@ Partial Public Class Form1
 
                     Dim inty1 As Integer = Convert.ToInt32(Qth_NumericUpDown1.Value)
                     Dim inty2 As Integer = Convert.ToInt32(Qth_NumericUpDown2.Value)
+                    PadX = Math.Max(0, inty1) : PadY = Math.Max(0, inty2)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
                     e.Graphics.DrawString(TextBox13.Text, fntInstance, brushColor3, (0), (0))
@@ -302,6 +308,8 @@ Partial Public Class Form1
                             Next k
                         Next i
                         e.Graphics.DrawString(TextBox13.Text, f, brushColor4, CSng(inty3 + inty9), CSng(inty4 + inty9))
+                        PadX = inty3 + Math.Max(0, Math.Max(thickness, inty9))
+                        PadY = inty4 + Math.Max(0, Math.Max(thickness, inty9))
                     Finally
                         If Not f Is Nothing Then
                             f.Dispose()
@@ -312,7 +320,7 @@ Partial Public Class Form1
                 End Using
                 End Using
 
-                Using myFont As Font = New Font(str4, sngEmSize)
+                Using myFont As Font = New Font(str4, sngEmSize, fntFontStyle)
                 Using cleanImage As Bitmap = New Bitmap(580, 580)
                 Using stringFormat As StringFormat = New StringFormat()
                 Dim maxWidth As Integer = 580
@@ -321,8 +329,8 @@ Partial Public Class Form1
                 g.DrawString(TextBox116.Text, myFont, Brushes.Black, 0, 0, stringFormat)
 
                 Dim stringSize As SizeF = g.MeasureString(TextBox13.Text, myFont, maxWidth, stringFormat)
-                PictureBox36.Width = stringSize.Width + 3
-                PictureBox36.Height = stringSize.Height + 3
+                PictureBox36.Width = stringSize.Width + 3 + PadX
+                PictureBox36.Height = stringSize.Height + 3 + PadY
                 PictureBox36.BringToFront()
                 End Using
                 End Using
@@ -493,6 +501,7 @@ Partial Public Class Form1
 
                 str4 = ALL_TextBox1.Text
                 If Not Single.TryParse(ALL_TextBox2.Text, sngEmSize) OrElse sngEmSize <= 0 Then Exit Sub
+                Dim PadX As Integer = 0, PadY As Integer = 0
 
                 Using fntInstance As Font = New Font(str4, sngEmSize, fntFontStyle)
 
@@ -502,6 +511,7 @@ Partial Public Class Form1
                 If ALL_CheckBox2.Checked = False Then 'Не обводка
                     Dim inty1 As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value)
                     Dim inty2 As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value)
+                    PadX = Math.Max(0, inty1) : PadY = Math.Max(0, inty2)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
                     e.Graphics.DrawString(TextBox122.Text, fntInstance, brushColor3, (0), (0))
@@ -522,6 +532,8 @@ Partial Public Class Form1
                             Next k
                         Next i
                         e.Graphics.DrawString(TextBox122.Text, f, brushColor4, inty3 + ALL_NumericUpDown4.Value, inty4 + ALL_NumericUpDown4.Value)
+                        PadX = inty3 + Math.Max(0, Math.Max(thickness, Convert.ToInt32(ALL_NumericUpDown4.Value)))
+                        PadY = inty4 + Math.Max(0, Math.Max(thickness, Convert.ToInt32(ALL_NumericUpDown4.Value)))
                     Finally
                         If Not f Is Nothing Then
                             f.Dispose()
@@ -532,7 +544,7 @@ Partial Public Class Form1
                 End Using
                 End Using
 
-                Using myFont As Font = New Font(str4, sngEmSize)
+                Using myFont As Font = New Font(str4, sngEmSize, fntFontStyle)
                 Using cleanImage As Bitmap = New Bitmap(580, 580)
                 Using stringFormat As StringFormat = New StringFormat()
                 Dim maxWidth As Integer = 580
@@ -542,8 +554,8 @@ Partial Public Class Form1
 
 
                 Dim stringSize As SizeF = g.MeasureString(TextBox122.Text, myFont, maxWidth, stringFormat)
-                PictureBox30.Width = stringSize.Width + 3
-                PictureBox30.Height = stringSize.Height + 3
+                PictureBox30.Width = stringSize.Width + 3 + PadX
+                PictureBox30.Height = stringSize.Height + 3 + PadY
                 PictureBox30.BringToFront()
                 End Using
                 End Using

@@ -44,6 +44,7 @@ Partial Public Class Form1
                 ' mistyped colour draws invisible text instead of failing.
                 Dim SdBrush6 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
                 Dim SdBrush7 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
                 ' Without outlining, the text is drawn twice. It goes once in the ALL_TextBox8
                 ' colour at the origin, then in the ALL_TextBox3 colour shifted by
                 ' NumericUpDown1/2, which gives a drop-shadow look.
@@ -51,6 +52,7 @@ Partial Public Class Form1
                     ' Convert.ToInt32 on a Decimal rounds half to even, so 2.5 becomes 2.
                     Dim PictureBox31OffsetX As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value) '픽처박스 테두리 옵션
                     Dim PictureBox31OffsetY As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value) '픽처박스 테두리 옵션
+                    PadX = Math.Max(0, PictureBox31OffsetX) : PadY = Math.Max(0, PictureBox31OffsetY)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias '안티앨리어스
                     e.Graphics.DrawString(TextBox123.Text, Fnt, SdBrush7, 0, 0) '테두리
                     e.Graphics.DrawString(TextBox123.Text, Fnt, SdBrush6, PictureBox31OffsetX, PictureBox31OffsetY) '문자입력
@@ -77,14 +79,15 @@ Partial Public Class Form1
                         ' them.
                         e.Graphics.DrawString(TextBox123.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox31BorderOffsetX, PictureOffsetY + PictureBox31BorderOffsetY) '윤곽선.
                     End Using
+                    PadX = PictureOffsetX + Math.Max(0, PictureBox31BorderOffsetX) : PadY = PictureOffsetY + Math.Max(0, PictureBox31BorderOffsetY)
                 End If
                 Fnt.Dispose()
                 SdBrush6.Dispose()
                 SdBrush7.Dispose()
                 '픽쳐박스 사이즈 조절
-                Dim MyFnt As New Font(FontName, FontSize)
-                ' Measurement uses a font without the bold, italic or underline style and leaves
-                ' out the shadow and outline offsets. The box size follows the plain text only.
+                Dim MyFnt As New Font(FontName, FontSize, fStyle)
+                ' Measurement uses the drawing style, and the shadow or outline reach (PadX/PadY)
+                ' is added to the box size below.
                 Dim MyBmp As New Bitmap(580, 580)
                 Dim StrFrmt As New StringFormat()
                 ' Text wider than 580 px wraps inside MeasureString, so the box grows taller, not
@@ -98,8 +101,8 @@ Partial Public Class Form1
                 StrFrmt.Dispose()
                 MyFnt.Dispose()
                 ' CInt rounds the padded size; a measured width of 120.4 gives 123.
-                PictureBox31.Width = CInt(StrSz.Width + 3)
-                PictureBox31.Height = CInt(StrSz.Height + 3)
+                PictureBox31.Width = CInt(StrSz.Width + 3 + PadX)
+                PictureBox31.Height = CInt(StrSz.Height + 3 + PadY)
                 ' Raising the box keeps the label above the picture it is placed on.
                 PictureBox31.BringToFront() ' 제일 앞으로..
             End If
@@ -227,9 +230,11 @@ Partial Public Class Form1
                 Dim Fnt As New Font(FontName, FontSize, fStyle)
                 Dim SdBrush6 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
                 Dim SdBrush7 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
                 If ALL_CheckBox2.Checked = False Then
                     Dim PictureBox34OffsetX As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value) '픽처박스 테두리 옵션
                     Dim PictureBox34OffsetY As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value) '픽처박스 테두리 옵션
+                    PadX = Math.Max(0, PictureBox34OffsetX) : PadY = Math.Max(0, PictureBox34OffsetY)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias '안티앨리어스
                     e.Graphics.DrawString(TextBox33.Text, Fnt, SdBrush7, 0, 0) '테두리
                     e.Graphics.DrawString(TextBox33.Text, Fnt, SdBrush6, PictureBox34OffsetX, PictureBox34OffsetY) '문자입력
@@ -248,12 +253,13 @@ Partial Public Class Form1
                         Next
                         e.Graphics.DrawString(TextBox33.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox34BorderOffsetX, PictureOffsetY + PictureBox34BorderOffsetY) '윤곽선.
                     End Using
+                    PadX = PictureOffsetX + Math.Max(0, PictureBox34BorderOffsetX) : PadY = PictureOffsetY + Math.Max(0, PictureBox34BorderOffsetY)
                 End If
                 Fnt.Dispose()
                 SdBrush6.Dispose()
                 SdBrush7.Dispose()
                 '픽쳐박스 사이즈 조절
-                Dim MyFnt As New Font(FontName, FontSize)
+                Dim MyFnt As New Font(FontName, FontSize, fStyle)
                 Dim MyBmp As New Bitmap(580, 580)
                 Dim StrFrmt As New StringFormat()
                 Dim MaxW As Integer = 580
@@ -265,8 +271,8 @@ Partial Public Class Form1
                 StrFrmt.Dispose()
                 MyFnt.Dispose()
                 ' Width and height get 3 px of padding over the measured text size.
-                PictureBox34.Width = CInt(StrSz.Width + 3)
-                PictureBox34.Height = CInt(StrSz.Height + 3)
+                PictureBox34.Width = CInt(StrSz.Width + 3 + PadX)
+                PictureBox34.Height = CInt(StrSz.Height + 3 + PadY)
                 PictureBox34.BringToFront()
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox34.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -305,9 +311,11 @@ Partial Public Class Form1
                 Dim Fnt As New Font(FontName, FontSize, fStyle) '픽쳐박스에 입력될 문자를 위한 변수 준비.
                 Dim SdBrush6 As New SolidBrush(Color.FromName(ALL_TextBox3.Text)) '각 픽쳐박스의 폰트 브러시
                 Dim SdBrush7 As New SolidBrush(Color.FromName(ALL_TextBox8.Text)) ''각 픽쳐박스의 폰트 테두리 색
+                Dim PadX As Integer = 0, PadY As Integer = 0
                 If ALL_CheckBox2.Checked = False Then '테투리 체크 해제..
                     Dim PictureBox35OffsetX As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value) '겹침 옵션.
                     Dim PictureBox35OffsetY As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value) '겹침 옵션.
+                    PadX = Math.Max(0, PictureBox35OffsetX) : PadY = Math.Max(0, PictureBox35OffsetY)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias '안티앨리어스
                     e.Graphics.DrawString(TextBox26.Text, Fnt, SdBrush7, 0, 0) '테두리
                     e.Graphics.DrawString(TextBox26.Text, Fnt, SdBrush6, PictureBox35OffsetX, PictureBox35OffsetY) '문자입력
@@ -326,12 +334,13 @@ Partial Public Class Form1
                         Next
                         e.Graphics.DrawString(TextBox26.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox35BorderOffsetX, PictureOffsetY + PictureBox35BorderOffsetY) '윤곽선.
                     End Using
+                    PadX = PictureOffsetX + Math.Max(0, PictureBox35BorderOffsetX) : PadY = PictureOffsetY + Math.Max(0, PictureBox35BorderOffsetY)
                 End If
                 Fnt.Dispose()
                 SdBrush6.Dispose()
                 SdBrush7.Dispose()
                 '픽쳐박스 사이즈 조절
-                Dim MyFnt As New Font(FontName, FontSize)
+                Dim MyFnt As New Font(FontName, FontSize, fStyle)
                 Dim MyBmp As New Bitmap(580, 580)
                 Dim StrFrmt As New StringFormat()
                 Dim MaxW As Integer = 580
@@ -345,8 +354,8 @@ Partial Public Class Form1
 
                 ' Only this box is resized here; PictureBox34 sizes itself in its own Paint
                 ' handler.
-                PictureBox35.Width = CInt(StrSz.Width + 3)
-                PictureBox35.Height = CInt(StrSz.Height + 3)
+                PictureBox35.Width = CInt(StrSz.Width + 3 + PadX)
+                PictureBox35.Height = CInt(StrSz.Height + 3 + PadY)
 
                 PictureBox35.BringToFront() ' 제일 앞으로..
 
@@ -480,9 +489,11 @@ Partial Public Class Form1
                 Dim Fnt As New Font(FontName, FontSize, fStyle)
                 Dim SdBrush6 As New SolidBrush(Color.FromName(ALL_TextBox3.Text))
                 Dim SdBrush7 As New SolidBrush(Color.FromName(ALL_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
                 If ALL_CheckBox2.Checked = False Then
                     Dim PictureBox37OffsetX As Integer = Convert.ToInt32(ALL_NumericUpDown1.Value) '픽처박스 테두리 옵션
                     Dim PictureBox37OffsetY As Integer = Convert.ToInt32(ALL_NumericUpDown2.Value) '픽처박스 테두리 옵션
+                    PadX = Math.Max(0, PictureBox37OffsetX) : PadY = Math.Max(0, PictureBox37OffsetY)
                     e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias '안티앨리어스
                     ' The "GL: " prefix is part of every draw and of the measurement, so the box
                     ' width always includes it.
@@ -503,12 +514,13 @@ Partial Public Class Form1
                         Next
                         e.Graphics.DrawString("GL: " & TextBox27.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox37BorderOffsetX, PictureOffsetY + PictureBox37BorderOffsetY) '윤곽선.
                     End Using
+                    PadX = PictureOffsetX + Math.Max(0, PictureBox37BorderOffsetX) : PadY = PictureOffsetY + Math.Max(0, PictureBox37BorderOffsetY)
                 End If
                 Fnt.Dispose()
                 SdBrush6.Dispose()
                 SdBrush7.Dispose()
                 '픽쳐박스 사이즈 조절
-                Dim MyFnt As New Font(FontName, FontSize)
+                Dim MyFnt As New Font(FontName, FontSize, fStyle)
                 ' The grid label measures on a larger scratch area, with text wrapping only past
                 ' 1026 px.
                 Dim MyBmp As New Bitmap(1024, 768)
@@ -523,8 +535,8 @@ Partial Public Class Form1
                 MyFnt.Dispose()
                 ' This label gets 15 px of extra width against 3 px of height; a measured width of
                 ' 90 gives a box 105 px wide.
-                PictureBox37.Width = CInt(StrSz.Width + 15)
-                PictureBox37.Height = CInt(StrSz.Height + 3)
+                PictureBox37.Width = CInt(StrSz.Width + 15 + PadX)
+                PictureBox37.Height = CInt(StrSz.Height + 3 + PadY)
                 PictureBox37.BringToFront() ' 제일 앞으로..
             Catch ex As Exception
                 MessageBox.Show("Handles PictureBox37.Paint" & vbCrLf & "Error:" & ex.Message)

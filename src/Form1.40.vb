@@ -29,9 +29,11 @@ Partial Public Class Form1
                 ofont = New Font(cfont_FontFamily, cfont_Size, MYfontstyle)
                 Dim obrush As New SolidBrush(Color.FromName(F1_TextBox3.Text))
                 Dim osbrush As New SolidBrush(Color.FromName(F1_TextBox8.Text))
+                Dim PadX As Integer = 0, PadY As Integer = 0
                 If F1_CheckBox2.Checked = False Then
                     Dim H As Integer = Convert.ToInt32(F1_NumericUpDown1.Value)
                     Dim V As Integer = Convert.ToInt32(F1_NumericUpDown2.Value)
+                    PadX = Max(0, H) : PadY = Max(0, V)
                     e.Graphics.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
                     ' The shadow is drawn first, at the origin, so the text drawn at (H, V) covers
                     ' it. With H=3 and V=3 the shadow shows up and to the left of the text.
@@ -60,6 +62,7 @@ Partial Public Class Form1
                         ' 3).
                         e.Graphics.DrawString(Free_TextBox1.Text, ofont_b, obrush, SX + V, SY + V)
                     End Using
+                    PadX = SX + Max(0, Max(H, V)) : PadY = SY + Max(0, Max(H, V))
 
                 End If
                 ofont.Dispose()
@@ -67,9 +70,9 @@ Partial Public Class Form1
                 osbrush.Dispose()
 
 
-                ' The size is measured with the plain regular font and ignores shadow and outline
-                ' offsets. The 580 layout width wraps longer text, so the box grows in height.
-                Dim ofont_m As New Font(cfont_FontFamily, cfont_Size)
+                ' The size is measured with the drawing style, and the shadow or outline reach is
+                ' added below. The 580 layout width wraps longer text, so the box grows in height.
+                Dim ofont_m As New Font(cfont_FontFamily, cfont_Size, MYfontstyle)
                 Dim oBitmap As New Bitmap(580, 580)
                 Dim ostrFormat As New StringFormat
                 Dim rWidth As Int32 = 580
@@ -85,8 +88,8 @@ Partial Public Class Form1
                 ' Adds a 3-pixel margin, and CType rounds to the nearest integer: a width of 120.6
                 ' gives 124. Setting the size inside Paint causes another paint when it changes.
                 ' This settles because the same text measures the same.
-                PictureBox38.Width = CType(oSizeF.Width + 3, Integer)
-                PictureBox38.Height = CType(oSizeF.Height + 3, Integer)
+                PictureBox38.Width = CType(oSizeF.Width + 3 + PadX, Integer)
+                PictureBox38.Height = CType(oSizeF.Height + 3 + PadY, Integer)
 
                 ' Keeps the preview above the other controls it is dragged over.
                 PictureBox38.BringToFront()
