@@ -16,6 +16,13 @@ Public Class CardTextTests
             Pump(1000)
             Assert.True(Ui(Function() shown.Width) > before + 100, typed.Item1)
         Next
+        ' The sample's texts are bold: the box fits the bold text, so its end is not cut off.
+        Dim box = Function(name As String) CType(Member(f, name), Control)
+        Assert.True(Ui(Function()
+                           Using g = Graphics.FromImage(New Bitmap(1, 1)), bold As New Font(box("ALL_TextBox1").Text, CSng(box("ALL_TextBox2").Text), FontStyle.Bold)
+                               Return g.MeasureString(box("TextBox100").Text, bold).Width <= box("PictureBox10").Width
+                           End Using
+                       End Function))
     End Sub
 
     <Fact>
