@@ -194,6 +194,7 @@ Partial Public Class Form1
                     e.Graphics.DrawLine(p, A47X + 285, A47Y + 30, A47X + 285, A47Y + 90)
                     e.Graphics.DrawLine(p, A47X + 410, A47Y + 30, A47X + 410, A47Y + 90)
                     p.Dispose()
+                    sb.Dispose()
                 End If
             Catch ex As Exception
                 MessageBox.Show("Waku_A 作画Error:" & ex.Message)
@@ -216,6 +217,7 @@ Partial Public Class Form1
                     e.Graphics.DrawLine(p, B47X + 285, B47Y + THW_QSL, B47X + 285, B47Y + 70)
                     e.Graphics.DrawLine(p, B47X + 410, B47Y + THW_QSL, B47X + 410, B47Y + 70)
                     p.Dispose()
+                    sb.Dispose()
                 End If
             Catch ex As Exception
                 MessageBox.Show("Waku_B 作画Error:" & ex.Message)
@@ -239,6 +241,7 @@ Partial Public Class Form1
                     e.Graphics.DrawLine(p, C47X, C47Y + 130, C47X + 200, C47Y + 130)
                     e.Graphics.DrawLine(p, C47X, C47Y + 160, C47X + 200, C47Y + 160)
                     p.Dispose()
+                    sb.Dispose()
                 End If
             Catch ex As Exception
                 MessageBox.Show("Waku_C 作画Error:" & ex.Message)
@@ -265,6 +268,7 @@ Partial Public Class Form1
                     e.Graphics.DrawLine(p, D47X + 80, D47Y + 40, D47X + 80, D47Y + 190)
 
                     p.Dispose()
+                    sb.Dispose()
                 End If
             Catch ex As Exception
                 MessageBox.Show("Waku_D 作画Error:" & ex.Message)
@@ -288,6 +292,7 @@ Partial Public Class Form1
                     e.Graphics.DrawEllipse(p, E47X + 400, E47Y + 40, THW_GetTEISEI, 60)
 
                     p.Dispose()
+                    sb.Dispose()
                 End If
             Catch ex As Exception
                 MessageBox.Show("Waku_E 作画Error:" & ex.Message)
@@ -323,6 +328,7 @@ Partial Public Class Form1
                     e.Graphics.DrawLine(p, F47X + 390, F47Y + 70, F47X + 460, F47Y + 70)
 
                     p.Dispose()
+                    sb.Dispose()
                 End If
             Catch ex As Exception
                 MessageBox.Show("Waku_F 作画Error:" & ex.Message)
@@ -389,6 +395,7 @@ Partial Public Class Form1
                 If Added_Width = 5 Then e.Graphics.DrawRectangle(p, Pic2X - 3, Pic2Y - 3, PictureBox2.Width + 5, PictureBox2.Height + 5)
 
                 p.Dispose()
+                sb.Dispose()
             End If
         Catch ex As Exception
             MessageBox.Show("Pic2   Waku Error:" & ex.Message)
@@ -412,6 +419,7 @@ Partial Public Class Form1
                 If Added_Width = 5 Then e.Graphics.DrawRectangle(p, Pic3X - 3, Pic3Y - 3, PictureBox3.Width + 5, PictureBox3.Height + 5)
 
                 p.Dispose()
+                sb.Dispose()
             End If
         Catch ex As Exception
             MessageBox.Show("Pic3  Waku Error:" & ex.Message)

@@ -387,6 +387,8 @@ Partial Public Class Form1
             Dim Mj3 As New Font("Arial", 9.75, FontStyle.Regular)
             Dim Mrgb3 As New SolidBrush(Color.FromName("Blue"))
             e.Graphics.DrawString("P-3", Mj3, Mrgb3, 1, 0)
+            Mj3.Dispose()
+            Mrgb3.Dispose()
             PictureBox49.BringToFront()             '  PictureBox49を一番上にする
         Catch ex As Exception
             MessageBox.Show("PictureBox3.Paint" & vbCrLf & "Error:" & ex.Message)
@@ -398,6 +400,8 @@ Partial Public Class Form1
             Dim Mj3 As New Font("Arial", 9.75, FontStyle.Regular)
             Dim Mrgb3 As New SolidBrush(Color.FromName("Blue"))
             e.Graphics.DrawString("P-3", Mj3, Mrgb3, 1, 0)
+            Mj3.Dispose()
+            Mrgb3.Dispose()
             PictureBox49.BringToFront()             '  PictureBox49を一番上にする
         Catch ex As Exception
             MessageBox.Show("PictureBox49.Paint" & vbCrLf & "Error:" & ex.Message)

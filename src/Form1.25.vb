@@ -275,6 +275,8 @@ Partial Public Class Form1
             Dim objFont As New Font("Arial", 9.75, objSytle)
             Dim fontBrush As New SolidBrush(Color.FromName("Black"))
             e.Graphics.DrawString("O-2", objFont, fontBrush, 1, 1)
+            objFont.Dispose()
+            fontBrush.Dispose()
             PictureBox52.BringToFront()
         Catch ex As Exception
             MessageBox.Show("Handles PictureBox52.Paint" & vbCrLf & "Error:" & ex.Message)

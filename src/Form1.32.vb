@@ -157,6 +157,7 @@ Partial Public Class Form1
                     ' shifted by the NumericUpDown4 value, so with 1 the text starts at 3,3.
                     e.Graphics.DrawString(TextBox110.Text, myFont2, myBrush, myOffsetX + myOffsetY2, myOffsetY + myOffsetY2)
                 End Using
+                myBrush3.Dispose()
                 PadX = myOffsetX + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
                 PadY = myOffsetY + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
 
@@ -173,6 +174,8 @@ Partial Public Class Form1
             ' W = 580 is the wrap width: text wider than 580 px breaks onto more lines and the
             ' measured height grows instead.
             Dim size As SizeF = gg.MeasureString(TextBox110.Text, FF, W, format)
+            gg.Dispose() : bitmap.Dispose() : format.Dispose() : FF.Dispose()
+            myFont.Dispose() : myBrush.Dispose() : myBrush2.Dispose()
             ' Single to Integer rounds, so a measured 96.4 by 18.2 gives a 99 by 21 box once the 3
             ' px pad is added.
             PictureBox20.Width = size.Width + 3 + PadX
@@ -260,6 +263,7 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox4.Text, myFont2, myBrush, myOffsetX + myOffsetY2, myOffsetY + myOffsetY2)
                 End Using
+                myBrush3.Dispose()
                 PadX = myOffsetX + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
                 PadY = myOffsetY + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
 
@@ -272,6 +276,8 @@ Partial Public Class Form1
             Dim gg As Graphics = Graphics.FromImage(bitmap)
             gg.DrawString(TextBox4.Text, FF, Brushes.Black, 0, 0, format)
             Dim size As SizeF = gg.MeasureString(TextBox4.Text, FF, W, format)
+            gg.Dispose() : bitmap.Dispose() : format.Dispose() : FF.Dispose()
+            myFont.Dispose() : myBrush.Dispose() : myBrush2.Dispose()
             ' This box pads its width by 10 instead of 3.
             PictureBox21.Width = size.Width + 10 + PadX
             PictureBox21.Height = size.Height + 3 + PadY
@@ -393,6 +399,7 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox112.Text, myFont2, myBrush, myOffsetX + myOffsetY2, myOffsetY + myOffsetY2)
                 End Using
+                myBrush3.Dispose()
                 PadX = myOffsetX + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
                 PadY = myOffsetY + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
 
@@ -405,6 +412,8 @@ Partial Public Class Form1
             Dim gg As Graphics = Graphics.FromImage(bitmap)
             gg.DrawString(TextBox112.Text, FF, Brushes.Black, 0, 0, format)
             Dim size As SizeF = gg.MeasureString(TextBox112.Text, FF, W, format)
+            gg.Dispose() : bitmap.Dispose() : format.Dispose() : FF.Dispose()
+            myFont.Dispose() : myBrush.Dispose() : myBrush2.Dispose()
             PictureBox22.Width = size.Width + 3 + PadX
             PictureBox22.Height = size.Height + 3 + PadY
             PictureBox22.BringToFront()
@@ -485,6 +494,7 @@ Partial Public Class Form1
                     Next
                     e.Graphics.DrawString(TextBox11.Text, myFont2, myBrush, myOffsetX + myOffsetY2, myOffsetY + myOffsetY2)
                 End Using
+                myBrush3.Dispose()
                 PadX = myOffsetX + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
                 PadY = myOffsetY + Math.Max(0, Math.Max(myOffsetX2, myOffsetY2))
 
@@ -497,6 +507,8 @@ Partial Public Class Form1
             Dim gg As Graphics = Graphics.FromImage(bitmap)
             gg.DrawString(TextBox11.Text, FF, Brushes.Black, 0, 0, format)
             Dim size As SizeF = gg.MeasureString(TextBox11.Text, FF, W, format)
+            gg.Dispose() : bitmap.Dispose() : format.Dispose() : FF.Dispose()
+            myFont.Dispose() : myBrush.Dispose() : myBrush2.Dispose()
             PictureBox23.Width = size.Width + 3 + PadX
             PictureBox23.Height = size.Height + 3 + PadY
             PictureBox23.BringToFront()

@@ -118,6 +118,7 @@ Partial Public Class Form1
                         e.Graphics.DrawString(Qth_TextBox10.Text, aFont2, ForeColorBrush, x + fy, y + fy)
 
                     End Using
+                    ShadforeColorBrush.Dispose()
                     PadX = x + Math.Max(0, Math.Max(fx, fy))
                     PadY = y + Math.Max(0, Math.Max(fx, fy))
 

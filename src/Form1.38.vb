@@ -213,6 +213,7 @@ Partial Public Class Form1
                         ' outline. Qth_NumericUpDown4 moves it diagonally: a value of 1 puts it at
                         ' 3,3.
                         e.Graphics.DrawString(TextBox12.Text, f, brushColor4, CSng(inty3 + inty9), CSng(inty4 + inty9))
+                        brushColor.Dispose()
                         PadX = inty3 + Math.Max(0, Math.Max(thickness, inty9))
                         PadY = inty4 + Math.Max(0, Math.Max(thickness, inty9))
                     Finally
@@ -308,6 +309,7 @@ Partial Public Class Form1
                             Next k
                         Next i
                         e.Graphics.DrawString(TextBox13.Text, f, brushColor4, CSng(inty3 + inty9), CSng(inty4 + inty9))
+                        brushColor.Dispose()
                         PadX = inty3 + Math.Max(0, Math.Max(thickness, inty9))
                         PadY = inty4 + Math.Max(0, Math.Max(thickness, inty9))
                     Finally
@@ -532,6 +534,7 @@ Partial Public Class Form1
                             Next k
                         Next i
                         e.Graphics.DrawString(TextBox122.Text, f, brushColor4, inty3 + ALL_NumericUpDown4.Value, inty4 + ALL_NumericUpDown4.Value)
+                        brushColor.Dispose()
                         PadX = inty3 + Math.Max(0, Math.Max(thickness, Convert.ToInt32(ALL_NumericUpDown4.Value)))
                         PadY = inty4 + Math.Max(0, Math.Max(thickness, Convert.ToInt32(ALL_NumericUpDown4.Value)))
                     Finally

@@ -79,6 +79,7 @@ Partial Public Class Form1
                         ' them.
                         e.Graphics.DrawString(TextBox123.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox31BorderOffsetX, PictureOffsetY + PictureBox31BorderOffsetY) '윤곽선.
                     End Using
+                    SdBrush8.Dispose()
                     PadX = PictureOffsetX + Math.Max(0, PictureBox31BorderOffsetX) : PadY = PictureOffsetY + Math.Max(0, PictureBox31BorderOffsetY)
                 End If
                 Fnt.Dispose()
@@ -253,6 +254,7 @@ Partial Public Class Form1
                         Next
                         e.Graphics.DrawString(TextBox33.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox34BorderOffsetX, PictureOffsetY + PictureBox34BorderOffsetY) '윤곽선.
                     End Using
+                    SdBrush8.Dispose()
                     PadX = PictureOffsetX + Math.Max(0, PictureBox34BorderOffsetX) : PadY = PictureOffsetY + Math.Max(0, PictureBox34BorderOffsetY)
                 End If
                 Fnt.Dispose()
@@ -334,6 +336,7 @@ Partial Public Class Form1
                         Next
                         e.Graphics.DrawString(TextBox26.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox35BorderOffsetX, PictureOffsetY + PictureBox35BorderOffsetY) '윤곽선.
                     End Using
+                    SdBrush8.Dispose()
                     PadX = PictureOffsetX + Math.Max(0, PictureBox35BorderOffsetX) : PadY = PictureOffsetY + Math.Max(0, PictureBox35BorderOffsetY)
                 End If
                 Fnt.Dispose()
@@ -514,6 +517,7 @@ Partial Public Class Form1
                         Next
                         e.Graphics.DrawString("GL: " & TextBox27.Text, Fnt2, SdBrush6, PictureOffsetX + PictureBox37BorderOffsetX, PictureOffsetY + PictureBox37BorderOffsetY) '윤곽선.
                     End Using
+                    SdBrush8.Dispose()
                     PadX = PictureOffsetX + Math.Max(0, PictureBox37BorderOffsetX) : PadY = PictureOffsetY + Math.Max(0, PictureBox37BorderOffsetY)
                 End If
                 Fnt.Dispose()

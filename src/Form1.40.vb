@@ -62,6 +62,7 @@ Partial Public Class Form1
                         ' 3).
                         e.Graphics.DrawString(Free_TextBox1.Text, ofont_b, obrush, SX + V, SY + V)
                     End Using
+                    osbrush_b.Dispose()
                     PadX = SX + Max(0, Max(H, V)) : PadY = SY + Max(0, Max(H, V))
 
                 End If
