@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Rig_Ant_FontEdit_SR()
         Try
-            Dim exitbtn As Drawing.SolidBrush
+            Dim textBrush As Drawing.SolidBrush
             Dim ufont As Drawing.Font
 
             Dim solidbrush1 As Drawing.SolidBrush
@@ -96,7 +96,7 @@ Partial Public Class Form1
             fontfamily1 = Rig_TextBox1.Text
             fontsize1 = Convert.ToSingle(Rig_TextBox2.Text)
             ufont = New Drawing.Font(fontfamily1, fontsize1, fontstyle1)
-            exitbtn = New Drawing.SolidBrush(Drawing.Color.FromName(Rig_TextBox3.Text))
+            textBrush = New Drawing.SolidBrush(Drawing.Color.FromName(Rig_TextBox3.Text))
             solidbrush1 = New Drawing.SolidBrush(Drawing.Color.FromName(Rig_TextBox8.Text))
             ' Convert.ToInt32 on a Decimal rounds to the nearest integer with ties going to even.
             ' For example, 2.5 becomes 2 and 3.5 becomes 4.
@@ -113,7 +113,7 @@ Partial Public Class Form1
             g.DrawString(TextBox114.Text, ufont, solidbrush1, 0, 0)
             ' TextBox114 is drawn first, and the current tab's caption is then drawn over it at
             ' the same two positions.
-            g.DrawString(TextBox114.Text, ufont, exitbtn, positionx, positiony)
+            g.DrawString(TextBox114.Text, ufont, textBrush, positionx, positiony)
             'Antenna
 
             tabi = TabControl4.SelectedIndex
@@ -121,47 +121,47 @@ Partial Public Class Form1
             ' when no tab is selected, draws only the TextBox114 text.
             If tabi = 0 Then
                 g.DrawString(TextBoxRig1.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig1.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig1.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 1 Then
                 g.DrawString(TextBoxRig2.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig2.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig2.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 2 Then
                 g.DrawString(TextBoxRig3.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig3.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig3.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 3 Then
                 g.DrawString(TextBoxRig4.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig4.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig4.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 4 Then
                 g.DrawString(TextBoxRig5.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig5.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig5.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 5 Then
                 g.DrawString(TextBoxRig6.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig6.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig6.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 6 Then
                 g.DrawString(TextBoxRig7.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig7.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig7.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 7 Then
                 g.DrawString(TextBoxRig8.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig8.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig8.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 8 Then
                 g.DrawString(TextBoxRig9.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig9.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig9.Text, ufont, textBrush, positionx, positiony)
             End If
             If tabi = 9 Then
                 g.DrawString(TextBoxRig10.Text, ufont, solidbrush1, 0, 0)
-                g.DrawString(TextBoxRig10.Text, ufont, exitbtn, positionx, positiony)
+                g.DrawString(TextBoxRig10.Text, ufont, textBrush, positionx, positiony)
             End If
             g.Dispose()
             ufont.Dispose()
-            exitbtn.Dispose()
+            textBrush.Dispose()
             solidbrush1.Dispose()
 
         Catch ex As Exception
