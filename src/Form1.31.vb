@@ -108,7 +108,7 @@ Partial Public Class Form1
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
+            Dim MeasureFont As New Drawing.Font(FontName, FontSize, TextStyle)
             ' This bitmap only supplies a Graphics for measuring. Its 580 × 580 size does not cap
             ' the measured height.
             Dim img As New Bitmap(580, 580)
@@ -118,13 +118,13 @@ Partial Public Class Form1
             ' taller instead of wider.
             Dim MaxWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img)
-            g.DrawString(TextBox6.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
-            Dim size As SizeF = g.MeasureString(TextBox6.Text, TextBitmap, MaxWidth, Text_string)
+            g.DrawString(TextBox6.Text, MeasureFont, Brushes.Black, 0F, 0F, Text_string)
+            Dim size As SizeF = g.MeasureString(TextBox6.Text, MeasureFont, MaxWidth, Text_string)
             ' A 3 px margin is added to the measured size. The Single result is rounded to an
             ' Integer, e.g. 120.4 + 3 = 123.4 gives a width of 123.
             PictureBox13.Width = size.Width + 3 + PadX
             PictureBox13.Height = size.Height + 3 + PadY
-            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            g.Dispose() : img.Dispose() : MeasureFont.Dispose() : Text_string.Dispose()
             TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             ' Every repaint raises the box being painted above its siblings, so whichever box
@@ -278,17 +278,17 @@ Partial Public Class Form1
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
+            Dim MeasureFont As New Drawing.Font(FontName, FontSize, TextStyle)
             Dim img As New Bitmap(580, 580)
 
             Dim Text_string As New StringFormat()
             Dim MaxWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img)
-            g.DrawString(TextBox104.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
-            Dim size As SizeF = g.MeasureString(TextBox104.Text, TextBitmap, MaxWidth, Text_string)
+            g.DrawString(TextBox104.Text, MeasureFont, Brushes.Black, 0F, 0F, Text_string)
+            Dim size As SizeF = g.MeasureString(TextBox104.Text, MeasureFont, MaxWidth, Text_string)
             PictureBox14.Width = size.Width + 3 + PadX
             PictureBox14.Height = size.Height + 3 + PadY
-            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            g.Dispose() : img.Dispose() : MeasureFont.Dispose() : Text_string.Dispose()
             TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             PictureBox14.BringToFront()
@@ -375,17 +375,17 @@ Partial Public Class Form1
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
+            Dim MeasureFont As New Drawing.Font(FontName, FontSize, TextStyle)
             Dim img As New Bitmap(580, 580)
 
             Dim Text_string As New StringFormat()
             Dim MaxWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img)
-            g.DrawString(TextBox7.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
-            Dim size As SizeF = g.MeasureString(TextBox7.Text, TextBitmap, MaxWidth, Text_string)
+            g.DrawString(TextBox7.Text, MeasureFont, Brushes.Black, 0F, 0F, Text_string)
+            Dim size As SizeF = g.MeasureString(TextBox7.Text, MeasureFont, MaxWidth, Text_string)
             PictureBox15.Width = size.Width + 3 + PadX
             PictureBox15.Height = size.Height + 3 + PadY
-            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            g.Dispose() : img.Dispose() : MeasureFont.Dispose() : Text_string.Dispose()
             TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             PictureBox15.BringToFront()
@@ -526,17 +526,17 @@ Partial Public Class Form1
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
+            Dim MeasureFont As New Drawing.Font(FontName, FontSize, TextStyle)
             Dim img As New Bitmap(580, 580)
 
             Dim Text_string As New StringFormat()
             Dim MaxWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img)
-            g.DrawString(TextBox106.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
-            Dim size As SizeF = g.MeasureString(TextBox106.Text, TextBitmap, MaxWidth, Text_string)
+            g.DrawString(TextBox106.Text, MeasureFont, Brushes.Black, 0F, 0F, Text_string)
+            Dim size As SizeF = g.MeasureString(TextBox106.Text, MeasureFont, MaxWidth, Text_string)
             PictureBox16.Width = size.Width + 3 + PadX
             PictureBox16.Height = size.Height + 3 + PadY
-            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            g.Dispose() : img.Dispose() : MeasureFont.Dispose() : Text_string.Dispose()
             TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             PictureBox16.BringToFront()
@@ -618,17 +618,17 @@ Partial Public Class Form1
             End If
 
             'Calculate the Bitmap dimensions that will hold the text
-            Dim TextBitmap As New Drawing.Font(FontName, FontSize, TextStyle)
+            Dim MeasureFont As New Drawing.Font(FontName, FontSize, TextStyle)
             Dim img As New Bitmap(580, 580)
 
             Dim Text_string As New StringFormat()
             Dim MaxWidth As Integer = 580
             Dim g As Graphics = Graphics.FromImage(img)
-            g.DrawString(TextBox8.Text, TextBitmap, Brushes.Black, 0F, 0F, Text_string)
-            Dim size As SizeF = g.MeasureString(TextBox8.Text, TextBitmap, MaxWidth, Text_string)
+            g.DrawString(TextBox8.Text, MeasureFont, Brushes.Black, 0F, 0F, Text_string)
+            Dim size As SizeF = g.MeasureString(TextBox8.Text, MeasureFont, MaxWidth, Text_string)
             PictureBox17.Width = size.Width + 3 + PadX
             PictureBox17.Height = size.Height + 3 + PadY
-            g.Dispose() : img.Dispose() : TextBitmap.Dispose() : Text_string.Dispose()
+            g.Dispose() : img.Dispose() : MeasureFont.Dispose() : Text_string.Dispose()
             TextFont.Dispose() : TextBrush.Dispose() : TextBorderBrush.Dispose()
 
             PictureBox17.BringToFront()
