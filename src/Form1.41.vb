@@ -33,10 +33,10 @@ Partial Public Class Form1
                 If ComboBox3.Text = "Type_F" Then
                     TextBox215.Text = "F"
                 End If
-                Using font As New Font("Arial", 11.25, FontStyle.Regular), Here1 As New System.Drawing.SolidBrush(Color.FromName("White"))
+                Using font As New Font("Arial", 11.25, FontStyle.Regular), letterBrush As New System.Drawing.SolidBrush(Color.FromName("White"))
                     ' Draws the letter in white at (2, -1), close to the top-left corner of the
                     ' marker.
-                    e.Graphics.DrawString(TextBox215.Text, font, Here1, 2, -1)
+                    e.Graphics.DrawString(TextBox215.Text, font, letterBrush, 2, -1)
                 End Using
                 ' This queues a repaint of PictureBox1 every time PictureBox47 paints.
                 PictureBox1.Invalidate()
@@ -59,8 +59,8 @@ Partial Public Class Form1
                 If ComboBox3.Text = "Type_F" Then
                     TextBox215.Text = "F"
                 End If
-                Using font As New Font("Arial", 11.25, FontStyle.Regular), Here1 As New System.Drawing.SolidBrush(Color.FromName("White"))
-                    e.Graphics.DrawString(TextBox215.Text, font, Here1, 2, -1)
+                Using font As New Font("Arial", 11.25, FontStyle.Regular), letterBrush As New System.Drawing.SolidBrush(Color.FromName("White"))
+                    e.Graphics.DrawString(TextBox215.Text, font, letterBrush, 2, -1)
                 End Using
                 PictureBox1.Invalidate()
             End If
