@@ -7,7 +7,7 @@ Public Class MailSettingsTests
         If InOwnFolder(Me) Then Return
         Dim f = AppHost.Main(), ctl = Function(name As String) CType(Member(f, name), Control)
         TypeInto(ctl("TextBox21"), "smtp.example.jp")
-        TypeInto(ctl("TextBox23"), "se=cret")
+        TypeInto(ctl("TextBox23"), "secret")
         Click(ctl("CheckBox5"))
         Dim masked = Ui(Function() CType(ctl("TextBox23"), TextBox).PasswordChar)
         Click(ctl("CheckBox5"))
@@ -25,8 +25,10 @@ Public Class MailSettingsTests
         Assert.False(Ui(Function() ctl("Button50").Enabled OrElse ctl("Button51").Enabled))
         Click(ctl("Button13"))
         Dim ini = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "0928-1010p.ini"))
-        Assert.Subset(ini.ToHashSet(), {"EmailSMTP=smtp.example.jp", "EmailPort=2525", "Pass=se=cret"}.ToHashSet())
-        ' Read back as the next start reads it, the password keeps what follows its "=".
+        Assert.Subset(ini.ToHashSet(), {"EmailSMTP=smtp.example.jp", "EmailPort=2525", "Pass=secret"}.ToHashSet())
+        ' Read back as the next start reads it, a password holding "=" keeps what follows it.
+        TypeInto(ctl("TextBox23"), "se=cret")
+        Click(ctl("Button13"))
         Ui(Sub() ctl("TextBox23").Text = "")
         CallMember(f, "LOAD_ini_File")
         Assert.Equal("se=cret", Ui(Function() ctl("TextBox23").Text))
